@@ -1,0 +1,1186 @@
+Partial Class _3dfilm
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart4()
+        '
+        'lfe_src4
+        '
+        Me.lfe_src4.ContextMenuStrip = Me.cxmenu
+        Me.lfe_src4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lfe_src4.Location = New System.Drawing.Point(202, 97)
+        Me.lfe_src4.Name = "lfe_src4"
+        Me.lfe_src4.ReadOnly = True
+        Me.lfe_src4.Size = New System.Drawing.Size(240, 20)
+        Me.lfe_src4.TabIndex = 4
+        '
+        'c_src4
+        '
+        Me.c_src4.ContextMenuStrip = Me.cxmenu
+        Me.c_src4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.c_src4.Location = New System.Drawing.Point(202, 71)
+        Me.c_src4.Name = "c_src4"
+        Me.c_src4.ReadOnly = True
+        Me.c_src4.Size = New System.Drawing.Size(240, 20)
+        Me.c_src4.TabIndex = 3
+        '
+        'r_src4
+        '
+        Me.r_src4.ContextMenuStrip = Me.cxmenu
+        Me.r_src4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.r_src4.Location = New System.Drawing.Point(202, 45)
+        Me.r_src4.Name = "r_src4"
+        Me.r_src4.ReadOnly = True
+        Me.r_src4.Size = New System.Drawing.Size(240, 20)
+        Me.r_src4.TabIndex = 2
+        '
+        'l_src4
+        '
+        Me.l_src4.ContextMenuStrip = Me.cxmenu
+        Me.l_src4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.l_src4.Location = New System.Drawing.Point(202, 19)
+        Me.l_src4.Name = "l_src4"
+        Me.l_src4.ReadOnly = True
+        Me.l_src4.Size = New System.Drawing.Size(240, 20)
+        Me.l_src4.TabIndex = 1
+        '
+        'reel4aktiv
+        '
+        Me.reel4aktiv.AutoSize = True
+        Me.reel4aktiv.Enabled = False
+        Me.reel4aktiv.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.reel4aktiv.Location = New System.Drawing.Point(3, 6)
+        Me.reel4aktiv.Name = "reel4aktiv"
+        Me.reel4aktiv.Size = New System.Drawing.Size(55, 17)
+        Me.reel4aktiv.TabIndex = 7
+        Me.reel4aktiv.Text = "Aktiv"
+        Me.reel4aktiv.UseVisualStyleBackColor = True
+        '
+        'ReelTab5
+        '
+        Me.ReelTab5.Controls.Add(Me.Bild_box5)
+        Me.ReelTab5.Controls.Add(Me.Ton_box5)
+        Me.ReelTab5.Controls.Add(Me.reel5aktiv)
+        Me.ReelTab5.Location = New System.Drawing.Point(4, 19)
+        Me.ReelTab5.Name = "ReelTab5"
+        Me.ReelTab5.Size = New System.Drawing.Size(520, 433)
+        Me.ReelTab5.TabIndex = 4
+        Me.ReelTab5.Text = "Reel 5"
+        Me.ReelTab5.UseVisualStyleBackColor = True
+        '
+        'Bild_box5
+        '
+        Me.Bild_box5.Controls.Add(Me.picr_src5_chk)
+        Me.Bild_box5.Controls.Add(Me.Button96)
+        Me.Bild_box5.Controls.Add(Me.label_picr_dir5)
+        Me.Bild_box5.Controls.Add(Me.picr_src5)
+        Me.Bild_box5.Controls.Add(Me.pic_duration5)
+        Me.Bild_box5.Controls.Add(Me.pic_start5)
+        Me.Bild_box5.Controls.Add(Me.label_pic_start5)
+        Me.Bild_box5.Controls.Add(Me.label_pic_duration5)
+        Me.Bild_box5.Controls.Add(Me.sub_src5_chk)
+        Me.Bild_box5.Controls.Add(Me.picl_src5_chk)
+        Me.Bild_box5.Controls.Add(Me.Button42)
+        Me.Bild_box5.Controls.Add(Me.Labelsubtitel5)
+        Me.Bild_box5.Controls.Add(Me.sub_src5)
+        Me.Bild_box5.Controls.Add(Me.Button43)
+        Me.Bild_box5.Controls.Add(Me.label_picl_dir5)
+        Me.Bild_box5.Controls.Add(Me.picl_src5)
+        Me.Bild_box5.Enabled = False
+        Me.Bild_box5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Bild_box5.Location = New System.Drawing.Point(3, 32)
+        Me.Bild_box5.Name = "Bild_box5"
+        Me.Bild_box5.Size = New System.Drawing.Size(514, 129)
+        Me.Bild_box5.TabIndex = 8
+        Me.Bild_box5.TabStop = False
+        Me.Bild_box5.Text = "Bild"
+        '
+        'picr_src5_chk
+        '
+        Me.picr_src5_chk.Location = New System.Drawing.Point(491, 48)
+        Me.picr_src5_chk.Name = "picr_src5_chk"
+        Me.picr_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.picr_src5_chk.TabIndex = 45
+        Me.picr_src5_chk.TabStop = False
+        '
+        'Button96
+        '
+        Me.Button96.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button96.Location = New System.Drawing.Point(458, 46)
+        Me.Button96.Name = "Button96"
+        Me.Button96.Size = New System.Drawing.Size(27, 19)
+        Me.Button96.TabIndex = 44
+        Me.Button96.TabStop = False
+        Me.Button96.Text = "..."
+        Me.Button96.UseVisualStyleBackColor = True
+        '
+        'label_picr_dir5
+        '
+        Me.label_picr_dir5.AutoSize = True
+        Me.label_picr_dir5.Location = New System.Drawing.Point(12, 48)
+        Me.label_picr_dir5.Name = "label_picr_dir5"
+        Me.label_picr_dir5.Size = New System.Drawing.Size(136, 13)
+        Me.label_picr_dir5.TabIndex = 43
+        Me.label_picr_dir5.Text = "Bild Verzeichnis rechts"
+        '
+        'picr_src5
+        '
+        Me.picr_src5.ContextMenuStrip = Me.cxmenu
+        Me.picr_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.picr_src5.Location = New System.Drawing.Point(154, 45)
+        Me.picr_src5.Name = "picr_src5"
+        Me.picr_src5.ReadOnly = True
+        Me.picr_src5.Size = New System.Drawing.Size(288, 20)
+        Me.picr_src5.TabIndex = 42
+        '
+        'pic_duration5
+        '
+        Me.pic_duration5.Location = New System.Drawing.Point(391, 71)
+        Me.pic_duration5.MaxLength = 6
+        Me.pic_duration5.Name = "pic_duration5"
+        Me.pic_duration5.Size = New System.Drawing.Size(51, 20)
+        Me.pic_duration5.TabIndex = 39
+        Me.pic_duration5.TabStop = False
+        '
+        'pic_start5
+        '
+        Me.pic_start5.Location = New System.Drawing.Point(241, 71)
+        Me.pic_start5.MaxLength = 6
+        Me.pic_start5.Name = "pic_start5"
+        Me.pic_start5.Size = New System.Drawing.Size(51, 20)
+        Me.pic_start5.TabIndex = 38
+        Me.pic_start5.TabStop = False
+        '
+        'label_pic_start5
+        '
+        Me.label_pic_start5.AutoSize = True
+        Me.label_pic_start5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.label_pic_start5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.label_pic_start5.Location = New System.Drawing.Point(173, 74)
+        Me.label_pic_start5.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.label_pic_start5.Name = "label_pic_start5"
+        Me.label_pic_start5.Size = New System.Drawing.Size(70, 13)
+        Me.label_pic_start5.TabIndex = 40
+        Me.label_pic_start5.Text = "Startframe:"
+        Me.label_pic_start5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'label_pic_duration5
+        '
+        Me.label_pic_duration5.AutoSize = True
+        Me.label_pic_duration5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.label_pic_duration5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.label_pic_duration5.Location = New System.Drawing.Point(323, 74)
+        Me.label_pic_duration5.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.label_pic_duration5.Name = "label_pic_duration5"
+        Me.label_pic_duration5.Size = New System.Drawing.Size(70, 13)
+        Me.label_pic_duration5.TabIndex = 41
+        Me.label_pic_duration5.Text = "Dauer:"
+        Me.label_pic_duration5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'sub_src5_chk
+        '
+        Me.sub_src5_chk.Location = New System.Drawing.Point(491, 101)
+        Me.sub_src5_chk.Name = "sub_src5_chk"
+        Me.sub_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.sub_src5_chk.TabIndex = 12
+        Me.sub_src5_chk.TabStop = False
+        '
+        'picl_src5_chk
+        '
+        Me.picl_src5_chk.Location = New System.Drawing.Point(491, 22)
+        Me.picl_src5_chk.Name = "picl_src5_chk"
+        Me.picl_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.picl_src5_chk.TabIndex = 11
+        Me.picl_src5_chk.TabStop = False
+        '
+        'Button42
+        '
+        Me.Button42.Enabled = False
+        Me.Button42.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button42.Location = New System.Drawing.Point(458, 99)
+        Me.Button42.Name = "Button42"
+        Me.Button42.Size = New System.Drawing.Size(27, 19)
+        Me.Button42.TabIndex = 7
+        Me.Button42.TabStop = False
+        Me.Button42.Text = "..."
+        Me.Button42.UseVisualStyleBackColor = True
+        '
+        'Labelsubtitel5
+        '
+        Me.Labelsubtitel5.AutoSize = True
+        Me.Labelsubtitel5.Enabled = False
+        Me.Labelsubtitel5.Location = New System.Drawing.Point(12, 101)
+        Me.Labelsubtitel5.Name = "Labelsubtitel5"
+        Me.Labelsubtitel5.Size = New System.Drawing.Size(59, 13)
+        Me.Labelsubtitel5.TabIndex = 6
+        Me.Labelsubtitel5.Text = "Untertitel"
+        '
+        'sub_src5
+        '
+        Me.sub_src5.ContextMenuStrip = Me.cxmenu
+        Me.sub_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.sub_src5.Enabled = False
+        Me.sub_src5.Location = New System.Drawing.Point(121, 98)
+        Me.sub_src5.Name = "sub_src5"
+        Me.sub_src5.ReadOnly = True
+        Me.sub_src5.Size = New System.Drawing.Size(321, 20)
+        Me.sub_src5.TabIndex = 5
+        '
+        'Button43
+        '
+        Me.Button43.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button43.Location = New System.Drawing.Point(458, 20)
+        Me.Button43.Name = "Button43"
+        Me.Button43.Size = New System.Drawing.Size(27, 19)
+        Me.Button43.TabIndex = 2
+        Me.Button43.TabStop = False
+        Me.Button43.Text = "..."
+        Me.Button43.UseVisualStyleBackColor = True
+        '
+        'label_picl_dir5
+        '
+        Me.label_picl_dir5.AutoSize = True
+        Me.label_picl_dir5.Location = New System.Drawing.Point(12, 22)
+        Me.label_picl_dir5.Name = "label_picl_dir5"
+        Me.label_picl_dir5.Size = New System.Drawing.Size(127, 13)
+        Me.label_picl_dir5.TabIndex = 1
+        Me.label_picl_dir5.Text = "Bild Verzeichnis links"
+        '
+        'picl_src5
+        '
+        Me.picl_src5.ContextMenuStrip = Me.cxmenu
+        Me.picl_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.picl_src5.Location = New System.Drawing.Point(154, 19)
+        Me.picl_src5.Name = "picl_src5"
+        Me.picl_src5.ReadOnly = True
+        Me.picl_src5.Size = New System.Drawing.Size(288, 20)
+        Me.picl_src5.TabIndex = 0
+        '
+        'Ton_box5
+        '
+        Me.Ton_box5.Controls.Add(Me.snd_duration5)
+        Me.Ton_box5.Controls.Add(Me.snd_start5)
+        Me.Ton_box5.Controls.Add(Me.Label_snd_duration5)
+        Me.Ton_box5.Controls.Add(Me.Label_snd_start5)
+        Me.Ton_box5.Controls.Add(Me.rbsr_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.lbsr_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.rsr_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.lsr_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.lfe_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.c_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.r_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.l_src5_chk)
+        Me.Ton_box5.Controls.Add(Me.t_rbsr5)
+        Me.Ton_box5.Controls.Add(Me.t_lbsr5)
+        Me.Ton_box5.Controls.Add(Me.t_rsr5)
+        Me.Ton_box5.Controls.Add(Me.t_lsr5)
+        Me.Ton_box5.Controls.Add(Me.t_lfe5)
+        Me.Ton_box5.Controls.Add(Me.t_center5)
+        Me.Ton_box5.Controls.Add(Me.t_right5)
+        Me.Ton_box5.Controls.Add(Me.t_left5)
+        Me.Ton_box5.Controls.Add(Me.Button44)
+        Me.Ton_box5.Controls.Add(Me.Button45)
+        Me.Ton_box5.Controls.Add(Me.rbsr_src5)
+        Me.Ton_box5.Controls.Add(Me.lbsr_src5)
+        Me.Ton_box5.Controls.Add(Me.Button46)
+        Me.Ton_box5.Controls.Add(Me.Button47)
+        Me.Ton_box5.Controls.Add(Me.Button48)
+        Me.Ton_box5.Controls.Add(Me.Button49)
+        Me.Ton_box5.Controls.Add(Me.Button50)
+        Me.Ton_box5.Controls.Add(Me.Button51)
+        Me.Ton_box5.Controls.Add(Me.rsr_src5)
+        Me.Ton_box5.Controls.Add(Me.lsr_src5)
+        Me.Ton_box5.Controls.Add(Me.lfe_src5)
+        Me.Ton_box5.Controls.Add(Me.c_src5)
+        Me.Ton_box5.Controls.Add(Me.r_src5)
+        Me.Ton_box5.Controls.Add(Me.l_src5)
+        Me.Ton_box5.Enabled = False
+        Me.Ton_box5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Ton_box5.Location = New System.Drawing.Point(3, 161)
+        Me.Ton_box5.Name = "Ton_box5"
+        Me.Ton_box5.Size = New System.Drawing.Size(514, 271)
+        Me.Ton_box5.TabIndex = 9
+        Me.Ton_box5.TabStop = False
+        Me.Ton_box5.Text = "Ton"
+        '
+        'snd_duration5
+        '
+        Me.snd_duration5.Location = New System.Drawing.Point(391, 246)
+        Me.snd_duration5.Name = "snd_duration5"
+        Me.snd_duration5.Size = New System.Drawing.Size(51, 20)
+        Me.snd_duration5.TabIndex = 53
+        Me.snd_duration5.TabStop = False
+        '
+        'snd_start5
+        '
+        Me.snd_start5.Location = New System.Drawing.Point(241, 246)
+        Me.snd_start5.Name = "snd_start5"
+        Me.snd_start5.Size = New System.Drawing.Size(51, 20)
+        Me.snd_start5.TabIndex = 52
+        Me.snd_start5.TabStop = False
+        '
+        'Label_snd_duration5
+        '
+        Me.Label_snd_duration5.AutoSize = True
+        Me.Label_snd_duration5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Label_snd_duration5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label_snd_duration5.Location = New System.Drawing.Point(323, 249)
+        Me.Label_snd_duration5.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.Label_snd_duration5.Name = "Label_snd_duration5"
+        Me.Label_snd_duration5.Size = New System.Drawing.Size(70, 13)
+        Me.Label_snd_duration5.TabIndex = 55
+        Me.Label_snd_duration5.Text = "Dauer:"
+        Me.Label_snd_duration5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label_snd_start5
+        '
+        Me.Label_snd_start5.AutoSize = True
+        Me.Label_snd_start5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Label_snd_start5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label_snd_start5.Location = New System.Drawing.Point(173, 249)
+        Me.Label_snd_start5.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.Label_snd_start5.Name = "Label_snd_start5"
+        Me.Label_snd_start5.Size = New System.Drawing.Size(70, 13)
+        Me.Label_snd_start5.TabIndex = 54
+        Me.Label_snd_start5.Text = "Startframe:"
+        Me.Label_snd_start5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'rbsr_src5_chk
+        '
+        Me.rbsr_src5_chk.Location = New System.Drawing.Point(491, 203)
+        Me.rbsr_src5_chk.Name = "rbsr_src5_chk"
+        Me.rbsr_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.rbsr_src5_chk.TabIndex = 51
+        Me.rbsr_src5_chk.TabStop = False
+        '
+        'lbsr_src5_chk
+        '
+        Me.lbsr_src5_chk.Location = New System.Drawing.Point(491, 177)
+        Me.lbsr_src5_chk.Name = "lbsr_src5_chk"
+        Me.lbsr_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lbsr_src5_chk.TabIndex = 50
+        Me.lbsr_src5_chk.TabStop = False
+        '
+        'rsr_src5_chk
+        '
+        Me.rsr_src5_chk.Location = New System.Drawing.Point(491, 151)
+        Me.rsr_src5_chk.Name = "rsr_src5_chk"
+        Me.rsr_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.rsr_src5_chk.TabIndex = 49
+        Me.rsr_src5_chk.TabStop = False
+        '
+        'lsr_src5_chk
+        '
+        Me.lsr_src5_chk.Location = New System.Drawing.Point(491, 125)
+        Me.lsr_src5_chk.Name = "lsr_src5_chk"
+        Me.lsr_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lsr_src5_chk.TabIndex = 48
+        Me.lsr_src5_chk.TabStop = False
+        '
+        'lfe_src5_chk
+        '
+        Me.lfe_src5_chk.Location = New System.Drawing.Point(491, 100)
+        Me.lfe_src5_chk.Name = "lfe_src5_chk"
+        Me.lfe_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lfe_src5_chk.TabIndex = 47
+        Me.lfe_src5_chk.TabStop = False
+        '
+        'c_src5_chk
+        '
+        Me.c_src5_chk.Location = New System.Drawing.Point(491, 74)
+        Me.c_src5_chk.Name = "c_src5_chk"
+        Me.c_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.c_src5_chk.TabIndex = 46
+        Me.c_src5_chk.TabStop = False
+        '
+        'r_src5_chk
+        '
+        Me.r_src5_chk.Location = New System.Drawing.Point(491, 48)
+        Me.r_src5_chk.Name = "r_src5_chk"
+        Me.r_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.r_src5_chk.TabIndex = 45
+        Me.r_src5_chk.TabStop = False
+        '
+        'l_src5_chk
+        '
+        Me.l_src5_chk.Location = New System.Drawing.Point(491, 22)
+        Me.l_src5_chk.Name = "l_src5_chk"
+        Me.l_src5_chk.Size = New System.Drawing.Size(15, 15)
+        Me.l_src5_chk.TabIndex = 44
+        Me.l_src5_chk.TabStop = False
+        '
+        't_rbsr5
+        '
+        Me.t_rbsr5.AutoSize = True
+        Me.t_rbsr5.Enabled = False
+        Me.t_rbsr5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.t_rbsr5.Location = New System.Drawing.Point(12, 203)
+        Me.t_rbsr5.Name = "t_rbsr5"
+        Me.t_rbsr5.Size = New System.Drawing.Size(107, 13)
+        Me.t_rbsr5.TabIndex = 35
+        Me.t_rbsr5.Text = "Rechts hinten SR"
+        '
+        't_lbsr5
+        '
+        Me.t_lbsr5.AutoSize = True
+        Me.t_lbsr5.Enabled = False
+        Me.t_lbsr5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.t_lbsr5.Location = New System.Drawing.Point(12, 177)
+        Me.t_lbsr5.Name = "t_lbsr5"
+        Me.t_lbsr5.Size = New System.Drawing.Size(97, 13)
+        Me.t_lbsr5.TabIndex = 34
+        Me.t_lbsr5.Text = "Links hinten SR"
+        '
+        't_rsr5
+        '
+        Me.t_rsr5.AutoSize = True
+        Me.t_rsr5.Location = New System.Drawing.Point(12, 151)
+        Me.t_rsr5.Name = "t_rsr5"
+        Me.t_rsr5.Size = New System.Drawing.Size(68, 13)
+        Me.t_rsr5.TabIndex = 33
+        Me.t_rsr5.Text = "Rechts SR"
+        '
+        't_lsr5
+        '
+        Me.t_lsr5.AutoSize = True
+        Me.t_lsr5.Location = New System.Drawing.Point(12, 125)
+        Me.t_lsr5.Name = "t_lsr5"
+        Me.t_lsr5.Size = New System.Drawing.Size(58, 13)
+        Me.t_lsr5.TabIndex = 32
+        Me.t_lsr5.Text = "Links SR"
+        '
+        't_lfe5
+        '
+        Me.t_lfe5.AutoSize = True
+        Me.t_lfe5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.t_lfe5.Location = New System.Drawing.Point(12, 100)
+        Me.t_lfe5.Name = "t_lfe5"
+        Me.t_lfe5.Size = New System.Drawing.Size(185, 13)
+        Me.t_lfe5.TabIndex = 31
+        Me.t_lfe5.Text = "LFE      | Left B SR+Right B SR"
+        '
+        't_center5
+        '
+        Me.t_center5.AutoSize = True
+        Me.t_center5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.t_center5.Location = New System.Drawing.Point(12, 74)
+        Me.t_center5.Name = "t_center5"
+        Me.t_center5.Size = New System.Drawing.Size(181, 13)
+        Me.t_center5.TabIndex = 30
+        Me.t_center5.Text = "Mitte     | Links SR+Rechts SR"
+        '
+        't_right5
+        '
+        Me.t_right5.AutoSize = True
+        Me.t_right5.Location = New System.Drawing.Point(12, 48)
+        Me.t_right5.Name = "t_right5"
+        Me.t_right5.Size = New System.Drawing.Size(119, 13)
+        Me.t_right5.TabIndex = 29
+        Me.t_right5.Text = "Rechts  | Mitte+LFE"
+        '
+        't_left5
+        '
+        Me.t_left5.AutoSize = True
+        Me.t_left5.Location = New System.Drawing.Point(12, 22)
+        Me.t_left5.Name = "t_left5"
+        Me.t_left5.Size = New System.Drawing.Size(187, 13)
+        Me.t_left5.TabIndex = 28
+        Me.t_left5.Text = "Links    | Links+Rechts | Mehrk."
+        '
+        'Button44
+        '
+        Me.Button44.Enabled = False
+        Me.Button44.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button44.Location = New System.Drawing.Point(458, 200)
+        Me.Button44.Name = "Button44"
+        Me.Button44.Size = New System.Drawing.Size(27, 20)
+        Me.Button44.TabIndex = 23
+        Me.Button44.TabStop = False
+        Me.Button44.Text = "..."
+        Me.Button44.UseVisualStyleBackColor = True
+        '
+        'Button45
+        '
+        Me.Button45.Enabled = False
+        Me.Button45.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button45.Location = New System.Drawing.Point(458, 174)
+        Me.Button45.Name = "Button45"
+        Me.Button45.Size = New System.Drawing.Size(27, 20)
+        Me.Button45.TabIndex = 22
+        Me.Button45.TabStop = False
+        Me.Button45.Text = "..."
+        Me.Button45.UseVisualStyleBackColor = True
+        '
+        'rbsr_src5
+        '
+        Me.rbsr_src5.ContextMenuStrip = Me.cxmenu
+        Me.rbsr_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.rbsr_src5.Enabled = False
+        Me.rbsr_src5.Location = New System.Drawing.Point(202, 200)
+        Me.rbsr_src5.Name = "rbsr_src5"
+        Me.rbsr_src5.ReadOnly = True
+        Me.rbsr_src5.Size = New System.Drawing.Size(240, 20)
+        Me.rbsr_src5.TabIndex = 19
+        '
+        'lbsr_src5
+        '
+        Me.lbsr_src5.ContextMenuStrip = Me.cxmenu
+        Me.lbsr_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbsr_src5.Enabled = False
+        Me.lbsr_src5.Location = New System.Drawing.Point(202, 174)
+        Me.lbsr_src5.Name = "lbsr_src5"
+        Me.lbsr_src5.ReadOnly = True
+        Me.lbsr_src5.Size = New System.Drawing.Size(240, 20)
+        Me.lbsr_src5.TabIndex = 18
+        '
+        'Button46
+        '
+        Me.Button46.Location = New System.Drawing.Point(458, 148)
+        Me.Button46.Name = "Button46"
+        Me.Button46.Size = New System.Drawing.Size(27, 20)
+        Me.Button46.TabIndex = 17
+        Me.Button46.TabStop = False
+        Me.Button46.Text = "..."
+        Me.Button46.UseVisualStyleBackColor = True
+        '
+        'Button47
+        '
+        Me.Button47.Location = New System.Drawing.Point(458, 122)
+        Me.Button47.Name = "Button47"
+        Me.Button47.Size = New System.Drawing.Size(27, 20)
+        Me.Button47.TabIndex = 16
+        Me.Button47.TabStop = False
+        Me.Button47.Text = "..."
+        Me.Button47.UseVisualStyleBackColor = True
+        '
+        'Button48
+        '
+        Me.Button48.Location = New System.Drawing.Point(458, 97)
+        Me.Button48.Name = "Button48"
+        Me.Button48.Size = New System.Drawing.Size(27, 20)
+        Me.Button48.TabIndex = 15
+        Me.Button48.TabStop = False
+        Me.Button48.Text = "..."
+        Me.Button48.UseVisualStyleBackColor = True
+        '
+        'Button49
+        '
+        Me.Button49.Location = New System.Drawing.Point(458, 71)
+        Me.Button49.Name = "Button49"
+        Me.Button49.Size = New System.Drawing.Size(27, 20)
+        Me.Button49.TabIndex = 14
+        Me.Button49.TabStop = False
+        Me.Button49.Text = "..."
+        Me.Button49.UseVisualStyleBackColor = True
+        '
+        'Button50
+        '
+        Me.Button50.Location = New System.Drawing.Point(458, 45)
+        Me.Button50.Name = "Button50"
+        Me.Button50.Size = New System.Drawing.Size(27, 20)
+        Me.Button50.TabIndex = 13
+        Me.Button50.TabStop = False
+        Me.Button50.Text = "..."
+        Me.Button50.UseVisualStyleBackColor = True
+        '
+        'Button51
+        '
+        Me.Button51.Location = New System.Drawing.Point(458, 19)
+        Me.Button51.Name = "Button51"
+        Me.Button51.Size = New System.Drawing.Size(27, 20)
+        Me.Button51.TabIndex = 12
+        Me.Button51.TabStop = False
+        Me.Button51.Text = "..."
+        Me.Button51.UseVisualStyleBackColor = True
+        '
+        'rsr_src5
+        '
+        Me.rsr_src5.ContextMenuStrip = Me.cxmenu
+        Me.rsr_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.rsr_src5.Location = New System.Drawing.Point(202, 148)
+        Me.rsr_src5.Name = "rsr_src5"
+        Me.rsr_src5.ReadOnly = True
+        Me.rsr_src5.Size = New System.Drawing.Size(240, 20)
+        Me.rsr_src5.TabIndex = 6
+        '
+        'lsr_src5
+        '
+        Me.lsr_src5.ContextMenuStrip = Me.cxmenu
+        Me.lsr_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lsr_src5.Location = New System.Drawing.Point(202, 122)
+        Me.lsr_src5.Name = "lsr_src5"
+        Me.lsr_src5.ReadOnly = True
+        Me.lsr_src5.Size = New System.Drawing.Size(240, 20)
+        Me.lsr_src5.TabIndex = 5
+        '
+        'lfe_src5
+        '
+        Me.lfe_src5.ContextMenuStrip = Me.cxmenu
+        Me.lfe_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lfe_src5.Location = New System.Drawing.Point(202, 97)
+        Me.lfe_src5.Name = "lfe_src5"
+        Me.lfe_src5.ReadOnly = True
+        Me.lfe_src5.Size = New System.Drawing.Size(240, 20)
+        Me.lfe_src5.TabIndex = 4
+        '
+        'c_src5
+        '
+        Me.c_src5.ContextMenuStrip = Me.cxmenu
+        Me.c_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.c_src5.Location = New System.Drawing.Point(202, 71)
+        Me.c_src5.Name = "c_src5"
+        Me.c_src5.ReadOnly = True
+        Me.c_src5.Size = New System.Drawing.Size(240, 20)
+        Me.c_src5.TabIndex = 3
+        '
+        'r_src5
+        '
+        Me.r_src5.ContextMenuStrip = Me.cxmenu
+        Me.r_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.r_src5.Location = New System.Drawing.Point(202, 45)
+        Me.r_src5.Name = "r_src5"
+        Me.r_src5.ReadOnly = True
+        Me.r_src5.Size = New System.Drawing.Size(240, 20)
+        Me.r_src5.TabIndex = 2
+        '
+        'l_src5
+        '
+        Me.l_src5.ContextMenuStrip = Me.cxmenu
+        Me.l_src5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.l_src5.Location = New System.Drawing.Point(202, 19)
+        Me.l_src5.Name = "l_src5"
+        Me.l_src5.ReadOnly = True
+        Me.l_src5.Size = New System.Drawing.Size(240, 20)
+        Me.l_src5.TabIndex = 1
+        '
+        'reel5aktiv
+        '
+        Me.reel5aktiv.AutoSize = True
+        Me.reel5aktiv.Enabled = False
+        Me.reel5aktiv.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.reel5aktiv.Location = New System.Drawing.Point(3, 6)
+        Me.reel5aktiv.Name = "reel5aktiv"
+        Me.reel5aktiv.Size = New System.Drawing.Size(55, 17)
+        Me.reel5aktiv.TabIndex = 7
+        Me.reel5aktiv.Text = "Aktiv"
+        Me.reel5aktiv.UseVisualStyleBackColor = True
+        '
+        'ReelTab6
+        '
+        Me.ReelTab6.Controls.Add(Me.Bild_box6)
+        Me.ReelTab6.Controls.Add(Me.Ton_box6)
+        Me.ReelTab6.Controls.Add(Me.reel6aktiv)
+        Me.ReelTab6.Location = New System.Drawing.Point(4, 19)
+        Me.ReelTab6.Name = "ReelTab6"
+        Me.ReelTab6.Size = New System.Drawing.Size(520, 433)
+        Me.ReelTab6.TabIndex = 5
+        Me.ReelTab6.Text = "Reel 6"
+        Me.ReelTab6.UseVisualStyleBackColor = True
+        '
+        'Bild_box6
+        '
+        Me.Bild_box6.Controls.Add(Me.picr_src6_chk)
+        Me.Bild_box6.Controls.Add(Me.Button97)
+        Me.Bild_box6.Controls.Add(Me.label_picr_dir6)
+        Me.Bild_box6.Controls.Add(Me.picr_src6)
+        Me.Bild_box6.Controls.Add(Me.pic_duration6)
+        Me.Bild_box6.Controls.Add(Me.pic_start6)
+        Me.Bild_box6.Controls.Add(Me.label_pic_start6)
+        Me.Bild_box6.Controls.Add(Me.label_pic_duration6)
+        Me.Bild_box6.Controls.Add(Me.sub_src6_chk)
+        Me.Bild_box6.Controls.Add(Me.picl_src6_chk)
+        Me.Bild_box6.Controls.Add(Me.Button52)
+        Me.Bild_box6.Controls.Add(Me.Labelsubtitel6)
+        Me.Bild_box6.Controls.Add(Me.sub_src6)
+        Me.Bild_box6.Controls.Add(Me.Button53)
+        Me.Bild_box6.Controls.Add(Me.label_picl_dir6)
+        Me.Bild_box6.Controls.Add(Me.picl_src6)
+        Me.Bild_box6.Enabled = False
+        Me.Bild_box6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Bild_box6.Location = New System.Drawing.Point(3, 32)
+        Me.Bild_box6.Name = "Bild_box6"
+        Me.Bild_box6.Size = New System.Drawing.Size(514, 129)
+        Me.Bild_box6.TabIndex = 8
+        Me.Bild_box6.TabStop = False
+        Me.Bild_box6.Text = "Bild"
+        '
+        'picr_src6_chk
+        '
+        Me.picr_src6_chk.Location = New System.Drawing.Point(491, 48)
+        Me.picr_src6_chk.Name = "picr_src6_chk"
+        Me.picr_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.picr_src6_chk.TabIndex = 45
+        Me.picr_src6_chk.TabStop = False
+        '
+        'Button97
+        '
+        Me.Button97.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button97.Location = New System.Drawing.Point(458, 46)
+        Me.Button97.Name = "Button97"
+        Me.Button97.Size = New System.Drawing.Size(27, 19)
+        Me.Button97.TabIndex = 44
+        Me.Button97.TabStop = False
+        Me.Button97.Text = "..."
+        Me.Button97.UseVisualStyleBackColor = True
+        '
+        'label_picr_dir6
+        '
+        Me.label_picr_dir6.AutoSize = True
+        Me.label_picr_dir6.Location = New System.Drawing.Point(12, 48)
+        Me.label_picr_dir6.Name = "label_picr_dir6"
+        Me.label_picr_dir6.Size = New System.Drawing.Size(136, 13)
+        Me.label_picr_dir6.TabIndex = 43
+        Me.label_picr_dir6.Text = "Bild Verzeichnis rechts"
+        '
+        'picr_src6
+        '
+        Me.picr_src6.ContextMenuStrip = Me.cxmenu
+        Me.picr_src6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.picr_src6.Location = New System.Drawing.Point(154, 45)
+        Me.picr_src6.Name = "picr_src6"
+        Me.picr_src6.ReadOnly = True
+        Me.picr_src6.Size = New System.Drawing.Size(288, 20)
+        Me.picr_src6.TabIndex = 42
+        '
+        'pic_duration6
+        '
+        Me.pic_duration6.Location = New System.Drawing.Point(391, 71)
+        Me.pic_duration6.MaxLength = 6
+        Me.pic_duration6.Name = "pic_duration6"
+        Me.pic_duration6.Size = New System.Drawing.Size(51, 20)
+        Me.pic_duration6.TabIndex = 39
+        Me.pic_duration6.TabStop = False
+        '
+        'pic_start6
+        '
+        Me.pic_start6.Location = New System.Drawing.Point(241, 71)
+        Me.pic_start6.MaxLength = 6
+        Me.pic_start6.Name = "pic_start6"
+        Me.pic_start6.Size = New System.Drawing.Size(51, 20)
+        Me.pic_start6.TabIndex = 38
+        Me.pic_start6.TabStop = False
+        '
+        'label_pic_start6
+        '
+        Me.label_pic_start6.AutoSize = True
+        Me.label_pic_start6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.label_pic_start6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.label_pic_start6.Location = New System.Drawing.Point(173, 74)
+        Me.label_pic_start6.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.label_pic_start6.Name = "label_pic_start6"
+        Me.label_pic_start6.Size = New System.Drawing.Size(70, 13)
+        Me.label_pic_start6.TabIndex = 40
+        Me.label_pic_start6.Text = "Startframe:"
+        Me.label_pic_start6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'label_pic_duration6
+        '
+        Me.label_pic_duration6.AutoSize = True
+        Me.label_pic_duration6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.label_pic_duration6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.label_pic_duration6.Location = New System.Drawing.Point(323, 74)
+        Me.label_pic_duration6.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.label_pic_duration6.Name = "label_pic_duration6"
+        Me.label_pic_duration6.Size = New System.Drawing.Size(70, 13)
+        Me.label_pic_duration6.TabIndex = 41
+        Me.label_pic_duration6.Text = "Dauer:"
+        Me.label_pic_duration6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'sub_src6_chk
+        '
+        Me.sub_src6_chk.Location = New System.Drawing.Point(491, 101)
+        Me.sub_src6_chk.Name = "sub_src6_chk"
+        Me.sub_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.sub_src6_chk.TabIndex = 12
+        Me.sub_src6_chk.TabStop = False
+        '
+        'picl_src6_chk
+        '
+        Me.picl_src6_chk.Location = New System.Drawing.Point(491, 22)
+        Me.picl_src6_chk.Name = "picl_src6_chk"
+        Me.picl_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.picl_src6_chk.TabIndex = 11
+        Me.picl_src6_chk.TabStop = False
+        '
+        'Button52
+        '
+        Me.Button52.Enabled = False
+        Me.Button52.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button52.Location = New System.Drawing.Point(458, 99)
+        Me.Button52.Name = "Button52"
+        Me.Button52.Size = New System.Drawing.Size(27, 19)
+        Me.Button52.TabIndex = 7
+        Me.Button52.TabStop = False
+        Me.Button52.Text = "..."
+        Me.Button52.UseVisualStyleBackColor = True
+        '
+        'Labelsubtitel6
+        '
+        Me.Labelsubtitel6.AutoSize = True
+        Me.Labelsubtitel6.Enabled = False
+        Me.Labelsubtitel6.Location = New System.Drawing.Point(12, 101)
+        Me.Labelsubtitel6.Name = "Labelsubtitel6"
+        Me.Labelsubtitel6.Size = New System.Drawing.Size(59, 13)
+        Me.Labelsubtitel6.TabIndex = 6
+        Me.Labelsubtitel6.Text = "Untertitel"
+        '
+        'sub_src6
+        '
+        Me.sub_src6.ContextMenuStrip = Me.cxmenu
+        Me.sub_src6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.sub_src6.Enabled = False
+        Me.sub_src6.Location = New System.Drawing.Point(121, 98)
+        Me.sub_src6.Name = "sub_src6"
+        Me.sub_src6.ReadOnly = True
+        Me.sub_src6.Size = New System.Drawing.Size(321, 20)
+        Me.sub_src6.TabIndex = 5
+        '
+        'Button53
+        '
+        Me.Button53.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Button53.Location = New System.Drawing.Point(458, 20)
+        Me.Button53.Name = "Button53"
+        Me.Button53.Size = New System.Drawing.Size(27, 19)
+        Me.Button53.TabIndex = 2
+        Me.Button53.TabStop = False
+        Me.Button53.Text = "..."
+        Me.Button53.UseVisualStyleBackColor = True
+        '
+        'label_picl_dir6
+        '
+        Me.label_picl_dir6.AutoSize = True
+        Me.label_picl_dir6.Location = New System.Drawing.Point(12, 22)
+        Me.label_picl_dir6.Name = "label_picl_dir6"
+        Me.label_picl_dir6.Size = New System.Drawing.Size(127, 13)
+        Me.label_picl_dir6.TabIndex = 1
+        Me.label_picl_dir6.Text = "Bild Verzeichnis links"
+        '
+        'picl_src6
+        '
+        Me.picl_src6.ContextMenuStrip = Me.cxmenu
+        Me.picl_src6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.picl_src6.Location = New System.Drawing.Point(154, 19)
+        Me.picl_src6.Name = "picl_src6"
+        Me.picl_src6.ReadOnly = True
+        Me.picl_src6.Size = New System.Drawing.Size(288, 20)
+        Me.picl_src6.TabIndex = 0
+        '
+        'Ton_box6
+        '
+        Me.Ton_box6.Controls.Add(Me.snd_duration6)
+        Me.Ton_box6.Controls.Add(Me.snd_start6)
+        Me.Ton_box6.Controls.Add(Me.Label_snd_duration6)
+        Me.Ton_box6.Controls.Add(Me.Label_snd_start6)
+        Me.Ton_box6.Controls.Add(Me.rbsr_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.lbsr_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.rsr_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.lsr_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.lfe_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.c_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.r_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.l_src6_chk)
+        Me.Ton_box6.Controls.Add(Me.t_rbsr6)
+        Me.Ton_box6.Controls.Add(Me.t_lbsr6)
+        Me.Ton_box6.Controls.Add(Me.t_rsr6)
+        Me.Ton_box6.Controls.Add(Me.t_lsr6)
+        Me.Ton_box6.Controls.Add(Me.t_lfe6)
+        Me.Ton_box6.Controls.Add(Me.t_center6)
+        Me.Ton_box6.Controls.Add(Me.t_right6)
+        Me.Ton_box6.Controls.Add(Me.t_left6)
+        Me.Ton_box6.Controls.Add(Me.Button54)
+        Me.Ton_box6.Controls.Add(Me.Button55)
+        Me.Ton_box6.Controls.Add(Me.rbsr_src6)
+        Me.Ton_box6.Controls.Add(Me.lbsr_src6)
+        Me.Ton_box6.Controls.Add(Me.Button56)
+        Me.Ton_box6.Controls.Add(Me.Button57)
+        Me.Ton_box6.Controls.Add(Me.Button58)
+        Me.Ton_box6.Controls.Add(Me.Button59)
+        Me.Ton_box6.Controls.Add(Me.Button60)
+        Me.Ton_box6.Controls.Add(Me.Button61)
+        Me.Ton_box6.Controls.Add(Me.rsr_src6)
+        Me.Ton_box6.Controls.Add(Me.lsr_src6)
+        Me.Ton_box6.Controls.Add(Me.lfe_src6)
+        Me.Ton_box6.Controls.Add(Me.c_src6)
+        Me.Ton_box6.Controls.Add(Me.r_src6)
+        Me.Ton_box6.Controls.Add(Me.l_src6)
+        Me.Ton_box6.Enabled = False
+        Me.Ton_box6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Ton_box6.Location = New System.Drawing.Point(3, 161)
+        Me.Ton_box6.Name = "Ton_box6"
+        Me.Ton_box6.Size = New System.Drawing.Size(514, 271)
+        Me.Ton_box6.TabIndex = 9
+        Me.Ton_box6.TabStop = False
+        Me.Ton_box6.Text = "Ton"
+        '
+        'snd_duration6
+        '
+        Me.snd_duration6.Location = New System.Drawing.Point(391, 246)
+        Me.snd_duration6.Name = "snd_duration6"
+        Me.snd_duration6.Size = New System.Drawing.Size(51, 20)
+        Me.snd_duration6.TabIndex = 53
+        Me.snd_duration6.TabStop = False
+        '
+        'snd_start6
+        '
+        Me.snd_start6.Location = New System.Drawing.Point(241, 246)
+        Me.snd_start6.Name = "snd_start6"
+        Me.snd_start6.Size = New System.Drawing.Size(51, 20)
+        Me.snd_start6.TabIndex = 52
+        Me.snd_start6.TabStop = False
+        '
+        'Label_snd_duration6
+        '
+        Me.Label_snd_duration6.AutoSize = True
+        Me.Label_snd_duration6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Label_snd_duration6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label_snd_duration6.Location = New System.Drawing.Point(323, 249)
+        Me.Label_snd_duration6.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.Label_snd_duration6.Name = "Label_snd_duration6"
+        Me.Label_snd_duration6.Size = New System.Drawing.Size(70, 13)
+        Me.Label_snd_duration6.TabIndex = 55
+        Me.Label_snd_duration6.Text = "Dauer:"
+        Me.Label_snd_duration6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label_snd_start6
+        '
+        Me.Label_snd_start6.AutoSize = True
+        Me.Label_snd_start6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Label_snd_start6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label_snd_start6.Location = New System.Drawing.Point(173, 249)
+        Me.Label_snd_start6.MinimumSize = New System.Drawing.Size(70, 13)
+        Me.Label_snd_start6.Name = "Label_snd_start6"
+        Me.Label_snd_start6.Size = New System.Drawing.Size(70, 13)
+        Me.Label_snd_start6.TabIndex = 54
+        Me.Label_snd_start6.Text = "Startframe:"
+        Me.Label_snd_start6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'rbsr_src6_chk
+        '
+        Me.rbsr_src6_chk.Location = New System.Drawing.Point(491, 203)
+        Me.rbsr_src6_chk.Name = "rbsr_src6_chk"
+        Me.rbsr_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.rbsr_src6_chk.TabIndex = 51
+        Me.rbsr_src6_chk.TabStop = False
+        '
+        'lbsr_src6_chk
+        '
+        Me.lbsr_src6_chk.Location = New System.Drawing.Point(491, 177)
+        Me.lbsr_src6_chk.Name = "lbsr_src6_chk"
+        Me.lbsr_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lbsr_src6_chk.TabIndex = 50
+        Me.lbsr_src6_chk.TabStop = False
+        '
+        'rsr_src6_chk
+        '
+        Me.rsr_src6_chk.Location = New System.Drawing.Point(491, 151)
+        Me.rsr_src6_chk.Name = "rsr_src6_chk"
+        Me.rsr_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.rsr_src6_chk.TabIndex = 49
+        Me.rsr_src6_chk.TabStop = False
+        '
+        'lsr_src6_chk
+        '
+        Me.lsr_src6_chk.Location = New System.Drawing.Point(491, 125)
+        Me.lsr_src6_chk.Name = "lsr_src6_chk"
+        Me.lsr_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lsr_src6_chk.TabIndex = 48
+        Me.lsr_src6_chk.TabStop = False
+        '
+        'lfe_src6_chk
+        '
+        Me.lfe_src6_chk.Location = New System.Drawing.Point(491, 100)
+        Me.lfe_src6_chk.Name = "lfe_src6_chk"
+        Me.lfe_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.lfe_src6_chk.TabIndex = 47
+        Me.lfe_src6_chk.TabStop = False
+        '
+        'c_src6_chk
+        '
+        Me.c_src6_chk.Location = New System.Drawing.Point(491, 74)
+        Me.c_src6_chk.Name = "c_src6_chk"
+        Me.c_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.c_src6_chk.TabIndex = 46
+        Me.c_src6_chk.TabStop = False
+        '
+        'r_src6_chk
+        '
+        Me.r_src6_chk.Location = New System.Drawing.Point(491, 48)
+        Me.r_src6_chk.Name = "r_src6_chk"
+        Me.r_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.r_src6_chk.TabIndex = 45
+        Me.r_src6_chk.TabStop = False
+        '
+        'l_src6_chk
+        '
+        Me.l_src6_chk.Location = New System.Drawing.Point(491, 22)
+        Me.l_src6_chk.Name = "l_src6_chk"
+        Me.l_src6_chk.Size = New System.Drawing.Size(15, 15)
+        Me.l_src6_chk.TabIndex = 44
+        Me.l_src6_chk.TabStop = False
+        '
+        't_rbsr6
+        '
+        Me.t_rbsr6.AutoSize = True
+        Me.t_rbsr6.Enabled = False
+        Me.t_rbsr6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.t_rbsr6.Location = New System.Drawing.Point(12, 203)
+        Me.t_rbsr6.Name = "t_rbsr6"
+        Me.t_rbsr6.Size = New System.Drawing.Size(107, 13)
+        Me.t_rbsr6.TabIndex = 35
+        Me.t_rbsr6.Text = "Rechts hinten SR"
+        '
+        't_lbsr6
+        '
+        Me.t_lbsr6.AutoSize = True
+        Me.t_lbsr6.Enabled = False
+        Me.t_lbsr6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.t_lbsr6.Location = New System.Drawing.Point(12, 177)
+        Me.t_lbsr6.Name = "t_lbsr6"
+        Me.t_lbsr6.Size = New System.Drawing.Size(97, 13)
+        Me.t_lbsr6.TabIndex = 34
+        Me.t_lbsr6.Text = "Links hinten SR"
+        '
+        't_rsr6
+        '
+        Me.t_rsr6.AutoSize = True
+        Me.t_rsr6.Location = New System.Drawing.Point(12, 151)
+        Me.t_rsr6.Name = "t_rsr6"
+        Me.t_rsr6.Size = New System.Drawing.Size(68, 13)
+        Me.t_rsr6.TabIndex = 33
+        Me.t_rsr6.Text = "Rechts SR"
+        '
+        't_lsr6
+        '
+        Me.t_lsr6.AutoSize = True
+        Me.t_lsr6.Location = New System.Drawing.Point(12, 125)
+        Me.t_lsr6.Name = "t_lsr6"
+        Me.t_lsr6.Size = New System.Drawing.Size(58, 13)
+        Me.t_lsr6.TabIndex = 32
+        Me.t_lsr6.Text = "Links SR"
+        '
+        't_lfe6
+        '
+        Me.t_lfe6.AutoSize = True
+        Me.t_lfe6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.t_lfe6.Location = New System.Drawing.Point(12, 100)
+        Me.t_lfe6.Name = "t_lfe6"
+        Me.t_lfe6.Size = New System.Drawing.Size(185, 13)
+        Me.t_lfe6.TabIndex = 31
+        Me.t_lfe6.Text = "LFE      | Left B SR+Right B SR"
+        '
+        't_center6
+        '
+        Me.t_center6.AutoSize = True
+        Me.t_center6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.t_center6.Location = New System.Drawing.Point(12, 74)
+        Me.t_center6.Name = "t_center6"
+        Me.t_center6.Size = New System.Drawing.Size(181, 13)
+        Me.t_center6.TabIndex = 30
+        Me.t_center6.Text = "Mitte     | Links SR+Rechts SR"
+        '
+        't_right6
+        '
+        Me.t_right6.AutoSize = True
+        Me.t_right6.Location = New System.Drawing.Point(12, 48)
+        Me.t_right6.Name = "t_right6"
+        Me.t_right6.Size = New System.Drawing.Size(119, 13)
+        Me.t_right6.TabIndex = 29
+        Me.t_right6.Text = "Rechts  | Mitte+LFE"
+        '
+        't_left6
+        '
+        Me.t_left6.AutoSize = True
+        Me.t_left6.Location = New System.Drawing.Point(12, 22)
+        Me.t_left6.Name = "t_left6"
+        Me.t_left6.Size = New System.Drawing.Size(187, 13)
+        Me.t_left6.TabIndex = 28
+        Me.t_left6.Text = "Links    | Links+Rechts | Mehrk."
+        '
+        'Button54
+        '
+        Me.Button54.Enabled = False
+        Me.Button54.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button54.Location = New System.Drawing.Point(458, 200)
+        Me.Button54.Name = "Button54"
+        Me.Button54.Size = New System.Drawing.Size(27, 20)
+        Me.Button54.TabIndex = 23
+        Me.Button54.TabStop = False
+        Me.Button54.Text = "..."
+        Me.Button54.UseVisualStyleBackColor = True
+        '
+        'Button55
+        '
+        Me.Button55.Enabled = False
+        Me.Button55.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button55.Location = New System.Drawing.Point(458, 174)
+        Me.Button55.Name = "Button55"
+        Me.Button55.Size = New System.Drawing.Size(27, 20)
+        Me.Button55.TabIndex = 22
+        Me.Button55.TabStop = False
+        Me.Button55.Text = "..."
+        Me.Button55.UseVisualStyleBackColor = True
+        '
+        'rbsr_src6
+        '
+        Me.rbsr_src6.ContextMenuStrip = Me.cxmenu
+        Me.rbsr_src6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.rbsr_src6.Enabled = False
+        Me.rbsr_src6.Location = New System.Drawing.Point(202, 200)
+        Me.rbsr_src6.Name = "rbsr_src6"
+        Me.rbsr_src6.ReadOnly = True
+        Me.rbsr_src6.Size = New System.Drawing.Size(240, 20)
+        Me.rbsr_src6.TabIndex = 19
+        '
+        'lbsr_src6
+        '
+        Me.lbsr_src6.ContextMenuStrip = Me.cxmenu
+        Me.lbsr_src6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbsr_src6.Enabled = False
+        Me.lbsr_src6.Location = New System.Drawing.Point(202, 174)
+        Me.lbsr_src6.Name = "lbsr_src6"
+        Me.lbsr_src6.ReadOnly = True
+        Me.lbsr_src6.Size = New System.Drawing.Size(240, 20)
+        Me.lbsr_src6.TabIndex = 18
+        '
+        'Button56
+        '
+        Me.Button56.Location = New System.Drawing.Point(458, 148)
+        Me.Button56.Name = "Button56"
+        Me.Button56.Size = New System.Drawing.Size(27, 20)
+        Me.Button56.TabIndex = 17
+        Me.Button56.TabStop = False
+        Me.Button56.Text = "..."
+        Me.Button56.UseVisualStyleBackColor = True
+        '
+        'Button57
+        '
+        Me.Button57.Location = New System.Drawing.Point(458, 122)
+        Me.Button57.Name = "Button57"
+        Me.Button57.Size = New System.Drawing.Size(27, 20)
+        Me.Button57.TabIndex = 16
+        Me.Button57.TabStop = False
+        Me.Button57.Text = "..."
+        Me.Button57.UseVisualStyleBackColor = True
+        '
+        'Button58
+        '
+        Me.Button58.Location = New System.Drawing.Point(458, 97)
+        Me.Button58.Name = "Button58"
+        Me.Button58.Size = New System.Drawing.Size(27, 20)
+        Me.Button58.TabIndex = 15
+        Me.Button58.TabStop = False
+        Me.Button58.Text = "..."
+        Me.Button58.UseVisualStyleBackColor = True
+        '
+        'Button59
+        '
+        Me.Button59.Location = New System.Drawing.Point(458, 71)
+        Me.Button59.Name = "Button59"
+        Me.Button59.Size = New System.Drawing.Size(27, 20)
+        Me.Button59.TabIndex = 14
+        Me.Button59.TabStop = False
+        Me.Button59.Text = "..."
+        '
+    End Sub
+
+End Class

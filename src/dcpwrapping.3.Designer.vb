@@ -1,0 +1,4 @@
+Partial Class dcpwrapping
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,12 @@
+''' <summary>
+''' Status window showing cut step and left/right frame numbers.
+''' </summary>
+Public Class status
+
+    Private Sub status_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Refresh repaints the form and its labels synchronously.
+        Do
+            Refresh()
+        Loop
+    End Sub
+End Class
