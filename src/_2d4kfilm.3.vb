@@ -21,9 +21,9 @@ Partial Public Class _2d4kfilm
         With fb
             Select Case newdir
                 Case 0
-                    .SelectedPath = lastinputpath
+                    .SelectedPath = Main.lastinputpath
                 Case 1
-                    .SelectedPath = lastoutputpath
+                    .SelectedPath = Main.lastoutputpath
             End Select
             If newdir = 1 Then
                 .ShowNewFolderButton = True
@@ -35,9 +35,9 @@ Partial Public Class _2d4kfilm
                 dst.Text = .SelectedPath
                 Select Case newdir
                     Case 0
-                        lastinputpath = .SelectedPath
+                        Main.lastinputpath = .SelectedPath
                     Case 1
-                        lastoutputpath = .SelectedPath
+                        Main.lastoutputpath = .SelectedPath
                 End Select
 
                 If src = 1 Then ' bei quellenpfad Mediencheck starten
@@ -88,7 +88,7 @@ Partial Public Class _2d4kfilm
             With file
                 .AddExtension = True
                 .Multiselect = False
-                .InitialDirectory = lastinputpath
+                .InitialDirectory = Main.lastinputpath
                 .Filter = "PCM Wave (*.wav)|*.wav"
                 ok = .ShowDialog
                 ' CheckFileExists and CheckPathExists are dialog options, True by default; while
@@ -96,7 +96,7 @@ Partial Public Class _2d4kfilm
                 If ok = DialogResult.OK And .CheckFileExists And .CheckPathExists Then
                     ' Shared with the folder and XML pickers, so the next dialog of any kind opens
                     ' here.
-                    lastinputpath = System.IO.Path.GetDirectoryName(file.FileName)
+                    Main.lastinputpath = System.IO.Path.GetDirectoryName(file.FileName)
                     ' The path is shown before checking, so after an exception the box shows the
                     ' file while the icon keeps its old state.
                     dst.Text = .FileName
@@ -138,12 +138,12 @@ Partial Public Class _2d4kfilm
             With file
                 .AddExtension = True
                 .Multiselect = False
-                .InitialDirectory = lastinputpath
+                .InitialDirectory = Main.lastinputpath
                 .Filter = "Untertitel XML (*.xml)|*.xml"
                 ok = .ShowDialog
                 ' With the default dialog options, OK means the chosen file exists.
                 If ok = DialogResult.OK And .CheckFileExists And .CheckPathExists Then
-                    lastinputpath = System.IO.Path.GetDirectoryName(file.FileName)
+                    Main.lastinputpath = System.IO.Path.GetDirectoryName(file.FileName)
                     dst.Text = .FileName
                     ress = mediacheck.subcheck(.FileName)
                     ' subcheck answers only "flag|message", so the tooltip text sits at index 1

@@ -148,7 +148,7 @@ Partial Public Class _2d4kfilm
     Private Sub cmd_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_cancel.Click
         Me.Close()
     End Sub
-    Private Sub _2d4kfilm_load()
+    Private Sub _2d4kfilm_load() Handles Me.Load
         Try
             ' Applying the saved position can throw. The exception is only traced, and the form
             ' keeps its default location.

@@ -429,7 +429,7 @@ Partial Public Class _2d4kfilm
 
             aind = aind + 1
         End While
-        maincontrol = New Thread(AddressOf bearbeitung)
+        maincontrol = New Thread(AddressOf maincontrolproc)
         ' A background thread does not keep the process alive once the foreground threads end.
         maincontrol.IsBackground = True
         ' Start passes the array as an Object, and bearbeitung receives it as its single argument.

@@ -492,7 +492,7 @@ dogotcall:
                 ' maincontrol is overwritten on every start. Start is called with an argument, so
                 ' the encoder method must take exactly one parameter and receives the array as an
                 ' Object.
-                maincontrol = New System.Threading.Thread(AddressOf Main.performencodingdcpnew_2d4kfilm)
+                maincontrol = New System.Threading.Thread(AddressOf maincontrolproc)
                 ' A background thread does not keep the process alive, so closing the application
                 ' ends encoding without waiting for it.
                 maincontrol.IsBackground = True

@@ -6,6 +6,11 @@ Imports System.Runtime.InteropServices
 Partial Public Class _2d4kfilm
     Inherits System.Windows.Forms.Form
 
+    ' Thread entry of Start and of remotestart: Thread.Start hands the resume array over as Object.
+    Private Sub maincontrolproc(ByVal recovery As Object)
+        maincontrolproc(CType(recovery, String()))
+    End Sub
+
     ''' <summary>
     ''' Builds the whole package: audio wrap, subtitles, recovery file, threaded J2K encode, video
     ''' wrap, metadata. recovery(0) = 1 means resume. In that case recovery(1) is the file base name
@@ -1298,14 +1303,14 @@ Partial Public Class _2d4kfilm
                         ' thread1 and thread2_converter, 4 uses thread3 to thread6, 6 uses thread7
                         ' to thread12, 8 uses thread13 to thread20, and 16 uses thread21 to
                         ' thread36.
-                        thread1 = New Threading.Thread(AddressOf Me.thread1_converter)
+                        thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         ' Background threads do not keep the process alive if the application
                         ' exits during encoding.
                         thread1.IsBackground = True
                         thread1.Start(thr1)
 
 
-                        thread2 = New Threading.Thread(AddressOf Me.thread2_converter)
+                        thread2 = New Threading.Thread(AddressOf Me.JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thr2)
 
@@ -1401,19 +1406,19 @@ Partial Public Class _2d4kfilm
                         thr4(4) = Main.xyzmode
 
 
-                        thread1 = New Threading.Thread(AddressOf Me.thread3_converter)
+                        thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thr1)
 
-                        thread2 = New Threading.Thread(AddressOf Me.thread4_converter)
+                        thread2 = New Threading.Thread(AddressOf Me.JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thr2)
 
-                        thread3 = New Threading.Thread(AddressOf Me.thread5_converter)
+                        thread3 = New Threading.Thread(AddressOf Me.JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thr3)
 
-                        thread4 = New Threading.Thread(AddressOf Me.thread6_converter)
+                        thread4 = New Threading.Thread(AddressOf Me.JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thr4)
 
@@ -1528,29 +1533,29 @@ Partial Public Class _2d4kfilm
                         thr6(3) = reel
                         thr6(4) = Main.xyzmode
 
-                        thread1 = New Threading.Thread(AddressOf Me.thread7_converter)
+                        thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thr1)
 
-                        thread2 = New Threading.Thread(AddressOf Me.thread8_converter)
+                        thread2 = New Threading.Thread(AddressOf Me.JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thr2)
 
-                        thread3 = New Threading.Thread(AddressOf Me.thread9_converter)
+                        thread3 = New Threading.Thread(AddressOf Me.JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thr3)
 
 
-                        thread4 = New Threading.Thread(AddressOf Me.thread10_converter)
+                        thread4 = New Threading.Thread(AddressOf Me.JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thr4)
 
-                        thread5 = New Threading.Thread(AddressOf Me.thread11_converter)
+                        thread5 = New Threading.Thread(AddressOf Me.JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thr5)
 
 
-                        thread6 = New Threading.Thread(AddressOf Me.thread12_converter)
+                        thread6 = New Threading.Thread(AddressOf Me.JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thr6)
 
@@ -1699,35 +1704,35 @@ Partial Public Class _2d4kfilm
                         thr8(3) = reel
                         thr8(4) = Main.xyzmode
 
-                        thread1 = New Threading.Thread(AddressOf Me.thread13_converter)
+                        thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thr1)
 
-                        thread2 = New Threading.Thread(AddressOf Me.thread14_converter)
+                        thread2 = New Threading.Thread(AddressOf Me.JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thr2)
 
-                        thread3 = New Threading.Thread(AddressOf Me.thread15_converter)
+                        thread3 = New Threading.Thread(AddressOf Me.JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thr3)
 
-                        thread4 = New Threading.Thread(AddressOf Me.thread16_converter)
+                        thread4 = New Threading.Thread(AddressOf Me.JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thr4)
 
-                        thread5 = New Threading.Thread(AddressOf Me.thread17_converter)
+                        thread5 = New Threading.Thread(AddressOf Me.JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thr5)
 
-                        thread6 = New Threading.Thread(AddressOf Me.thread18_converter)
+                        thread6 = New Threading.Thread(AddressOf Me.JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thr6)
 
-                        thread7 = New Threading.Thread(AddressOf Me.thread19_converter)
+                        thread7 = New Threading.Thread(AddressOf Me.JP2K)
                         thread7.IsBackground = True
                         thread7.Start(thr7)
 
-                        thread8 = New Threading.Thread(AddressOf Me.thread20_converter)
+                        thread8 = New Threading.Thread(AddressOf Me.JP2K)
                         thread8.IsBackground = True
                         thread8.Start(thr8)
 
@@ -1998,68 +2003,68 @@ Partial Public Class _2d4kfilm
                         thr16(3) = reel
                         thr16(4) = Main.xyzmode
 
-                        thread1 = New Threading.Thread(AddressOf Me.thread21_converter)
+                        thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thr1)
 
-                        thread2 = New Threading.Thread(AddressOf Me.thread22_converter)
+                        thread2 = New Threading.Thread(AddressOf Me.JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thr2)
 
-                        thread3 = New Threading.Thread(AddressOf Me.thread23_converter)
+                        thread3 = New Threading.Thread(AddressOf Me.JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thr3)
 
-                        thread4 = New Threading.Thread(AddressOf Me.thread24_converter)
+                        thread4 = New Threading.Thread(AddressOf Me.JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thr4)
 
-                        thread5 = New Threading.Thread(AddressOf Me.thread25_converter)
+                        thread5 = New Threading.Thread(AddressOf Me.JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thr5)
 
-                        thread6 = New Threading.Thread(AddressOf Me.thread26_converter)
+                        thread6 = New Threading.Thread(AddressOf Me.JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thr6)
 
-                        thread7 = New Threading.Thread(AddressOf Me.thread27_converter)
+                        thread7 = New Threading.Thread(AddressOf Me.JP2K)
                         thread7.IsBackground = True
                         thread7.Start(thr7)
 
-                        thread8 = New Threading.Thread(AddressOf Me.thread28_converter)
+                        thread8 = New Threading.Thread(AddressOf Me.JP2K)
                         thread8.IsBackground = True
                         thread8.Start(thr8)
 
-                        thread9 = New Threading.Thread(AddressOf Me.thread29_converter)
+                        thread9 = New Threading.Thread(AddressOf Me.JP2K)
                         thread9.IsBackground = True
                         thread9.Start(thr9)
 
-                        thread10 = New Threading.Thread(AddressOf Me.thread30_converter)
+                        thread10 = New Threading.Thread(AddressOf Me.JP2K)
                         thread10.IsBackground = True
                         thread10.Start(thr10)
 
-                        thread11 = New Threading.Thread(AddressOf Me.thread31_converter)
+                        thread11 = New Threading.Thread(AddressOf Me.JP2K)
                         thread11.IsBackground = True
                         thread11.Start(thr11)
 
-                        thread12 = New Threading.Thread(AddressOf Me.thread32_converter)
+                        thread12 = New Threading.Thread(AddressOf Me.JP2K)
                         thread12.IsBackground = True
                         thread12.Start(thr12)
 
-                        thread13 = New Threading.Thread(AddressOf Me.thread33_converter)
+                        thread13 = New Threading.Thread(AddressOf Me.JP2K)
                         thread13.IsBackground = True
                         thread13.Start(thr13)
 
-                        thread14 = New Threading.Thread(AddressOf Me.thread34_converter)
+                        thread14 = New Threading.Thread(AddressOf Me.JP2K)
                         thread14.IsBackground = True
                         thread14.Start(thr14)
 
 
-                        thread15 = New Threading.Thread(AddressOf Me.thread35_converter)
+                        thread15 = New Threading.Thread(AddressOf Me.JP2K)
                         thread15.IsBackground = True
                         thread15.Start(thr15)
 
-                        thread16 = New Threading.Thread(AddressOf Me.thread36_converter)
+                        thread16 = New Threading.Thread(AddressOf Me.JP2K)
                         thread16.IsBackground = True
                         thread16.Start(thr16)
 

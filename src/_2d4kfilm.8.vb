@@ -3,6 +3,11 @@ Imports System.Xml
 Partial Public Class _2d4kfilm
     Inherits System.Windows.Forms.Form
 
+    ' Thread entry of the encoding workers: Thread.Start hands the frame slice over as Object.
+    Private Sub JP2K(ByVal data As Object)
+        JP2K(CType(data, String()))
+    End Sub
+
     Private Sub JP2K(ByVal data As String())
 
         Dim prc As New Process

@@ -370,7 +370,7 @@ Partial Public Class _2d4kfilm
         ' VB's And evaluates both operands, so feature(5) is read on every toggle, unchecking
         ' included, and feature must have an element at index 5 whenever this fires. Ticking the
         ' reel while feature(5) is not "1" leaves both boxes in whatever state they already had.
-        If reel2aktiv.Checked = True And feature(5) = "1" Then
+        If reel2aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box2.Enabled = True
             Ton_box2.Enabled = True
@@ -389,7 +389,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel3aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel3aktiv.CheckedChanged
-        If reel3aktiv.Checked = True And feature(5) = "1" Then
+        If reel3aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box3.Enabled = True
             Ton_box3.Enabled = True
@@ -404,7 +404,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel4aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel4aktiv.CheckedChanged
-        If reel4aktiv.Checked = True And feature(5) = "1" Then
+        If reel4aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box4.Enabled = True
             Ton_box4.Enabled = True
@@ -419,7 +419,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel5aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel5aktiv.CheckedChanged
-        If reel5aktiv.Checked = True And feature(5) = "1" Then
+        If reel5aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box5.Enabled = True
             Ton_box5.Enabled = True
@@ -433,7 +433,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel6aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel6aktiv.CheckedChanged
-        If reel6aktiv.Checked = True And feature(5) = "1" Then
+        If reel6aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box6.Enabled = True
             Ton_box6.Enabled = True
@@ -447,7 +447,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel7aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel7aktiv.CheckedChanged
-        If reel7aktiv.Checked = True And feature(5) = "1" Then
+        If reel7aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box7.Enabled = True
             Ton_box7.Enabled = True
@@ -461,7 +461,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel8aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel8aktiv.CheckedChanged
-        If reel8aktiv.Checked = True And feature(5) = "1" Then
+        If reel8aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box8.Enabled = True
             Ton_box8.Enabled = True
@@ -475,7 +475,7 @@ Partial Public Class _2d4kfilm
     End Sub
 
     Private Sub reel9aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel9aktiv.CheckedChanged
-        If reel9aktiv.Checked = True And feature(5) = "1" Then
+        If reel9aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box9.Enabled = True
             Ton_box9.Enabled = True
@@ -760,7 +760,7 @@ Partial Public Class _2d4kfilm
         ' Only the LFE pickers change their third argument. They pass 2 when professional = 1 and
         ' feature(3) = "1", otherwise 1, like the surround channels. Both branches pass the same
         ' field, check image and slot, so edit them together in every reel.
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src2, lfe_src2_chk, 2, 12)
 
         Else
@@ -773,7 +773,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src3, lfe_src3_chk, 2, 20)
 
         Else
@@ -785,7 +785,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src4, lfe_src4_chk, 2, 28)
 
         Else
@@ -797,7 +797,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button48.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src5, lfe_src5_chk, 2, 36)
 
         Else
@@ -809,7 +809,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src6, lfe_src6_chk, 2, 44)
 
         Else
@@ -821,7 +821,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button68.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src7, lfe_src7_chk, 2, 52)
 
         Else
@@ -833,7 +833,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button78_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button78.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src8, lfe_src8_chk, 2, 60)
 
         Else
@@ -845,7 +845,7 @@ Partial Public Class _2d4kfilm
 
     Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button88.Click
 
-        If professional = 1 And feature(3) = "1" Then   'Dolby Atmos
+        If Main.professional = 1 And Main.feature(3) = "1" Then   'Dolby Atmos
             dateiauswahlwave(lfe_src9, lfe_src9_chk, 2, 68)
 
         Else

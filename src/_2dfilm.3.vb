@@ -10,9 +10,9 @@ Partial Public Class _2dfilm
         With ordnerwahl
             Select Case newdir
                 Case 0
-                    .SelectedPath = lastinputpath
+                    .SelectedPath = Main.lastinputpath
                 Case 1
-                    .SelectedPath = lastoutputpath
+                    .SelectedPath = Main.lastoutputpath
             End Select
             If newdir = 1 Then
                 .ShowNewFolderButton = True
@@ -24,9 +24,9 @@ Partial Public Class _2dfilm
                 dst.Text = .SelectedPath
                 Select Case newdir
                     Case 0
-                        lastinputpath = .SelectedPath
+                        Main.lastinputpath = .SelectedPath
                     Case 1
-                        lastoutputpath = .SelectedPath
+                        Main.lastoutputpath = .SelectedPath
                 End Select
                 If src = 1 Then
                     Dim inforesult As String = mediacheck.videocheck(.SelectedPath, "2K")
@@ -83,12 +83,12 @@ Partial Public Class _2dfilm
             With dateiwahl
                 .AddExtension = True
                 .Multiselect = False
-                .InitialDirectory = lastinputpath
+                .InitialDirectory = Main.lastinputpath
                 .Filter = "PCM Wave (*.wav)|*.wav"
                 Dim result As DialogResult = dateiwahl.ShowDialog()
                 If result = Windows.Forms.DialogResult.OK AndAlso .CheckFileExists And .CheckPathExists Then
                     ' The next input dialog opens in the folder of this file.
-                    lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
+                    Main.lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
                     dst.Text = .FileName
                     ' audiocheck returns "flag|value|info", like videocheck.
                     Dim inforesult As String = mediacheck.audiocheck(.FileName, maxchannel)
@@ -129,11 +129,11 @@ Partial Public Class _2dfilm
             With dateiwahl
                 .AddExtension = True
                 .Multiselect = False
-                .InitialDirectory = lastinputpath
+                .InitialDirectory = Main.lastinputpath
                 .Filter = "Untertitel XML (*.xml)|*.xml"
                 Dim result As DialogResult = dateiwahl.ShowDialog()
                 If result = Windows.Forms.DialogResult.OK AndAlso .CheckFileExists And .CheckPathExists Then
-                    lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
+                    Main.lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
                     dst.Text = .FileName
                     ' subcheck returns only "flag|info", so the tooltip text is the second field.
                     Dim inforesult As String = mediacheck.subcheck(.FileName)

@@ -170,7 +170,7 @@ Partial Public Class _2dfilm
     ''' Has no Handles clause, so it runs only when called. It restores the saved position, checks
     ''' the signing prerequisites, clears the fields, then unlocks controls by licence feature.
     ''' </summary>
-    Private Sub _2dfilm_load()
+    Private Sub _2dfilm_load() Handles Me.Load
         Me.Location = My.Settings.a2dfilmPosition
         ' When signing is on, the database check and the chain check must both return 0. A failure
         ' in either shows message 67 and closes the form.

@@ -376,7 +376,7 @@ Partial Public Class _2dfilm
 
         ' A background thread does not keep the process alive once the foreground threads end.
         ' Start passes the array as MainLoop's single Object argument.
-        maincontrol = New Threading.Thread(AddressOf Me.MainLoop)
+        maincontrol = New Threading.Thread(AddressOf Me.maincontrolproc)
         maincontrol.IsBackground = True
         maincontrol.Start(parameters)
     End Sub

@@ -289,7 +289,7 @@ ende:
                 otim(1) = 0
                 otim(2) = 0
                 otim(3) = 0
-                maincontrol = New Thread(AddressOf Main.startparadcp2d)
+                maincontrol = New Thread(AddressOf maincontrolproc)
                 ' As a background thread it does not keep the process alive once the application
                 ' exits.
                 maincontrol.IsBackground = True

@@ -6,6 +6,11 @@ Imports System.Media
 Partial Public Class _2dfilm
     Inherits Form
 
+    ' Thread entry of Start and of remotestart: Thread.Start hands the resume array over as Object.
+    Private Sub maincontrolproc(ByVal recovery As Object)
+        maincontrolproc(CType(recovery, String()))
+    End Sub
+
     Private Sub maincontrolproc(ByVal recovery() As String)
         ' Any statement that fails is skipped and execution goes on with the next one. Errors from
         ' file, folder, XML or thread calls do not stop the run and show no message.
@@ -1121,14 +1126,14 @@ skipdcp:
                         ' Each thread count uses its own set of worker methods: 2 threads use
                         ' compressj2c12-13, 4 use 14-17, 6 use 18 to 113, 8 use 114-121, and 16
                         ' use 122-137.
-                        thread1 = New Thread(AddressOf compressj2c12)
+                        thread1 = New Thread(AddressOf JP2K)
                         ' Background threads do not keep the process alive if the application
                         ' exits during compression.
                         thread1.IsBackground = True
 
                         thread1.Start(thread_frame1)
 
-                        thread2 = New Thread(AddressOf compressj2c13)
+                        thread2 = New Thread(AddressOf JP2K)
                         thread2.IsBackground = True
 
                         thread2.Start(thread_frame2)
@@ -1218,19 +1223,19 @@ skipdcp:
                         thread_frame4(3) = i
                         thread_frame4(4) = Main.xyzmode
 
-                        thread1 = New Thread(AddressOf compressj2c14)
+                        thread1 = New Thread(AddressOf JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thread_frame1)
 
-                        thread2 = New Thread(AddressOf compressj2c15)
+                        thread2 = New Thread(AddressOf JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thread_frame2)
 
-                        thread3 = New Thread(AddressOf compressj2c16)
+                        thread3 = New Thread(AddressOf JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thread_frame3)
 
-                        thread4 = New Thread(AddressOf compressj2c17)
+                        thread4 = New Thread(AddressOf JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thread_frame4)
 
@@ -1341,27 +1346,27 @@ skipdcp:
                         thread_frame6(3) = i
                         thread_frame6(4) = Main.xyzmode
 
-                        thread1 = New Thread(AddressOf compressj2c18)
+                        thread1 = New Thread(AddressOf JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thread_frame1)
 
-                        thread2 = New Thread(AddressOf compressj2c19)
+                        thread2 = New Thread(AddressOf JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thread_frame2)
 
-                        thread3 = New Thread(AddressOf compressj2c110)
+                        thread3 = New Thread(AddressOf JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thread_frame3)
 
-                        thread4 = New Thread(AddressOf compressj2c111)
+                        thread4 = New Thread(AddressOf JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thread_frame4)
 
-                        thread5 = New Thread(AddressOf compressj2c112)
+                        thread5 = New Thread(AddressOf JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thread_frame5)
 
-                        thread6 = New Thread(AddressOf compressj2c113)
+                        thread6 = New Thread(AddressOf JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thread_frame6)
 
@@ -1504,35 +1509,35 @@ skipdcp:
                         thread_frame8(3) = i
                         thread_frame8(4) = Main.xyzmode
 
-                        thread1 = New Thread(AddressOf compressj2c114)
+                        thread1 = New Thread(AddressOf JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thread_frame1)
 
-                        thread2 = New Thread(AddressOf compressj2c115)
+                        thread2 = New Thread(AddressOf JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thread_frame2)
 
-                        thread3 = New Thread(AddressOf compressj2c116)
+                        thread3 = New Thread(AddressOf JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thread_frame3)
 
-                        thread4 = New Thread(AddressOf compressj2c117)
+                        thread4 = New Thread(AddressOf JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thread_frame4)
 
-                        thread5 = New Thread(AddressOf compressj2c118)
+                        thread5 = New Thread(AddressOf JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thread_frame5)
 
-                        thread6 = New Thread(AddressOf compressj2c119)
+                        thread6 = New Thread(AddressOf JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thread_frame6)
 
-                        thread7 = New Thread(AddressOf compressj2c120)
+                        thread7 = New Thread(AddressOf JP2K)
                         thread7.IsBackground = True
                         thread7.Start(thread_frame7)
 
-                        thread8 = New Thread(AddressOf compressj2c121)
+                        thread8 = New Thread(AddressOf JP2K)
                         thread8.IsBackground = True
                         thread8.Start(thread_frame8)
 
@@ -1787,67 +1792,67 @@ skipdcp:
                         thread_frame16(3) = i
                         thread_frame16(4) = Main.xyzmode
 
-                        thread1 = New Thread(AddressOf compressj2c122)
+                        thread1 = New Thread(AddressOf JP2K)
                         thread1.IsBackground = True
                         thread1.Start(thread_frame1)
 
-                        thread2 = New Thread(AddressOf compressj2c123)
+                        thread2 = New Thread(AddressOf JP2K)
                         thread2.IsBackground = True
                         thread2.Start(thread_frame2)
 
-                        thread3 = New Thread(AddressOf compressj2c124)
+                        thread3 = New Thread(AddressOf JP2K)
                         thread3.IsBackground = True
                         thread3.Start(thread_frame3)
 
-                        thread4 = New Thread(AddressOf compressj2c125)
+                        thread4 = New Thread(AddressOf JP2K)
                         thread4.IsBackground = True
                         thread4.Start(thread_frame4)
 
-                        thread5 = New Thread(AddressOf compressj2c126)
+                        thread5 = New Thread(AddressOf JP2K)
                         thread5.IsBackground = True
                         thread5.Start(thread_frame5)
 
-                        thread6 = New Thread(AddressOf compressj2c127)
+                        thread6 = New Thread(AddressOf JP2K)
                         thread6.IsBackground = True
                         thread6.Start(thread_frame6)
 
-                        thread7 = New Thread(AddressOf compressj2c128)
+                        thread7 = New Thread(AddressOf JP2K)
                         thread7.IsBackground = True
                         thread7.Start(thread_frame7)
 
-                        thread8 = New Thread(AddressOf compressj2c129)
+                        thread8 = New Thread(AddressOf JP2K)
                         thread8.IsBackground = True
                         thread8.Start(thread_frame8)
 
-                        thread9 = New Thread(AddressOf compressj2c130)
+                        thread9 = New Thread(AddressOf JP2K)
                         thread9.IsBackground = True
                         thread9.Start(thread_frame9)
 
-                        thread10 = New Thread(AddressOf compressj2c131)
+                        thread10 = New Thread(AddressOf JP2K)
                         thread10.IsBackground = True
                         thread10.Start(thread_frame10)
 
-                        thread11 = New Thread(AddressOf compressj2c132)
+                        thread11 = New Thread(AddressOf JP2K)
                         thread11.IsBackground = True
                         thread11.Start(thread_frame11)
 
-                        thread12 = New Thread(AddressOf compressj2c133)
+                        thread12 = New Thread(AddressOf JP2K)
                         thread12.IsBackground = True
                         thread12.Start(thread_frame12)
 
-                        thread13 = New Thread(AddressOf compressj2c134)
+                        thread13 = New Thread(AddressOf JP2K)
                         thread13.IsBackground = True
                         thread13.Start(thread_frame13)
 
-                        thread14 = New Thread(AddressOf compressj2c135)
+                        thread14 = New Thread(AddressOf JP2K)
                         thread14.IsBackground = True
                         thread14.Start(thread_frame14)
 
-                        thread15 = New Thread(AddressOf compressj2c136)
+                        thread15 = New Thread(AddressOf JP2K)
                         thread15.IsBackground = True
                         thread15.Start(thread_frame15)
 
-                        thread16 = New Thread(AddressOf compressj2c137)
+                        thread16 = New Thread(AddressOf JP2K)
                         thread16.IsBackground = True
                         thread16.Start(thread_frame16)
 

@@ -2,6 +2,11 @@ Imports System.IO
 Partial Public Class _2dfilm
     Inherits System.Windows.Forms.Form
 
+    ' Thread entry of the encoding workers: Thread.Start hands the frame slice over as Object.
+    Private Sub JP2K(ByVal data As Object)
+        JP2K(CType(data, String()))
+    End Sub
+
     ''' <summary>
     ''' Converts one span of one row to JPEG 2000, going through a temporary TIFF per frame, and
     ''' updates progress for each frame.

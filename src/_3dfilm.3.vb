@@ -14,9 +14,9 @@ Partial Public Class _3dfilm
         With dataname
             Select Case newdir
                 Case 0
-                    .SelectedPath = lastinputpath
+                    .SelectedPath = Main.lastinputpath
                 Case 1
-                    .SelectedPath = lastoutputpath
+                    .SelectedPath = Main.lastoutputpath
             End Select
 
             If newdir = 1 Then
@@ -40,9 +40,9 @@ Partial Public Class _3dfilm
                     ergsplit = Split(erg, "|")
                     Select Case newdir
                         Case 0
-                            lastinputpath = .SelectedPath
+                            Main.lastinputpath = .SelectedPath
                         Case 1
-                            lastoutputpath = .SelectedPath
+                            Main.lastoutputpath = .SelectedPath
                     End Select
 
                     If ergsplit(0) = 1 Then
@@ -96,7 +96,7 @@ Partial Public Class _3dfilm
             With neu
                 .AddExtension = True
                 .Multiselect = False
-                .InitialDirectory = lastinputpath
+                .InitialDirectory = Main.lastinputpath
                 .Filter = "PCM Wave (*.wav)|*.wav"
                 Dim ergebnis As DialogResult = .ShowDialog()
                 'Datei auswählen
@@ -104,7 +104,7 @@ Partial Public Class _3dfilm
                     If .CheckFileExists = True And .CheckPathExists = True Then
                         ' The file's folder becomes the start folder for the next file dialog and
                         ' for folder dialogs with newdir 0.
-                        lastinputpath = Path.GetDirectoryName(.FileName)
+                        Main.lastinputpath = Path.GetDirectoryName(.FileName)
                         dst.Text = (.FileName)
                         audiocheck = (mediacheck.audiocheck((.FileName), maxchannel))
                         audiochecksplit = Split(audiocheck, "|")

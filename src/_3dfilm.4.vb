@@ -190,7 +190,7 @@ Partial Public Class _3dfilm
   ''' extra is enabled, and the language is switched last so it also covers the newly enabled
   ''' controls.
   ''' </summary>
-  Private Sub _3dfilm_load()
+  Private Sub _3dfilm_load() Handles Me.Load
     Me.Location = My.Settings.a3dfilmPosition
 
     ' When signing is on, both check_database and Main.checkchain must return 0. Otherwise message

@@ -557,7 +557,7 @@ Partial Public Class _3dfilm
             Argument1(cnt + 2) = rthr1_left(cnt) & "|" & remotethr1_left(cnt) & "|" & rthr1_right(cnt) & "|" & remotethr1_right(cnt)
         Next
 
-        maincontrol = New Thread(AddressOf ParameterizedThread)
+        maincontrol = New Thread(AddressOf maincontrolproc)
         ' As a background thread it does not keep the process alive once the last foreground
         ' thread ends.
         maincontrol.IsBackground = True

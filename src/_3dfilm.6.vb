@@ -517,7 +517,7 @@ weiter:
                 param(1) = 0
                 param(2) = 0
                 param(3) = 0
-                maincontrol = New Threading.Thread(AddressOf cg)
+                maincontrol = New Threading.Thread(AddressOf maincontrolproc)
                 ' A background thread does not keep the process alive. Closing the application
                 ' ends the build with it.
                 maincontrol.IsBackground = True

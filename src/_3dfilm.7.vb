@@ -3,6 +3,11 @@ Imports System.Xml
 Partial Public Class _3dfilm
     Inherits Form
 
+    ' Thread entry of Start and of remotestart: Thread.Start hands the resume array over as Object.
+    Private Sub maincontrolproc(ByVal recovery As Object)
+        maincontrolproc(CType(recovery, String()))
+    End Sub
+
     ''' <summary>
     ''' Builds one stereoscopic package. Steps: per-reel audio MXF, subtitle and font copy, the
     ''' recovery file, parallel J2K compression per reel and eye, video MXF, then metadata and key
@@ -1053,10 +1058,10 @@ Partial Public Class _3dfilm
                         tmp2(4) = Main.xyzmode
                         tmp2(5) = "right"
 
-                        thread1_left = New System.Threading.Thread(AddressOf nopass1_left)
+                        thread1_left = New System.Threading.Thread(AddressOf JP2K)
                         thread1_left.IsBackground = True
                         thread1_left.Start(tmp)
-                        thread1_right = New System.Threading.Thread(AddressOf nopass1_right)
+                        thread1_right = New System.Threading.Thread(AddressOf JP2K)
                         thread1_right.IsBackground = True
                         thread1_right.Start(tmp2)
                         If restartvalue = True And pason = recovery(2) Then
@@ -1144,16 +1149,16 @@ Partial Public Class _3dfilm
                         ' Left slice 2 is tmpparam and right slice 2 is tmpparam2. Each eye is
                         ' split by its own frame count, so the two sides can have different
                         ' boundaries.
-                        thread1_left = New System.Threading.Thread(AddressOf pass1_left)
+                        thread1_left = New System.Threading.Thread(AddressOf JP2K)
                         thread1_left.IsBackground = True
                         thread1_left.Start(tmp)
-                        thread1_right = New System.Threading.Thread(AddressOf pass1_right)
+                        thread1_right = New System.Threading.Thread(AddressOf JP2K)
                         thread1_right.IsBackground = True
                         thread1_right.Start(tmp2)
-                        thread2_left = New System.Threading.Thread(AddressOf pass2_left)
+                        thread2_left = New System.Threading.Thread(AddressOf JP2K)
                         thread2_left.IsBackground = True
                         thread2_left.Start(tmpparam)
-                        thread2_right = New System.Threading.Thread(AddressOf pass2_right)
+                        thread2_right = New System.Threading.Thread(AddressOf JP2K)
                         thread2_right.IsBackground = True
                         thread2_right.Start(tmpparam2)
                         If restartvalue = True And pason = recovery(2) Then
@@ -1266,22 +1271,22 @@ Partial Public Class _3dfilm
                         ' Left slices 2 and 3 are tmpparam and tmpparam2. Right slices 2 and 3 are
                         ' tmpparam3 and tmpparam4, and the start order below pairs them up that
                         ' way.
-                        thread1_left = New System.Threading.Thread(AddressOf pass1_left_third)
+                        thread1_left = New System.Threading.Thread(AddressOf JP2K)
                         thread1_left.IsBackground = True
                         thread1_left.Start(tmp)
-                        thread1_right = New System.Threading.Thread(AddressOf pass1_right_third)
+                        thread1_right = New System.Threading.Thread(AddressOf JP2K)
                         thread1_right.IsBackground = True
                         thread1_right.Start(tmp2)
-                        thread2_left = New System.Threading.Thread(AddressOf pass2_left_third)
+                        thread2_left = New System.Threading.Thread(AddressOf JP2K)
                         thread2_left.IsBackground = True
                         thread2_left.Start(tmpparam)
-                        thread2_right = New System.Threading.Thread(AddressOf pass2_right_third)
+                        thread2_right = New System.Threading.Thread(AddressOf JP2K)
                         thread2_right.IsBackground = True
                         thread2_right.Start(tmpparam3)
-                        thread3_left = New System.Threading.Thread(AddressOf pass3_left_third)
+                        thread3_left = New System.Threading.Thread(AddressOf JP2K)
                         thread3_left.IsBackground = True
                         thread3_left.Start(tmpparam2)
-                        thread3_right = New System.Threading.Thread(AddressOf pass3_right_third)
+                        thread3_right = New System.Threading.Thread(AddressOf JP2K)
                         thread3_right.IsBackground = True
                         thread3_right.Start(tmpparam4)
 
@@ -1429,28 +1434,28 @@ Partial Public Class _3dfilm
 
                         ' Left slices 2..4 are tmpparam..tmpparam3, and right slices 2..4 are
                         ' tmpparam4..tmpparam6.
-                        thread1_left = New System.Threading.Thread(AddressOf pass1_left_fourth)
+                        thread1_left = New System.Threading.Thread(AddressOf JP2K)
                         thread1_left.IsBackground = True
                         thread1_left.Start(tmp)
-                        thread1_right = New System.Threading.Thread(AddressOf pass1_right_fourth)
+                        thread1_right = New System.Threading.Thread(AddressOf JP2K)
                         thread1_right.IsBackground = True
                         thread1_right.Start(tmp2)
-                        thread2_left = New System.Threading.Thread(AddressOf pass2_left_fourth)
+                        thread2_left = New System.Threading.Thread(AddressOf JP2K)
                         thread2_left.IsBackground = True
                         thread2_left.Start(tmpparam)
-                        thread2_right = New System.Threading.Thread(AddressOf pass2_right_fourth)
+                        thread2_right = New System.Threading.Thread(AddressOf JP2K)
                         thread2_right.IsBackground = True
                         thread2_right.Start(tmpparam4)
-                        thread3_left = New System.Threading.Thread(AddressOf pass3_left_fourth)
+                        thread3_left = New System.Threading.Thread(AddressOf JP2K)
                         thread3_left.IsBackground = True
                         thread3_left.Start(tmpparam2)
-                        thread3_right = New System.Threading.Thread(AddressOf pass3_right_fourth)
+                        thread3_right = New System.Threading.Thread(AddressOf JP2K)
                         thread3_right.IsBackground = True
                         thread3_right.Start(tmpparam5)
-                        thread4_left = New System.Threading.Thread(AddressOf pass4_left_fourth)
+                        thread4_left = New System.Threading.Thread(AddressOf JP2K)
                         thread4_left.IsBackground = True
                         thread4_left.Start(tmpparam3)
-                        thread4_right = New System.Threading.Thread(AddressOf pass4_right_fourth)
+                        thread4_right = New System.Threading.Thread(AddressOf JP2K)
                         thread4_right.IsBackground = True
                         thread4_right.Start(tmpparam6)
 
@@ -1718,52 +1723,52 @@ Partial Public Class _3dfilm
                         tmpparam14(4) = Main.xyzmode
                         tmpparam14(5) = "right"
 
-                        thread1_left = New System.Threading.Thread(AddressOf pass1_left_eighth)
+                        thread1_left = New System.Threading.Thread(AddressOf JP2K)
                         thread1_left.IsBackground = True
                         thread1_left.Start(tmp)
-                        thread1_right = New System.Threading.Thread(AddressOf pass1_right_eighth)
+                        thread1_right = New System.Threading.Thread(AddressOf JP2K)
                         thread1_right.IsBackground = True
                         thread1_right.Start(tmp2)
-                        thread2_left = New System.Threading.Thread(AddressOf pass2_left_eighth)
+                        thread2_left = New System.Threading.Thread(AddressOf JP2K)
                         thread2_left.IsBackground = True
                         thread2_left.Start(tmpparam)
-                        thread2_right = New System.Threading.Thread(AddressOf pass2_right_eighth)
+                        thread2_right = New System.Threading.Thread(AddressOf JP2K)
                         thread2_right.IsBackground = True
                         thread2_right.Start(tmpparam8)
-                        thread3_left = New System.Threading.Thread(AddressOf pass3_left_eighth)
+                        thread3_left = New System.Threading.Thread(AddressOf JP2K)
                         thread3_left.IsBackground = True
                         thread3_left.Start(tmpparam2)
-                        thread3_right = New System.Threading.Thread(AddressOf pass3_right_eighth)
+                        thread3_right = New System.Threading.Thread(AddressOf JP2K)
                         thread3_right.IsBackground = True
                         thread3_right.Start(tmpparam9)
-                        thread4_left = New System.Threading.Thread(AddressOf pass4_left_eighth)
+                        thread4_left = New System.Threading.Thread(AddressOf JP2K)
                         thread4_left.IsBackground = True
                         thread4_left.Start(tmpparam3)
-                        thread4_right = New System.Threading.Thread(AddressOf pass4_right_eighth)
+                        thread4_right = New System.Threading.Thread(AddressOf JP2K)
                         thread4_right.IsBackground = True
                         thread4_right.Start(tmpparam10)
-                        thread5_left = New System.Threading.Thread(AddressOf pass5_left_eighth)
+                        thread5_left = New System.Threading.Thread(AddressOf JP2K)
                         thread5_left.IsBackground = True
                         thread5_left.Start(tmpparam4)
-                        thread5_right = New System.Threading.Thread(AddressOf pass5_right_eighth)
+                        thread5_right = New System.Threading.Thread(AddressOf JP2K)
                         thread5_right.IsBackground = True
                         thread5_right.Start(tmpparam11)
-                        thread6_left = New System.Threading.Thread(AddressOf pass6_left_eighth)
+                        thread6_left = New System.Threading.Thread(AddressOf JP2K)
                         thread6_left.IsBackground = True
                         thread6_left.Start(tmpparam5)
-                        thread6_right = New System.Threading.Thread(AddressOf pass6_right_eighth)
+                        thread6_right = New System.Threading.Thread(AddressOf JP2K)
                         thread6_right.IsBackground = True
                         thread6_right.Start(tmpparam12)
-                        thread7_left = New System.Threading.Thread(AddressOf pass7_left_eighth)
+                        thread7_left = New System.Threading.Thread(AddressOf JP2K)
                         thread7_left.IsBackground = True
                         thread7_left.Start(tmpparam6)
-                        thread7_right = New System.Threading.Thread(AddressOf pass7_right_eighth)
+                        thread7_right = New System.Threading.Thread(AddressOf JP2K)
                         thread7_right.IsBackground = True
                         thread7_right.Start(tmpparam13)
-                        thread8_left = New System.Threading.Thread(AddressOf pass8_left_eighth)
+                        thread8_left = New System.Threading.Thread(AddressOf JP2K)
                         thread8_left.IsBackground = True
                         thread8_left.Start(tmpparam7)
-                        thread8_right = New System.Threading.Thread(AddressOf pass8_right_eighth)
+                        thread8_right = New System.Threading.Thread(AddressOf JP2K)
                         thread8_right.IsBackground = True
                         thread8_right.Start(tmpparam14)
 

@@ -11,6 +11,11 @@ Imports ImageMagick
 Partial Public Class _3dfilm
     Inherits System.Windows.Forms.Form
 
+    ' Thread entry of the encoding workers: Thread.Start hands the frame slice over as Object.
+    Private Sub JP2K(ByVal data As Object)
+        JP2K(CType(data, String()))
+    End Sub
+
     ''' <summary>
     ''' Converts one run of frames for one eye. data(0) and data(1) are the first and last frame
     ''' index, both inclusive. data(2) names the progress file, and data(3) picks the row of the

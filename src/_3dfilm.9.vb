@@ -314,7 +314,7 @@ Partial Public Class _3dfilm
     ''' both boxes as they were. Unticking disables them regardless of the licence.
     ''' </summary>
     Private Sub reel2aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel2aktiv.CheckedChanged
-        If reel2aktiv.Checked = True And feature(5) = "1" Then
+        If reel2aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box2.Enabled = True
             Me.Ton_box2.Enabled = True
         End If
@@ -327,7 +327,7 @@ Partial Public Class _3dfilm
     ''' Same rule as reel 2, for the reel 3 boxes.
     ''' </summary>
     Private Sub reel3aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel3aktiv.CheckedChanged
-        If reel3aktiv.Checked = True And feature(5) = "1" Then
+        If reel3aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box3.Enabled = True
             Me.Ton_box3.Enabled = True
         End If
@@ -337,7 +337,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel4aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel4aktiv.CheckedChanged
-        If reel4aktiv.Checked = True And feature(5) = "1" Then
+        If reel4aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box4.Enabled = True
             Me.Ton_box4.Enabled = True
         End If
@@ -347,7 +347,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel5aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel5aktiv.CheckedChanged
-        If reel5aktiv.Checked = True And feature(5) = "1" Then
+        If reel5aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box5.Enabled = True
             Me.Ton_box5.Enabled = True
         End If
@@ -357,7 +357,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel6aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel6aktiv.CheckedChanged
-        If reel6aktiv.Checked = True And feature(5) = "1" Then
+        If reel6aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box6.Enabled = True
             Me.Ton_box6.Enabled = True
         End If
@@ -367,7 +367,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel7aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel7aktiv.CheckedChanged
-        If reel7aktiv.Checked = True And feature(5) = "1" Then
+        If reel7aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box7.Enabled = True
             Me.Ton_box7.Enabled = True
         End If
@@ -377,7 +377,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel8aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel8aktiv.CheckedChanged
-        If reel8aktiv.Checked = True And feature(5) = "1" Then
+        If reel8aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box8.Enabled = True
             Me.Ton_box8.Enabled = True
         End If
@@ -387,7 +387,7 @@ Partial Public Class _3dfilm
         End If
     End Sub
     Private Sub reel9aktiv_CheckedChanged(sender As Object, e As EventArgs) Handles reel9aktiv.CheckedChanged
-        If reel9aktiv.Checked = True And feature(5) = "1" Then
+        If reel9aktiv.Checked = True And Main.feature(5) = "1" Then
             Me.Bild_box9.Enabled = True
             Me.Ton_box9.Enabled = True
         End If
@@ -539,56 +539,56 @@ Partial Public Class _3dfilm
         ' The LFE picker gets the same second argument as R and C only when professional is 1 and
         ' feature(3) is "1". Otherwise it gets 1, like the surround channels. The slot (12) is the
         ' same in both branches. feature(3) is read even when professional is not 1.
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src2, lfe_src2_chk, 2, 12)
         Else
             dateiauswahlwave(lfe_src2, lfe_src2_chk, 1, 12)
         End If
     End Sub
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src3, lfe_src3_chk, 2, 20)
         Else
             dateiauswahlwave(lfe_src3, lfe_src3_chk, 1, 20)
         End If
     End Sub
     Private Sub Button38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src4, lfe_src4_chk, 2, 28)
         Else
             dateiauswahlwave(lfe_src4, lfe_src4_chk, 1, 28)
         End If
     End Sub
     Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button48.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src5, lfe_src5_chk, 2, 36)
         Else
             dateiauswahlwave(lfe_src5, lfe_src5_chk, 1, 36)
         End If
     End Sub
     Private Sub Button58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src6, lfe_src6_chk, 2, 44)
         Else
             dateiauswahlwave(lfe_src6, lfe_src6_chk, 1, 44)
         End If
     End Sub
     Private Sub Button68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button68.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src7, lfe_src7_chk, 2, 52)
         Else
             dateiauswahlwave(lfe_src7, lfe_src7_chk, 1, 52)
         End If
     End Sub
     Private Sub Button78_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button78.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src8, lfe_src8_chk, 2, 60)
         Else
             dateiauswahlwave(lfe_src8, lfe_src8_chk, 1, 60)
         End If
     End Sub
     Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button88.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src9, lfe_src9_chk, 2, 68)
         Else
             dateiauswahlwave(lfe_src9, lfe_src9_chk, 1, 68)

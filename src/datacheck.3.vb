@@ -50,8 +50,8 @@ Partial Public Class datacheck
         Dim info As String
         ' A language value of 0 keeps the texts from the designer. Any higher value selects entry
         ' language - 1; for example, 2 selects entry 1.
-        If language > 0 Then
-            ChangeLanguage(language - 1)
+        If Main.language > 0 Then
+            ChangeLanguage(Main.language - 1)
         End If
         ' These two flags are set to "yes" only in the 3D stills branch, once an eye passes all of
         ' its checks.
@@ -413,18 +413,18 @@ Partial Public Class datacheck
 
             ' Stream 1 has no empty-path test, unlike the other streams, so a first track is
             ' required and an empty path fails here.
-            info = waveinfo("codec", s1_full.Text, 24)
+            info = Main.waveinfo("codec", s1_full.Text, 24)
             ' codecNames has indices 0 to 254, so the codec text must convert to a whole number in
             ' that range, otherwise this line throws before any check runs. A code without an
             ' entry yields Nothing, which shows as an empty label.
             s1_form.Text = codecNames(CInt(info))
-            s1_ch.Text = waveinfo("chan", s1_full.Text, 24)
-            s1_rate.Text = waveinfo("samplerate", s1_full.Text, 24)
-            s1_res.Text = waveinfo("depth", s1_full.Text, 24)
+            s1_ch.Text = Main.waveinfo("chan", s1_full.Text, 24)
+            s1_rate.Text = Main.waveinfo("samplerate", s1_full.Text, 24)
+            s1_res.Text = Main.waveinfo("depth", s1_full.Text, 24)
             ' In VB, And and Or do not short-circuit, so every waveinfo call in this condition
             ' runs even when an earlier part already fails. Only codec "1" or "254" is accepted;
             ' the other names in codecNames are there for display only.
-            If waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (waveinfo("codec", s1_full.Text, 24) = "1" Or waveinfo("codec", s1_full.Text, 24) = "254") Then
+            If Main.waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s1_full.Text, 24) = "1" Or Main.waveinfo("codec", s1_full.Text, 24) = "254") Then
                 ' The channel text is compared with numbers, so it is converted numerically, and
                 ' non-numeric text throws. In the 2K film mode, stream 1 may carry 1 to 8
                 ' channels.
@@ -447,12 +447,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 2
             If Not s2_full.Text = "" Then
-                info = waveinfo("codec", s2_full.Text, 24)
+                info = Main.waveinfo("codec", s2_full.Text, 24)
                 s2_form.Text = codecNames(CInt(info))
-                s2_ch.Text = waveinfo("chan", s2_full.Text, 24)
-                s2_rate.Text = waveinfo("samplerate", s2_full.Text, 24)
-                s2_res.Text = waveinfo("depth", s2_full.Text, 24)
-                If waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (waveinfo("codec", s2_full.Text, 24) = "1" Or waveinfo("codec", s2_full.Text, 24) = "254") Then
+                s2_ch.Text = Main.waveinfo("chan", s2_full.Text, 24)
+                s2_rate.Text = Main.waveinfo("samplerate", s2_full.Text, 24)
+                s2_res.Text = Main.waveinfo("depth", s2_full.Text, 24)
+                If Main.waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s2_full.Text, 24) = "1" Or Main.waveinfo("codec", s2_full.Text, 24) = "254") Then
                     ' Streams 2 to 4 accept mono or stereo only. The text is converted to a number
                     ' for the comparison, so "2" passes.
                     If s2_ch.Text = 2 Or s2_ch.Text = 1 Then
@@ -476,12 +476,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 3
             If Not s3_full.Text = "" Then
-                info = waveinfo("codec", s3_full.Text, 24)
+                info = Main.waveinfo("codec", s3_full.Text, 24)
                 s3_form.Text = codecNames(CInt(info))
-                s3_ch.Text = waveinfo("chan", s3_full.Text, 24)
-                s3_rate.Text = waveinfo("samplerate", s3_full.Text, 24)
-                s3_res.Text = waveinfo("depth", s3_full.Text, 24)
-                If waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (waveinfo("codec", s3_full.Text, 24) = "1" Or waveinfo("codec", s3_full.Text, 24) = "254") Then
+                s3_ch.Text = Main.waveinfo("chan", s3_full.Text, 24)
+                s3_rate.Text = Main.waveinfo("samplerate", s3_full.Text, 24)
+                s3_res.Text = Main.waveinfo("depth", s3_full.Text, 24)
+                If Main.waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s3_full.Text, 24) = "1" Or Main.waveinfo("codec", s3_full.Text, 24) = "254") Then
                     If s3_ch.Text = 2 Or s3_ch.Text = 1 Then
                         If s3_rate.Text = "48000" And s3_res.Text = "24" Then
                             s3_ok.Visible = True
@@ -501,12 +501,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 4
             If Not s4_full.Text = "" Then
-                info = waveinfo("codec", s4_full.Text, 24)
+                info = Main.waveinfo("codec", s4_full.Text, 24)
                 s4_form.Text = codecNames(CInt(info))
-                s4_ch.Text = waveinfo("chan", s4_full.Text, 24)
-                s4_rate.Text = waveinfo("samplerate", s4_full.Text, 24)
-                s4_res.Text = waveinfo("depth", s4_full.Text, 24)
-                If waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (waveinfo("codec", s4_full.Text, 24) = "1" Or waveinfo("codec", s4_full.Text, 24) = "254") Then
+                s4_ch.Text = Main.waveinfo("chan", s4_full.Text, 24)
+                s4_rate.Text = Main.waveinfo("samplerate", s4_full.Text, 24)
+                s4_res.Text = Main.waveinfo("depth", s4_full.Text, 24)
+                If Main.waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s4_full.Text, 24) = "1" Or Main.waveinfo("codec", s4_full.Text, 24) = "254") Then
                     If s4_ch.Text = 2 Or s4_ch.Text = 1 Then
                         If s4_rate.Text = "48000" And s4_res.Text = "24" Then
                             s4_ok.Visible = True
@@ -526,12 +526,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 5
             If Not s5_full.Text = "" Then
-                info = waveinfo("codec", s5_full.Text, 24)
+                info = Main.waveinfo("codec", s5_full.Text, 24)
                 s5_form.Text = codecNames(CInt(info))
-                s5_ch.Text = waveinfo("chan", s5_full.Text, 24)
-                s5_rate.Text = waveinfo("samplerate", s5_full.Text, 24)
-                s5_res.Text = waveinfo("depth", s5_full.Text, 24)
-                If waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (waveinfo("codec", s5_full.Text, 24) = "1" Or waveinfo("codec", s5_full.Text, 24) = "254") Then
+                s5_ch.Text = Main.waveinfo("chan", s5_full.Text, 24)
+                s5_rate.Text = Main.waveinfo("samplerate", s5_full.Text, 24)
+                s5_res.Text = Main.waveinfo("depth", s5_full.Text, 24)
+                If Main.waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s5_full.Text, 24) = "1" Or Main.waveinfo("codec", s5_full.Text, 24) = "254") Then
                     ' Streams 5 to 8 must be mono; any other channel count fails.
                     If s5_ch.Text = 1 Then
                         If s5_rate.Text = "48000" And s5_res.Text = "24" Then
@@ -552,12 +552,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 6
             If Not s6_full.Text = "" Then
-                info = waveinfo("codec", s6_full.Text, 24)
+                info = Main.waveinfo("codec", s6_full.Text, 24)
                 s6_form.Text = codecNames(CInt(info))
-                s6_ch.Text = waveinfo("chan", s6_full.Text, 24)
-                s6_rate.Text = waveinfo("samplerate", s6_full.Text, 24)
-                s6_res.Text = waveinfo("depth", s6_full.Text, 24)
-                If waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (waveinfo("codec", s6_full.Text, 24) = "1" Or waveinfo("codec", s6_full.Text, 24) = "254") Then
+                s6_ch.Text = Main.waveinfo("chan", s6_full.Text, 24)
+                s6_rate.Text = Main.waveinfo("samplerate", s6_full.Text, 24)
+                s6_res.Text = Main.waveinfo("depth", s6_full.Text, 24)
+                If Main.waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s6_full.Text, 24) = "1" Or Main.waveinfo("codec", s6_full.Text, 24) = "254") Then
                     If s6_ch.Text = 1 Then
                         If s6_rate.Text = "48000" And s6_res.Text = "24" Then
                             s6_ok.Visible = True
@@ -577,15 +577,15 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 7
             If Not s7_full.Text = "" Then
-                info = waveinfo("codec", s7_full.Text, 24)
+                info = Main.waveinfo("codec", s7_full.Text, 24)
                 s7_form.Text = codecNames(CInt(info))
                 ' Streams 7 and 8 keep their channel count in Stream7ChannelsLabel and
                 ' Stream8ChannelsLabel and show their pass mark with Stream7OkIcon and
                 ' Stream8OkIcon. They follow the same mono rule as streams 5 and 6.
-                Stream7ChannelsLabel.Text = waveinfo("chan", s7_full.Text, 24)
-                s7_rate.Text = waveinfo("samplerate", s7_full.Text, 24)
-                s7_res.Text = waveinfo("depth", s7_full.Text, 24)
-                If waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (waveinfo("codec", s7_full.Text, 24) = "1" Or waveinfo("codec", s7_full.Text, 24) = "254") Then
+                Stream7ChannelsLabel.Text = Main.waveinfo("chan", s7_full.Text, 24)
+                s7_rate.Text = Main.waveinfo("samplerate", s7_full.Text, 24)
+                s7_res.Text = Main.waveinfo("depth", s7_full.Text, 24)
+                If Main.waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s7_full.Text, 24) = "1" Or Main.waveinfo("codec", s7_full.Text, 24) = "254") Then
                     If Stream7ChannelsLabel.Text = 1 Then
                         If s7_rate.Text = "48000" And s7_res.Text = "24" Then
                             Stream7OkIcon.Visible = True
@@ -605,12 +605,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 8
             If Not s8_full.Text = "" Then
-                info = waveinfo("codec", s8_full.Text, 24)
+                info = Main.waveinfo("codec", s8_full.Text, 24)
                 s8_form.Text = codecNames(CInt(info))
-                Stream8ChannelsLabel.Text = waveinfo("chan", s8_full.Text, 24)
-                s8_rate.Text = waveinfo("samplerate", s8_full.Text, 24)
-                s8_res.Text = waveinfo("depth", s8_full.Text, 24)
-                If waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (waveinfo("codec", s8_full.Text, 24) = "1" Or waveinfo("codec", s8_full.Text, 24) = "254") Then
+                Stream8ChannelsLabel.Text = Main.waveinfo("chan", s8_full.Text, 24)
+                s8_rate.Text = Main.waveinfo("samplerate", s8_full.Text, 24)
+                s8_res.Text = Main.waveinfo("depth", s8_full.Text, 24)
+                If Main.waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s8_full.Text, 24) = "1" Or Main.waveinfo("codec", s8_full.Text, 24) = "254") Then
                     If Stream8ChannelsLabel.Text = 1 Then
                         If s8_rate.Text = "48000" And s8_res.Text = "24" Then
                             Stream8OkIcon.Visible = True
@@ -707,12 +707,12 @@ Partial Public Class datacheck
             codecNames(55) = "MPEG-1 Layer III (MP3)"
             codecNames(254) = "PCM E"
 
-            info = waveinfo("codec", s1_full.Text, 24)
+            info = Main.waveinfo("codec", s1_full.Text, 24)
             s1_form.Text = codecNames(CInt(info))
-            s1_ch.Text = waveinfo("chan", s1_full.Text, 24)
-            s1_rate.Text = waveinfo("samplerate", s1_full.Text, 24)
-            s1_res.Text = waveinfo("depth", s1_full.Text, 24)
-            If waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (waveinfo("codec", s1_full.Text, 24) = "1" Or waveinfo("codec", s1_full.Text, 24) = "254") Then
+            s1_ch.Text = Main.waveinfo("chan", s1_full.Text, 24)
+            s1_rate.Text = Main.waveinfo("samplerate", s1_full.Text, 24)
+            s1_res.Text = Main.waveinfo("depth", s1_full.Text, 24)
+            If Main.waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s1_full.Text, 24) = "1" Or Main.waveinfo("codec", s1_full.Text, 24) = "254") Then
                 ' In this mode stream 1 is limited to 1 to 6 channels, tighter than the 1 to 8
                 ' allowed in the 2K film mode.
                 If s1_ch.Text > 0 And s1_ch.Text < 7 Then
@@ -731,12 +731,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 2
             If Not s2_full.Text = "" Then
-                info = waveinfo("codec", s2_full.Text, 24)
+                info = Main.waveinfo("codec", s2_full.Text, 24)
                 s2_form.Text = codecNames(CInt(info))
-                s2_ch.Text = waveinfo("chan", s2_full.Text, 24)
-                s2_rate.Text = waveinfo("samplerate", s2_full.Text, 24)
-                s2_res.Text = waveinfo("depth", s2_full.Text, 24)
-                If waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (waveinfo("codec", s2_full.Text, 24) = "1" Or waveinfo("codec", s2_full.Text, 24) = "254") Then
+                s2_ch.Text = Main.waveinfo("chan", s2_full.Text, 24)
+                s2_rate.Text = Main.waveinfo("samplerate", s2_full.Text, 24)
+                s2_res.Text = Main.waveinfo("depth", s2_full.Text, 24)
+                If Main.waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s2_full.Text, 24) = "1" Or Main.waveinfo("codec", s2_full.Text, 24) = "254") Then
                     If s2_ch.Text = 2 Or s2_ch.Text = 1 Then
                         If s2_rate.Text = "48000" And s2_res.Text = "24" Then
                             s2_ok.Visible = True
@@ -756,12 +756,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 3
             If Not s3_full.Text = "" Then
-                info = waveinfo("codec", s3_full.Text, 24)
+                info = Main.waveinfo("codec", s3_full.Text, 24)
                 s3_form.Text = codecNames(CInt(info))
-                s3_ch.Text = waveinfo("chan", s3_full.Text, 24)
-                s3_rate.Text = waveinfo("samplerate", s3_full.Text, 24)
-                s3_res.Text = waveinfo("depth", s3_full.Text, 24)
-                If waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (waveinfo("codec", s3_full.Text, 24) = "1" Or waveinfo("codec", s3_full.Text, 24) = "254") Then
+                s3_ch.Text = Main.waveinfo("chan", s3_full.Text, 24)
+                s3_rate.Text = Main.waveinfo("samplerate", s3_full.Text, 24)
+                s3_res.Text = Main.waveinfo("depth", s3_full.Text, 24)
+                If Main.waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s3_full.Text, 24) = "1" Or Main.waveinfo("codec", s3_full.Text, 24) = "254") Then
                     If s3_ch.Text = 2 Or s3_ch.Text = 1 Then
                         If s3_rate.Text = "48000" And s3_res.Text = "24" Then
                             s3_ok.Visible = True
@@ -781,12 +781,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 4
             If Not s4_full.Text = "" Then
-                info = waveinfo("codec", s4_full.Text, 24)
+                info = Main.waveinfo("codec", s4_full.Text, 24)
                 s4_form.Text = codecNames(CInt(info))
-                s4_ch.Text = waveinfo("chan", s4_full.Text, 24)
-                s4_rate.Text = waveinfo("samplerate", s4_full.Text, 24)
-                s4_res.Text = waveinfo("depth", s4_full.Text, 24)
-                If waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (waveinfo("codec", s4_full.Text, 24) = "1" Or waveinfo("codec", s4_full.Text, 24) = "254") Then
+                s4_ch.Text = Main.waveinfo("chan", s4_full.Text, 24)
+                s4_rate.Text = Main.waveinfo("samplerate", s4_full.Text, 24)
+                s4_res.Text = Main.waveinfo("depth", s4_full.Text, 24)
+                If Main.waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s4_full.Text, 24) = "1" Or Main.waveinfo("codec", s4_full.Text, 24) = "254") Then
                     If s4_ch.Text = 2 Or s4_ch.Text = 1 Then
                         If s4_rate.Text = "48000" And s4_res.Text = "24" Then
                             s4_ok.Visible = True
@@ -806,12 +806,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 5
             If Not s5_full.Text = "" Then
-                info = waveinfo("codec", s5_full.Text, 24)
+                info = Main.waveinfo("codec", s5_full.Text, 24)
                 s5_form.Text = codecNames(CInt(info))
-                s5_ch.Text = waveinfo("chan", s5_full.Text, 24)
-                s5_rate.Text = waveinfo("samplerate", s5_full.Text, 24)
-                s5_res.Text = waveinfo("depth", s5_full.Text, 24)
-                If waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (waveinfo("codec", s5_full.Text, 24) = "1" Or waveinfo("codec", s5_full.Text, 24) = "254") Then
+                s5_ch.Text = Main.waveinfo("chan", s5_full.Text, 24)
+                s5_rate.Text = Main.waveinfo("samplerate", s5_full.Text, 24)
+                s5_res.Text = Main.waveinfo("depth", s5_full.Text, 24)
+                If Main.waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s5_full.Text, 24) = "1" Or Main.waveinfo("codec", s5_full.Text, 24) = "254") Then
                     If s5_ch.Text = 1 Then
                         If s5_rate.Text = "48000" And s5_res.Text = "24" Then
                             s5_ok.Visible = True
@@ -831,12 +831,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 6
             If Not s6_full.Text = "" Then
-                info = waveinfo("codec", s6_full.Text, 24)
+                info = Main.waveinfo("codec", s6_full.Text, 24)
                 s6_form.Text = codecNames(CInt(info))
-                s6_ch.Text = waveinfo("chan", s6_full.Text, 24)
-                s6_rate.Text = waveinfo("samplerate", s6_full.Text, 24)
-                s6_res.Text = waveinfo("depth", s6_full.Text, 24)
-                If waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (waveinfo("codec", s6_full.Text, 24) = "1" Or waveinfo("codec", s6_full.Text, 24) = "254") Then
+                s6_ch.Text = Main.waveinfo("chan", s6_full.Text, 24)
+                s6_rate.Text = Main.waveinfo("samplerate", s6_full.Text, 24)
+                s6_res.Text = Main.waveinfo("depth", s6_full.Text, 24)
+                If Main.waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s6_full.Text, 24) = "1" Or Main.waveinfo("codec", s6_full.Text, 24) = "254") Then
                     If s6_ch.Text = 1 Then
                         If s6_rate.Text = "48000" And s6_res.Text = "24" Then
                             s6_ok.Visible = True
@@ -856,12 +856,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 7
             If Not s7_full.Text = "" Then
-                info = waveinfo("codec", s7_full.Text, 24)
+                info = Main.waveinfo("codec", s7_full.Text, 24)
                 s7_form.Text = codecNames(CInt(info))
-                Stream7ChannelsLabel.Text = waveinfo("chan", s7_full.Text, 24)
-                s7_rate.Text = waveinfo("samplerate", s7_full.Text, 24)
-                s7_res.Text = waveinfo("depth", s7_full.Text, 24)
-                If waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (waveinfo("codec", s7_full.Text, 24) = "1" Or waveinfo("codec", s7_full.Text, 24) = "254") Then
+                Stream7ChannelsLabel.Text = Main.waveinfo("chan", s7_full.Text, 24)
+                s7_rate.Text = Main.waveinfo("samplerate", s7_full.Text, 24)
+                s7_res.Text = Main.waveinfo("depth", s7_full.Text, 24)
+                If Main.waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s7_full.Text, 24) = "1" Or Main.waveinfo("codec", s7_full.Text, 24) = "254") Then
                     If Stream7ChannelsLabel.Text = 1 Then
                         If s7_rate.Text = "48000" And s7_res.Text = "24" Then
                             Stream7OkIcon.Visible = True
@@ -881,12 +881,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 8
             If Not s8_full.Text = "" Then
-                info = waveinfo("codec", s8_full.Text, 24)
+                info = Main.waveinfo("codec", s8_full.Text, 24)
                 s8_form.Text = codecNames(CInt(info))
-                Stream8ChannelsLabel.Text = waveinfo("chan", s8_full.Text, 24)
-                s8_rate.Text = waveinfo("samplerate", s8_full.Text, 24)
-                s8_res.Text = waveinfo("depth", s8_full.Text, 24)
-                If waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (waveinfo("codec", s8_full.Text, 24) = "1" Or waveinfo("codec", s8_full.Text, 24) = "254") Then
+                Stream8ChannelsLabel.Text = Main.waveinfo("chan", s8_full.Text, 24)
+                s8_rate.Text = Main.waveinfo("samplerate", s8_full.Text, 24)
+                s8_res.Text = Main.waveinfo("depth", s8_full.Text, 24)
+                If Main.waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s8_full.Text, 24) = "1" Or Main.waveinfo("codec", s8_full.Text, 24) = "254") Then
                     If Stream8ChannelsLabel.Text = 1 Then
                         If s8_rate.Text = "48000" And s8_res.Text = "24" Then
                             Stream8OkIcon.Visible = True
@@ -1008,12 +1008,12 @@ Partial Public Class datacheck
             codecNames(55) = "MPEG-1 Layer III (MP3)"
             codecNames(254) = "PCM E"
 
-            info = waveinfo("codec", s1_full.Text, 24)
+            info = Main.waveinfo("codec", s1_full.Text, 24)
             s1_form.Text = codecNames(CInt(info))
-            s1_ch.Text = waveinfo("chan", s1_full.Text, 24)
-            s1_rate.Text = waveinfo("samplerate", s1_full.Text, 24)
-            s1_res.Text = waveinfo("depth", s1_full.Text, 24)
-            If waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (waveinfo("codec", s1_full.Text, 24) = "1" Or waveinfo("codec", s1_full.Text, 24) = "254") Then
+            s1_ch.Text = Main.waveinfo("chan", s1_full.Text, 24)
+            s1_rate.Text = Main.waveinfo("samplerate", s1_full.Text, 24)
+            s1_res.Text = Main.waveinfo("depth", s1_full.Text, 24)
+            If Main.waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s1_full.Text, 24) = "1" Or Main.waveinfo("codec", s1_full.Text, 24) = "254") Then
                 ' For 3D, stream 1 is limited to 1 to 6 channels, as in 4K, not 1 to 8 as in the
                 ' 2K film mode.
                 If s1_ch.Text > 0 And s1_ch.Text < 7 Then
@@ -1032,12 +1032,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 2
             If Not s2_full.Text = "" Then
-                info = waveinfo("codec", s2_full.Text, 24)
+                info = Main.waveinfo("codec", s2_full.Text, 24)
                 s2_form.Text = codecNames(CInt(info))
-                s2_ch.Text = waveinfo("chan", s2_full.Text, 24)
-                s2_rate.Text = waveinfo("samplerate", s2_full.Text, 24)
-                s2_res.Text = waveinfo("depth", s2_full.Text, 24)
-                If waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (waveinfo("codec", s2_full.Text, 24) = "1" Or waveinfo("codec", s2_full.Text, 24) = "254") Then
+                s2_ch.Text = Main.waveinfo("chan", s2_full.Text, 24)
+                s2_rate.Text = Main.waveinfo("samplerate", s2_full.Text, 24)
+                s2_res.Text = Main.waveinfo("depth", s2_full.Text, 24)
+                If Main.waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s2_full.Text, 24) = "1" Or Main.waveinfo("codec", s2_full.Text, 24) = "254") Then
                     If s2_ch.Text = 2 Or s2_ch.Text = 1 Then
                         If s2_rate.Text = "48000" And s2_res.Text = "24" Then
                             s2_ok.Visible = True
@@ -1057,12 +1057,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 3
             If Not s3_full.Text = "" Then
-                info = waveinfo("codec", s3_full.Text, 24)
+                info = Main.waveinfo("codec", s3_full.Text, 24)
                 s3_form.Text = codecNames(CInt(info))
-                s3_ch.Text = waveinfo("chan", s3_full.Text, 24)
-                s3_rate.Text = waveinfo("samplerate", s3_full.Text, 24)
-                s3_res.Text = waveinfo("depth", s3_full.Text, 24)
-                If waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (waveinfo("codec", s3_full.Text, 24) = "1" Or waveinfo("codec", s3_full.Text, 24) = "254") Then
+                s3_ch.Text = Main.waveinfo("chan", s3_full.Text, 24)
+                s3_rate.Text = Main.waveinfo("samplerate", s3_full.Text, 24)
+                s3_res.Text = Main.waveinfo("depth", s3_full.Text, 24)
+                If Main.waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s3_full.Text, 24) = "1" Or Main.waveinfo("codec", s3_full.Text, 24) = "254") Then
                     If s3_ch.Text = 2 Or s3_ch.Text = 1 Then
                         If s3_rate.Text = "48000" And s3_res.Text = "24" Then
                             s3_ok.Visible = True
@@ -1082,12 +1082,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 4
             If Not s4_full.Text = "" Then
-                info = waveinfo("codec", s4_full.Text, 24)
+                info = Main.waveinfo("codec", s4_full.Text, 24)
                 s4_form.Text = codecNames(CInt(info))
-                s4_ch.Text = waveinfo("chan", s4_full.Text, 24)
-                s4_rate.Text = waveinfo("samplerate", s4_full.Text, 24)
-                s4_res.Text = waveinfo("depth", s4_full.Text, 24)
-                If waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (waveinfo("codec", s4_full.Text, 24) = "1" Or waveinfo("codec", s4_full.Text, 24) = "254") Then
+                s4_ch.Text = Main.waveinfo("chan", s4_full.Text, 24)
+                s4_rate.Text = Main.waveinfo("samplerate", s4_full.Text, 24)
+                s4_res.Text = Main.waveinfo("depth", s4_full.Text, 24)
+                If Main.waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s4_full.Text, 24) = "1" Or Main.waveinfo("codec", s4_full.Text, 24) = "254") Then
                     If s4_ch.Text = 2 Or s4_ch.Text = 1 Then
                         If s4_rate.Text = "48000" And s4_res.Text = "24" Then
                             s4_ok.Visible = True
@@ -1107,12 +1107,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 5
             If Not s5_full.Text = "" Then
-                info = waveinfo("codec", s5_full.Text, 24)
+                info = Main.waveinfo("codec", s5_full.Text, 24)
                 s5_form.Text = codecNames(CInt(info))
-                s5_ch.Text = waveinfo("chan", s5_full.Text, 24)
-                s5_rate.Text = waveinfo("samplerate", s5_full.Text, 24)
-                s5_res.Text = waveinfo("depth", s5_full.Text, 24)
-                If waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (waveinfo("codec", s5_full.Text, 24) = "1" Or waveinfo("codec", s5_full.Text, 24) = "254") Then
+                s5_ch.Text = Main.waveinfo("chan", s5_full.Text, 24)
+                s5_rate.Text = Main.waveinfo("samplerate", s5_full.Text, 24)
+                s5_res.Text = Main.waveinfo("depth", s5_full.Text, 24)
+                If Main.waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s5_full.Text, 24) = "1" Or Main.waveinfo("codec", s5_full.Text, 24) = "254") Then
                     If s5_ch.Text = 1 Then
                         If s5_rate.Text = "48000" And s5_res.Text = "24" Then
                             s5_ok.Visible = True
@@ -1132,12 +1132,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 6
             If Not s6_full.Text = "" Then
-                info = waveinfo("codec", s6_full.Text, 24)
+                info = Main.waveinfo("codec", s6_full.Text, 24)
                 s6_form.Text = codecNames(CInt(info))
-                s6_ch.Text = waveinfo("chan", s6_full.Text, 24)
-                s6_rate.Text = waveinfo("samplerate", s6_full.Text, 24)
-                s6_res.Text = waveinfo("depth", s6_full.Text, 24)
-                If waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (waveinfo("codec", s6_full.Text, 24) = "1" Or waveinfo("codec", s6_full.Text, 24) = "254") Then
+                s6_ch.Text = Main.waveinfo("chan", s6_full.Text, 24)
+                s6_rate.Text = Main.waveinfo("samplerate", s6_full.Text, 24)
+                s6_res.Text = Main.waveinfo("depth", s6_full.Text, 24)
+                If Main.waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s6_full.Text, 24) = "1" Or Main.waveinfo("codec", s6_full.Text, 24) = "254") Then
                     If s6_ch.Text = 1 Then
                         If s6_rate.Text = "48000" And s6_res.Text = "24" Then
                             s6_ok.Visible = True
@@ -1157,12 +1157,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 7
             If Not s7_full.Text = "" Then
-                info = waveinfo("codec", s7_full.Text, 24)
+                info = Main.waveinfo("codec", s7_full.Text, 24)
                 s7_form.Text = codecNames(CInt(info))
-                Stream7ChannelsLabel.Text = waveinfo("chan", s7_full.Text, 24)
-                s7_rate.Text = waveinfo("samplerate", s7_full.Text, 24)
-                s7_res.Text = waveinfo("depth", s7_full.Text, 24)
-                If waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (waveinfo("codec", s7_full.Text, 24) = "1" Or waveinfo("codec", s7_full.Text, 24) = "254") Then
+                Stream7ChannelsLabel.Text = Main.waveinfo("chan", s7_full.Text, 24)
+                s7_rate.Text = Main.waveinfo("samplerate", s7_full.Text, 24)
+                s7_res.Text = Main.waveinfo("depth", s7_full.Text, 24)
+                If Main.waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s7_full.Text, 24) = "1" Or Main.waveinfo("codec", s7_full.Text, 24) = "254") Then
                     If Stream7ChannelsLabel.Text = 1 Then
                         If s7_rate.Text = "48000" And s7_res.Text = "24" Then
                             Stream7OkIcon.Visible = True
@@ -1182,12 +1182,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 8
             If Not s8_full.Text = "" Then
-                info = waveinfo("codec", s8_full.Text, 24)
+                info = Main.waveinfo("codec", s8_full.Text, 24)
                 s8_form.Text = codecNames(CInt(info))
-                Stream8ChannelsLabel.Text = waveinfo("chan", s8_full.Text, 24)
-                s8_rate.Text = waveinfo("samplerate", s8_full.Text, 24)
-                s8_res.Text = waveinfo("depth", s8_full.Text, 24)
-                If waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (waveinfo("codec", s8_full.Text, 24) = "1" Or waveinfo("codec", s8_full.Text, 24) = "254") Then
+                Stream8ChannelsLabel.Text = Main.waveinfo("chan", s8_full.Text, 24)
+                s8_rate.Text = Main.waveinfo("samplerate", s8_full.Text, 24)
+                s8_res.Text = Main.waveinfo("depth", s8_full.Text, 24)
+                If Main.waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s8_full.Text, 24) = "1" Or Main.waveinfo("codec", s8_full.Text, 24) = "254") Then
                     If Stream8ChannelsLabel.Text = 1 Then
                         If s8_rate.Text = "48000" And s8_res.Text = "24" Then
                             Stream8OkIcon.Visible = True
@@ -1273,12 +1273,12 @@ Partial Public Class datacheck
             codecNames(55) = "MPEG-1 Layer III (MP3)"
             codecNames(254) = "PCM E"
 
-            info = waveinfo("codec", s1_full.Text, 24)
+            info = Main.waveinfo("codec", s1_full.Text, 24)
             s1_form.Text = codecNames(CInt(info))
-            s1_ch.Text = waveinfo("chan", s1_full.Text, 24)
-            s1_rate.Text = waveinfo("samplerate", s1_full.Text, 24)
-            s1_res.Text = waveinfo("depth", s1_full.Text, 24)
-            If waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (waveinfo("codec", s1_full.Text, 24) = "1" Or waveinfo("codec", s1_full.Text, 24) = "254") Then
+            s1_ch.Text = Main.waveinfo("chan", s1_full.Text, 24)
+            s1_rate.Text = Main.waveinfo("samplerate", s1_full.Text, 24)
+            s1_res.Text = Main.waveinfo("depth", s1_full.Text, 24)
+            If Main.waveinfo("dateiformat", s1_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s1_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s1_full.Text, 24) = "1" Or Main.waveinfo("codec", s1_full.Text, 24) = "254") Then
                 ' For an MPEG-2 source, stream 1 is limited to 1 to 6 channels.
                 If s1_ch.Text > 0 And s1_ch.Text < 7 Then
                     If s1_rate.Text = "48000" And s1_res.Text = "24" Then
@@ -1296,12 +1296,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 2
             If Not s2_full.Text = "" Then
-                info = waveinfo("codec", s2_full.Text, 24)
+                info = Main.waveinfo("codec", s2_full.Text, 24)
                 s2_form.Text = codecNames(CInt(info))
-                s2_ch.Text = waveinfo("chan", s2_full.Text, 24)
-                s2_rate.Text = waveinfo("samplerate", s2_full.Text, 24)
-                s2_res.Text = waveinfo("depth", s2_full.Text, 24)
-                If waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (waveinfo("codec", s2_full.Text, 24) = "1" Or waveinfo("codec", s2_full.Text, 24) = "254") Then
+                s2_ch.Text = Main.waveinfo("chan", s2_full.Text, 24)
+                s2_rate.Text = Main.waveinfo("samplerate", s2_full.Text, 24)
+                s2_res.Text = Main.waveinfo("depth", s2_full.Text, 24)
+                If Main.waveinfo("dateiformat", s2_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s2_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s2_full.Text, 24) = "1" Or Main.waveinfo("codec", s2_full.Text, 24) = "254") Then
                     If s2_ch.Text = 2 Or s2_ch.Text = 1 Then
                         If s2_rate.Text = "48000" And s2_res.Text = "24" Then
                             s2_ok.Visible = True
@@ -1321,12 +1321,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 3
             If Not s3_full.Text = "" Then
-                info = waveinfo("codec", s3_full.Text, 24)
+                info = Main.waveinfo("codec", s3_full.Text, 24)
                 s3_form.Text = codecNames(CInt(info))
-                s3_ch.Text = waveinfo("chan", s3_full.Text, 24)
-                s3_rate.Text = waveinfo("samplerate", s3_full.Text, 24)
-                s3_res.Text = waveinfo("depth", s3_full.Text, 24)
-                If waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (waveinfo("codec", s3_full.Text, 24) = "1" Or waveinfo("codec", s3_full.Text, 24) = "254") Then
+                s3_ch.Text = Main.waveinfo("chan", s3_full.Text, 24)
+                s3_rate.Text = Main.waveinfo("samplerate", s3_full.Text, 24)
+                s3_res.Text = Main.waveinfo("depth", s3_full.Text, 24)
+                If Main.waveinfo("dateiformat", s3_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s3_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s3_full.Text, 24) = "1" Or Main.waveinfo("codec", s3_full.Text, 24) = "254") Then
                     If s3_ch.Text = 2 Or s3_ch.Text = 1 Then
                         If s3_rate.Text = "48000" And s3_res.Text = "24" Then
                             s3_ok.Visible = True
@@ -1346,12 +1346,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 4
             If Not s4_full.Text = "" Then
-                info = waveinfo("codec", s4_full.Text, 24)
+                info = Main.waveinfo("codec", s4_full.Text, 24)
                 s4_form.Text = codecNames(CInt(info))
-                s4_ch.Text = waveinfo("chan", s4_full.Text, 24)
-                s4_rate.Text = waveinfo("samplerate", s4_full.Text, 24)
-                s4_res.Text = waveinfo("depth", s4_full.Text, 24)
-                If waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (waveinfo("codec", s4_full.Text, 24) = "1" Or waveinfo("codec", s4_full.Text, 24) = "254") Then
+                s4_ch.Text = Main.waveinfo("chan", s4_full.Text, 24)
+                s4_rate.Text = Main.waveinfo("samplerate", s4_full.Text, 24)
+                s4_res.Text = Main.waveinfo("depth", s4_full.Text, 24)
+                If Main.waveinfo("dateiformat", s4_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s4_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s4_full.Text, 24) = "1" Or Main.waveinfo("codec", s4_full.Text, 24) = "254") Then
                     If s4_ch.Text = 2 Or s4_ch.Text = 1 Then
                         If s4_rate.Text = "48000" And s4_res.Text = "24" Then
                             s4_ok.Visible = True
@@ -1371,12 +1371,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 5
             If Not s5_full.Text = "" Then
-                info = waveinfo("codec", s5_full.Text, 24)
+                info = Main.waveinfo("codec", s5_full.Text, 24)
                 s5_form.Text = codecNames(CInt(info))
-                s5_ch.Text = waveinfo("chan", s5_full.Text, 24)
-                s5_rate.Text = waveinfo("samplerate", s5_full.Text, 24)
-                s5_res.Text = waveinfo("depth", s5_full.Text, 24)
-                If waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (waveinfo("codec", s5_full.Text, 24) = "1" Or waveinfo("codec", s5_full.Text, 24) = "254") Then
+                s5_ch.Text = Main.waveinfo("chan", s5_full.Text, 24)
+                s5_rate.Text = Main.waveinfo("samplerate", s5_full.Text, 24)
+                s5_res.Text = Main.waveinfo("depth", s5_full.Text, 24)
+                If Main.waveinfo("dateiformat", s5_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s5_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s5_full.Text, 24) = "1" Or Main.waveinfo("codec", s5_full.Text, 24) = "254") Then
                     If s5_ch.Text = 1 Then
                         If s5_rate.Text = "48000" And s5_res.Text = "24" Then
                             s5_ok.Visible = True
@@ -1396,12 +1396,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 6
             If Not s6_full.Text = "" Then
-                info = waveinfo("codec", s6_full.Text, 24)
+                info = Main.waveinfo("codec", s6_full.Text, 24)
                 s6_form.Text = codecNames(CInt(info))
-                s6_ch.Text = waveinfo("chan", s6_full.Text, 24)
-                s6_rate.Text = waveinfo("samplerate", s6_full.Text, 24)
-                s6_res.Text = waveinfo("depth", s6_full.Text, 24)
-                If waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (waveinfo("codec", s6_full.Text, 24) = "1" Or waveinfo("codec", s6_full.Text, 24) = "254") Then
+                s6_ch.Text = Main.waveinfo("chan", s6_full.Text, 24)
+                s6_rate.Text = Main.waveinfo("samplerate", s6_full.Text, 24)
+                s6_res.Text = Main.waveinfo("depth", s6_full.Text, 24)
+                If Main.waveinfo("dateiformat", s6_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s6_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s6_full.Text, 24) = "1" Or Main.waveinfo("codec", s6_full.Text, 24) = "254") Then
                     If s6_ch.Text = 1 Then
                         If s6_rate.Text = "48000" And s6_res.Text = "24" Then
                             s6_ok.Visible = True
@@ -1421,12 +1421,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 7
             If Not s7_full.Text = "" Then
-                info = waveinfo("codec", s7_full.Text, 24)
+                info = Main.waveinfo("codec", s7_full.Text, 24)
                 s7_form.Text = codecNames(CInt(info))
-                Stream7ChannelsLabel.Text = waveinfo("chan", s7_full.Text, 24)
-                s7_rate.Text = waveinfo("samplerate", s7_full.Text, 24)
-                s7_res.Text = waveinfo("depth", s7_full.Text, 24)
-                If waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (waveinfo("codec", s7_full.Text, 24) = "1" Or waveinfo("codec", s7_full.Text, 24) = "254") Then
+                Stream7ChannelsLabel.Text = Main.waveinfo("chan", s7_full.Text, 24)
+                s7_rate.Text = Main.waveinfo("samplerate", s7_full.Text, 24)
+                s7_res.Text = Main.waveinfo("depth", s7_full.Text, 24)
+                If Main.waveinfo("dateiformat", s7_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s7_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s7_full.Text, 24) = "1" Or Main.waveinfo("codec", s7_full.Text, 24) = "254") Then
                     If Stream7ChannelsLabel.Text = 1 Then
                         If s7_rate.Text = "48000" And s7_res.Text = "24" Then
                             Stream7OkIcon.Visible = True
@@ -1446,12 +1446,12 @@ Partial Public Class datacheck
             End If
             '################################################################################################ Sound 8
             If Not s8_full.Text = "" Then
-                info = waveinfo("codec", s8_full.Text, 24)
+                info = Main.waveinfo("codec", s8_full.Text, 24)
                 s8_form.Text = codecNames(CInt(info))
-                Stream8ChannelsLabel.Text = waveinfo("chan", s8_full.Text, 24)
-                s8_rate.Text = waveinfo("samplerate", s8_full.Text, 24)
-                s8_res.Text = waveinfo("depth", s8_full.Text, 24)
-                If waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (waveinfo("codec", s8_full.Text, 24) = "1" Or waveinfo("codec", s8_full.Text, 24) = "254") Then
+                Stream8ChannelsLabel.Text = Main.waveinfo("chan", s8_full.Text, 24)
+                s8_rate.Text = Main.waveinfo("samplerate", s8_full.Text, 24)
+                s8_res.Text = Main.waveinfo("depth", s8_full.Text, 24)
+                If Main.waveinfo("dateiformat", s8_full.Text, 24) = "RIFF" And Main.waveinfo("dateitype", s8_full.Text, 24) = "WAVE" And (Main.waveinfo("codec", s8_full.Text, 24) = "1" Or Main.waveinfo("codec", s8_full.Text, 24) = "254") Then
                     If Stream8ChannelsLabel.Text = 1 Then
                         If s8_rate.Text = "48000" And s8_res.Text = "24" Then
                             Stream8OkIcon.Visible = True

@@ -14,9 +14,9 @@ Partial Public Class mpeg2
         With dlg
             Select Case newdir
                 Case 0
-                    .SelectedPath = lastinputpath
+                    .SelectedPath = Main.lastinputpath
                 Case 1
-                    .SelectedPath = lastoutputpath
+                    .SelectedPath = Main.lastoutputpath
             End Select
             ' Only output mode offers the new-folder button, since an output target may not exist
             ' yet while an input folder must already hold the sources.
@@ -32,9 +32,9 @@ Partial Public Class mpeg2
                 ' picks.
                 Select Case newdir
                     Case 0
-                        lastinputpath = .SelectedPath
+                        Main.lastinputpath = .SelectedPath
                     Case 1
-                        lastoutputpath = .SelectedPath
+                        Main.lastoutputpath = .SelectedPath
                 End Select
             End If
         End With

@@ -262,7 +262,7 @@ Partial Public Class mpeg2
         Me.Close()
     End Sub
 
-    Private Sub mpeg2_load()
+    Private Sub mpeg2_load() Handles Me.Load
 
         ' Restores the saved window position from the user settings.
         Me.Location = My.Settings.mpeg2Position

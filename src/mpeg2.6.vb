@@ -518,10 +518,9 @@ Partial Public Class mpeg2
         For counter = 1 To 9
             If reelaktiv(counter) = True Then
                 step_dis.Text = "Reel " & counter & " Video wrapping..."
-                ' Every reel wraps the same pic_src file; only the output name and durationwrap
-                ' differ from reel to reel. This call passes 0 where the audio calls pass
-                ' Main.mxfmodus and atmos.
-                Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & localsourcename & "_Reel" & counter & ".M2V.mxf", pic_src.Text, 0, 0, beideaudio, enc_key.Text, 0, framerate.Text, durationwrap(counter), 0, 0)
+                ' Each reel wraps its own picture source (pic_src, pic_src2 ... pic_src9). This call
+                ' passes 0 where the audio calls pass Main.mxfmodus and atmos.
+                Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & localsourcename & "_Reel" & counter & ".M2V.mxf", Choose(counter, pic_src, pic_src2, pic_src3, pic_src4, pic_src5, pic_src6, pic_src7, pic_src8, pic_src9).Text, 0, 0, beideaudio, enc_key.Text, 0, framerate.Text, durationwrap(counter), 0, 0)
             End If
         Next counter
 

@@ -496,7 +496,7 @@ Partial Public Class mpeg2
     ''' There is no Handles clause, so this runs only if attached elsewhere with AddHandler. A
     ''' failed save is only traced, and the form still closes.
     ''' </summary>
-    Private Sub mpeg2_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub mpeg2_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             My.Settings.mpeg2Position = Me.Location
             My.Settings.Save()

@@ -11,7 +11,7 @@ Partial Public Class mpeg2
 
         ' VB's And does not short-circuit, so feature(5) is read on every toggle, including
         ' unchecking.
-        If reel5aktiv.Checked = True And feature(5) = "1" Then
+        If reel5aktiv.Checked = True And Main.feature(5) = "1" Then
             Bild_box5.Enabled = True
             Ton_box5.Enabled = True
         End If
@@ -32,7 +32,7 @@ Partial Public Class mpeg2
 
         ' feature(5) is read here even when the box is being unchecked, because And evaluates both
         ' sides.
-        If reel6aktiv.Checked = True And feature(5) = "1" Then
+        If reel6aktiv.Checked = True And Main.feature(5) = "1" Then
             Bild_box6.Enabled = True
             Ton_box6.Enabled = True
         End If
@@ -48,7 +48,7 @@ Partial Public Class mpeg2
     ''' </summary>
     Private Sub reel7aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel7aktiv.CheckedChanged
 
-        If reel7aktiv.Checked = True And feature(5) = "1" Then
+        If reel7aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box7.Enabled = True
             Ton_box7.Enabled = True
@@ -65,7 +65,7 @@ Partial Public Class mpeg2
     ''' </summary>
     Private Sub reel8aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel8aktiv.CheckedChanged
 
-        If reel8aktiv.Checked = True And feature(5) = "1" Then
+        If reel8aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box8.Enabled = True
             Ton_box8.Enabled = True
@@ -82,7 +82,7 @@ Partial Public Class mpeg2
     ''' </summary>
     Private Sub reel9aktiv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reel9aktiv.CheckedChanged
 
-        If reel9aktiv.Checked = True And feature(5) = "1" Then
+        If reel9aktiv.Checked = True And Main.feature(5) = "1" Then
 
             Bild_box9.Enabled = True
             Ton_box9.Enabled = True
@@ -228,7 +228,7 @@ Partial Public Class mpeg2
         ' The condition is evaluated on each click and not stored, so a change to professional or
         ' feature(3) applies to the next file chosen. Paths already picked keep the argument they
         ' were chosen with.
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src2, lfe_src2_chk, 2, 12)
         Else
             ' When either condition fails, lfe is picked with the same argument as the four
@@ -237,42 +237,42 @@ Partial Public Class mpeg2
         End If
     End Sub
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src3, lfe_src3_chk, 2, 20)
         Else
             dateiauswahlwave(lfe_src3, lfe_src3_chk, 1, 20)
         End If
     End Sub
     Private Sub Button38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src4, lfe_src4_chk, 2, 28)
         Else
             dateiauswahlwave(lfe_src4, lfe_src4_chk, 1, 28)
         End If
     End Sub
     Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button48.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src5, lfe_src5_chk, 2, 36)
         Else
             dateiauswahlwave(lfe_src5, lfe_src5_chk, 1, 36)
         End If
     End Sub
     Private Sub Button58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src6, lfe_src6_chk, 2, 44)
         Else
             dateiauswahlwave(lfe_src6, lfe_src6_chk, 1, 44)
         End If
     End Sub
     Private Sub Button68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button68.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src7, lfe_src7_chk, 2, 52)
         Else
             dateiauswahlwave(lfe_src7, lfe_src7_chk, 1, 52)
         End If
     End Sub
     Private Sub Button78_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button78.Click
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src8, lfe_src8_chk, 2, 60)
         Else
             dateiauswahlwave(lfe_src8, lfe_src8_chk, 1, 60)
@@ -280,7 +280,7 @@ Partial Public Class mpeg2
     End Sub
     Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button88.Click
         ' Reel 9 lfe is slot 8 × 8 + 4 = 68, whichever branch runs.
-        If professional = 1 And feature(3) = "1" Then
+        If Main.professional = 1 And Main.feature(3) = "1" Then
             dateiauswahlwave(lfe_src9, lfe_src9_chk, 2, 68)
         Else
             dateiauswahlwave(lfe_src9, lfe_src9_chk, 1, 68)

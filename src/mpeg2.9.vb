@@ -150,4 +150,14 @@ Partial Public Class mpeg2
 
     End Sub
 
+    ''' <summary>
+    ''' The channel identifier of a sound field, numbered as in the film forms: (reel - 1) * 8 +
+    ''' position, with l=1, r=2, c=3, lfe=4, lsr=5, rsr=6, lbsr=7, rbsr=8; any other name gives 0.
+    ''' </summary>
+    Public Function getchannelid(ByVal channame As String) As Integer
+        Dim position As Integer = Array.IndexOf(New String() {"l", "r", "c", "lfe", "lsr", "rsr", "lbsr", "rbsr"}, Split(channame, "_src")(0)) + 1
+        If position = 0 Or InStr(channame, "_src") = 0 Then Return 0
+        Return (Val(Mid(channame, InStr(channame, "_src") + 4) & "") - 1) * 8 + position
+    End Function
+
 End Class

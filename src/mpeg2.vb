@@ -102,14 +102,11 @@ Partial Public Class mpeg2
     ''' </summary>
     Dim maincontrol As Thread
     ''' <summary>
-    ''' Declared without bounds, so the array is Nothing until ReDim sizes it; reading Length or an
-    ''' element before that throws NullReferenceException. ReDim without Preserve also clears any
-    ''' earlier contents.
+    ''' One slot per channel identifier 1 to 72 (getchannelid), as in the film forms.
     ''' </summary>
-    Dim chanlist() As Integer
+    Dim chanlist(72) As Integer
     ''' <summary>
-    ''' Nothing until ReDim sizes it, the same as chanlist. Nothing in these declarations ties its
-    ''' length to chanlist's, so the code that sizes them has to keep the two in step.
+    ''' One flag per reel 1 to 9, as in the film forms.
     ''' </summary>
-    Dim roffset() As Boolean
+    Dim roffset(9) As Boolean
 End Class

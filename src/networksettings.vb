@@ -4,7 +4,7 @@ Imports System.Windows.Forms.Form
 
 Public Class networksettings
     Inherits System.Windows.Forms.Form
-    Public _Client As tcpCommClient
+    Public _Client As New tcpCommClient(AddressOf UpdateUI)
     Public randomstring As String
     Public msgbuffer As String
     Private readthread As Thread

@@ -73,8 +73,10 @@ Public Class recovery
             i += 1
         Loop
         file.Close()
-        If Microsoft.VisualBasic.Left(array(65), 10) = "reelcount=" Then
-            reelcount = Microsoft.VisualBasic.Right(array(65), Len(array(65)) - 10)
+        ' The film forms write reelcount= at line index 63 (2D, 2D 4K) or 72 (3D).
+        Dim rcline As Integer = If(Microsoft.VisualBasic.Right(array(0), 6) = "3dfilm", 72, 63)
+        If Microsoft.VisualBasic.Left(array(rcline), 10) = "reelcount=" Then
+            reelcount = Microsoft.VisualBasic.Right(array(rcline), Len(array(rcline)) - 10)
         Else
             MsgBox("Fehler im Aufbau der Datei!")
             Exit Sub
