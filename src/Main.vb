@@ -176,7 +176,7 @@ Partial Public Class Main
                 If language > 0 Then ChangeLanguage(language - 1)
             Else
                 language = 0
-                Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "language", language, Microsoft.Win32.RegistryValueKind.String)
+                Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "language", CStr(language), Microsoft.Win32.RegistryValueKind.String)
             End If
 
             'lade Regkey Einstellungen

@@ -120,7 +120,7 @@ Public Class networksettings
         Else
             Main.networkon = 0
         End If
-        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "network", Main.networkon, Microsoft.Win32.RegistryValueKind.String)
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "network", CStr(Main.networkon), Microsoft.Win32.RegistryValueKind.String)
         ' Save serverlist to registry
         If serverlist.Rows.Count <> 0 Then
             ' Generate string

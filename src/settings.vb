@@ -42,14 +42,15 @@ Public Class settings
         Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "version", Main.prgversion, RegistryValueKind.String)
         Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "mxfmode", Main.mxfmodus, RegistryValueKind.String)
         ' Booleans are stored as their text ("True"/"False") and converted back on load.
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "xyz", xyz.Checked, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "framealign", frameal.Checked, RegistryValueKind.String)
+        ' Mono's registry takes only text for RegistryValueKind.String, so the values are written as text.
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "xyz", CStr(xyz.Checked), RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "framealign", CStr(frameal.Checked), RegistryValueKind.String)
         Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "threads", Main.threads, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "temp_hold", Main.temp_hold, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "language", Main.language, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "quality", Main.quality, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "j2callow", Main.j2callow, RegistryValueKind.String)
-        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "dcpsign", Main.dcp_sign, RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "temp_hold", CStr(Main.temp_hold), RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "language", CStr(Main.language), RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "quality", CStr(Main.quality), RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "j2callow", CStr(Main.j2callow), RegistryValueKind.String)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "dcpsign", CStr(Main.dcp_sign), RegistryValueKind.String)
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
