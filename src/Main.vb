@@ -369,7 +369,8 @@ DemoKey:
         Dim strIn As String
 
         'Initialization
-        strIn = "öoäaüußs! "" § $ % & / ( ) = ? ' # + ~ * ` ´ ° ^ | < > . , ; } ] [ {  _"
+        ' "/" is kept: it separates the folders of a destination path on Linux.
+        strIn = "öoäaüußs! "" § $ % & ( ) = ? ' # + ~ * ` ´ ° ^ | < > . , ; } ] [ {  _"
 
         'Routine
         For iLsp = 1 To Len(strIn) Step 2

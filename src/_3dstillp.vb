@@ -185,16 +185,22 @@ Public Class _3dstillp
         pic_frames.Text = CInt(pic_duration.Value) * 24
     End Sub
 
+    ' The three handlers below only assign when the cleaned text differs. Mono's TextBox raises
+    ' TextChanged even when the same text is assigned again (seen on the second opening of the
+    ' form), so an unconditional assignment would recurse until the stack overflows.
     Private Sub film_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_name.TextChanged
-        film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
+        Dim cleaned As String = Main.SonderzeichenEntfernen(film_name.Text)
+        If cleaned <> film_name.Text Then film_name.Text = cleaned
     End Sub
 
     Private Sub film_erst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_erst.TextChanged
-        film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
+        Dim cleaned As String = Main.SonderzeichenEntfernen(film_erst.Text)
+        If cleaned <> film_erst.Text Then film_erst.Text = cleaned
     End Sub
 
     Private Sub dcp_dst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dcp_dst.TextChanged
-        dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
+        Dim cleaned As String = Main.spaceEntfernen(dcp_dst.Text)
+        If cleaned <> dcp_dst.Text Then dcp_dst.Text = cleaned
     End Sub
 
     ''' <summary>

@@ -1,0 +1,44 @@
+Imports System.Xml
+
+Public Class FilmTests
+    ''' <summary>Fills the 2D 2K form as a user does: picture folder, left and right WAV, destination, then Start.</summary>
+    Private Shared Function Build2K(ByVal pictures As String, ByVal left As String, ByVal right As String, ByVal destination As String) As List(Of String)
+        SeedSettings()
+        Dim main = StartMain()
+        Dim messages As New List(Of String)
+        RunModal(Sub() main.Button1_main.PerformClick(),
+                 Sub()
+                     Dim form = CType(WaitFor("_2dfilm"), _2dfilm)
+                     Type(form.film_name, "Test Film")
+                     Click(form.Button1) : Choose(pictures)
+                     Click(form.Button2) : Choose(left)
+                     Click(form.Button3) : Choose(right)
+                     Click(form.Button8) : Choose(destination)
+                     Click(form.cmd_start)
+                     messages.Add(Answer("Yes"))
+                     If messages(0).StartsWith(main.getmsg(16)) Then messages.Add(Answer(seconds:=300))
+                     WaitClosed(form)
+                 End Sub)
+        main.Close()
+        Return messages
+    End Function
+
+    <Fact>
+    Public Sub TwoDFilm2KBuildsADcpFromFramesAndSound()
+        Dim root = NewFolder("film2k")
+        Dim pictures = Frames(root & "/frames", "1998x1080", 3)
+        Dim out = NewFolder("film2k-out")
+        Dim messages = Build2K(pictures, Wav(root & "/l.wav", 3 / 24), Wav(root & "/r.wav", 3 / 24), out)
+        Assert.Equal(New String() {"Bereit zum erstellen des 2D DCP?", "DCP wurde erstellt..."}, messages.Select(Function(m) Split(m, vbCrLf)(0)))
+        Dim dcp = out & "/DCP"
+        Dim mxfs = Directory.GetFiles(dcp, "*.mxf")
+        Assert.Equal(2, mxfs.Length)
+        Dim cpl As New XmlDocument
+        cpl.Load(Directory.GetFiles(dcp, "CPL_*.xml").Single())
+        Dim picture = mxfs.Single(Function(f) IO.Path.GetFileName(f).StartsWith("v_"))
+        Assert.Contains(MxfValue(picture, "AssetUUID"), cpl.OuterXml)
+        Assert.Equal("3", MxfValue(picture, "ContainerDuration"))
+        Assert.True(File.Exists(dcp & "/ASSETMAP") Or File.Exists(dcp & "/ASSETMAP.xml"))
+        Assert.True(File.Exists(dcp & "/VOLINDEX") Or File.Exists(dcp & "/VOLINDEX.xml"))
+    End Sub
+End Class
