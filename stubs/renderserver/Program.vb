@@ -22,10 +22,8 @@
 '   "srvname"            -> the machine's name
 '   "threads"            -> Environment.ProcessorCount
 '   anything else        -> "unknown command"
-' "version", "srvname" and "threads" answer "auth error" until the connection has
-' passed authreply. The hash is computed by the program's own Main class (this
-' project references src/DigitalCinemaPackageCreator.vbproj), so it matches the
-' client's.
+' The hash is computed by the program's own Main class (this project references
+' src/DigitalCinemaPackageCreator.vbproj), so it matches the client's.
 
 Imports System.IO
 Imports System.Net
@@ -43,11 +41,6 @@ Module Program
     Private Const MaxPayload As Integer = 16 * 1024 * 1024
 
     Private ReadOnly LogLock As New Object()
-
-    Private Class Session
-        Public RandomString As String = ""
-        Public Authenticated As Boolean = False
-    End Class
 
     Function Main(ByVal args As String()) As Integer
         Dim port As Integer = DefaultPort
@@ -80,7 +73,7 @@ Module Program
             peer = client.Client.RemoteEndPoint.ToString()
         Catch
         End Try
-        Dim session As New Session()
+        Dim randomString As String = ""
         Try
             Using client
                 client.NoDelay = True
@@ -90,7 +83,7 @@ Module Program
                     Dim payload As Byte() = Nothing
                     If Not ReadFrame(stream, channel, payload) Then Exit Do
                     Dim request As String = Encoding.UTF8.GetString(payload)
-                    Dim reply As String = Answer(request, session)
+                    Dim reply As String = Answer(request, randomString)
                     WriteFrame(stream, CByte(channel), Encoding.UTF8.GetBytes(reply))
                     Log(peer & " ch" & channel & " """ & request & """ -> """ & reply & """")
                 Loop
@@ -100,36 +93,31 @@ Module Program
         End Try
     End Sub
 
-    Private Function Answer(ByVal request As String, ByVal session As Session) As String
+    ' randomString: the one the last authstart on this connection handed out
+    Private Function Answer(ByVal request As String, ByRef randomString As String) As String
         Dim parts As String() = request.Split("|"c)
         Select Case parts(0)
             Case "authstart"
-                session.RandomString = NewRandomString(16)
-                session.Authenticated = False
-                Return "authinfo|" & session.RandomString
+                randomString = NewRandomString(16)
+                Return "authinfo|" & randomString
             Case "authreply"
-                Dim expected As String = ""
-                If session.RandomString <> "" Then
-                    expected = DCPC.Main.MD5StringHash(DCPC.Main.EncryptString128Bit(session.RandomString, SharedSecret))
-                End If
-                session.RandomString = ""   ' one try per authstart
-                session.Authenticated = parts.Length = 2 AndAlso expected <> "" AndAlso
-                                        String.Equals(parts(1), expected, StringComparison.Ordinal)
-                Return If(session.Authenticated, "OK", "auth error")
-            Case "version", "srvname", "threads"
-                If Not session.Authenticated Then Return "auth error"
-                Select Case parts(0)
-                    Case "version" : Return ServerVersion()
-                    Case "srvname" : Return Environment.MachineName
-                    Case Else : Return Environment.ProcessorCount.ToString()
-                End Select
+                Dim ok As Boolean = randomString <> "" AndAlso parts.Length = 2 AndAlso
+                    parts(1) = DCPC.Main.MD5StringHash(DCPC.Main.EncryptString128Bit(randomString, SharedSecret))
+                randomString = ""   ' one try per authstart
+                Return If(ok, "OK", "auth error")
+            Case "version"
+                Return ServerVersion()
+            Case "srvname"
+                Return Environment.MachineName
+            Case "threads"
+                Return Environment.ProcessorCount.ToString()
             Case Else
                 Return "unknown command"
         End Select
     End Function
 
     Private Function ServerVersion() As String
-        Return GetType(Session).Assembly.GetName().Version.ToString(3)
+        Return GetType(Program).Assembly.GetName().Version.ToString(3)
     End Function
 
     Private Function NewRandomString(ByVal length As Integer) As String
