@@ -29,6 +29,7 @@ Public Class networksettings
         End If
 
         ' Fill serverlist
+        serverlist.Rows.Clear()
         For i = 0 To Main.netserverlist.Length - 1
             If Main.netserverlist(i) <> "" Then serverlist.Rows.Add(Main.netserverlist(i), "", "not checked", "")
         Next i
@@ -135,6 +136,7 @@ Public Class networksettings
         End If
         ' Save string to registry
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\DCPC", "serverlist", serverliststring, Microsoft.Win32.RegistryValueKind.String)
+        Main.netserverlist = Split(serverliststring, "|")
         Close()
     End Sub
 
