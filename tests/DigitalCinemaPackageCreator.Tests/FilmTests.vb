@@ -2,7 +2,7 @@ Imports System.Xml
 
 Public Class FilmTests
     ''' <summary>Fills the 2D 2K form as a user does: picture folder, left and right WAV, destination, then Start.</summary>
-    Private Shared Function Build2K(ByVal pictures As String, ByVal left As String, ByVal right As String, ByVal destination As String) As List(Of String)
+    Friend Shared Function Build2K(ByVal pictures As String, ByVal left As String, ByVal right As String, ByVal destination As String) As List(Of String)
         SeedSettings()
         Dim main = StartMain()
         Dim messages As New List(Of String)
