@@ -316,7 +316,7 @@ Public Class certificate
             Dim cert As New X509Certificate2
             Dim bytes() As Byte
             bytes = TextStringToByteArray(issuer)
-            cert.Import(bytes)
+            cert = New X509Certificate2(bytes)
 
             ' Entry 0 of the split name is skipped. CN, OU and O are expected as entries 1 to 3,
             ' so "dnQualifier=x, CN=c, OU=u, O=o" shows "CN=c", "OU=u" and "O=o". A comma inside a
@@ -345,7 +345,7 @@ Public Class certificate
             Dim cert_ca As New X509Certificate2
             Dim bytes() As Byte
             bytes = TextStringToByteArray(subject)
-            cert_ca.Import(bytes)
+            cert_ca = New X509Certificate2(bytes)
 
             parts = Split(cert_ca.Issuer, ",")
             Me.ca_cn_from.Text = parts(1).Trim(str)
@@ -372,7 +372,7 @@ Public Class certificate
             Dim cert_sign As New X509Certificate2
             Dim bytes() As Byte
             bytes = TextStringToByteArray(signer)
-            cert_sign.Import(bytes)
+            cert_sign = New X509Certificate2(bytes)
 
             parts = Split(cert_sign.Issuer, ",")
             Me.sign_cn_from.Text = parts(1).Trim(str)
