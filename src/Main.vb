@@ -359,7 +359,9 @@ DemoKey:
         Next
 
         'Return
-        SonderzeichenEntfernen = strText
+        ' Replace gives Nothing for ""; Mono raises TextChanged again for Text = Nothing on an empty box,
+        ' so the TextChanged handlers that call this would call themselves without end.
+        SonderzeichenEntfernen = If(strText, "")
 
     End Function
 
@@ -378,7 +380,7 @@ DemoKey:
         Next
 
         'Return
-        spaceEntfernen = strText
+        spaceEntfernen = If(strText, "")
 
     End Function
 
