@@ -43,7 +43,7 @@ Partial Public Class _2dfilm
     ''' values assigned in remotestart pass through this handler as well.
     ''' </summary>
     Private Sub film_name_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles film_name.TextChanged
-        If film_name.Text <> Main.SonderzeichenEntfernen(film_name.Text) Then film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
+        film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
     End Sub
 
     Private Sub film_bem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -51,7 +51,7 @@ Partial Public Class _2dfilm
     End Sub
 
     Private Sub film_erst_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles film_erst.TextChanged
-        If film_erst.Text <> Main.SonderzeichenEntfernen(film_erst.Text) Then film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
+        film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
     End Sub
 
     ''' <summary>
@@ -59,7 +59,7 @@ Partial Public Class _2dfilm
     ''' rdcp_dst. The file lookups above it still use rdcp_dst unchanged.
     ''' </summary>
     Private Sub dcp_dst_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dcp_dst.TextChanged
-        If dcp_dst.Text <> Main.spaceEntfernen(dcp_dst.Text) Then dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
+        dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
     End Sub
 
     ''' <summary>

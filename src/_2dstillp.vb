@@ -139,17 +139,17 @@ Public Class _2dstillp
     Private Sub film_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_name.TextChanged
         ' Assigning Text raises TextChanged again. The repeat stops once the cleaned text no
         ' longer changes.
-        If film_name.Text <> Main.SonderzeichenEntfernen(film_name.Text) Then film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
+        film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
     End Sub
     Private Sub film_bem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         film_bem.Text = Main.SonderzeichenEntfernen(film_bem.Text)
     End Sub
     Private Sub film_erst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_erst.TextChanged
-        If film_erst.Text <> Main.SonderzeichenEntfernen(film_erst.Text) Then film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
+        film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
     End Sub
 
     Private Sub dcp_dst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dcp_dst.TextChanged
-        If dcp_dst.Text <> Main.spaceEntfernen(dcp_dst.Text) Then dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
+        dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
     End Sub
     Private Sub ChangeLanguage(ByVal lang As Integer)
         Dim xmld As XmlDocument

@@ -136,7 +136,7 @@ Partial Public Class dcpwrapping
     Private Sub film_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_name.TextChanged
         ' Assigning Text raises TextChanged again when the value changed. The loop ends once the
         ' cleaned text comes back unchanged.
-        If film_name.Text <> Main.SonderzeichenEntfernen(film_name.Text) Then film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
+        film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
     End Sub
 
     Private Sub film_bem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -144,7 +144,7 @@ Partial Public Class dcpwrapping
     End Sub
 
     Private Sub film_erst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_erst.TextChanged
-        If film_erst.Text <> Main.SonderzeichenEntfernen(film_erst.Text) Then film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
+        film_erst.Text = Main.SonderzeichenEntfernen(film_erst.Text)
     End Sub
 
 
@@ -526,7 +526,7 @@ err:
     End Sub
 
     Private Sub dcp_dst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dcp_dst.TextChanged
-        If dcp_dst.Text <> Main.spaceEntfernen(dcp_dst.Text) Then dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
+        dcp_dst.Text = Main.spaceEntfernen(dcp_dst.Text)
     End Sub
 
     ''' <summary>

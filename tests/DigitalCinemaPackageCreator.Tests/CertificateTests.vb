@@ -49,10 +49,6 @@ Public Class CertificateTests
         Click(form.cmd_open_key) : Choose(certs & "/signer.key")
     End Sub
 
-    Private Shared Function Pixel(ByVal image As Image) As Color
-        Return CType(image, Bitmap).GetPixel(7, 2)
-    End Function
-
     <Fact>
     Public Sub CertificateWindowCreatesTheDatabaseAndShowsAnImportedChainAsValid()
         Dim certs = MakeChain("cert-chain")
@@ -68,18 +64,17 @@ Public Class CertificateTests
                      End Sub)
             Assert.True(File.Exists(Db))
             Dim shown As New List(Of String)
-            Dim status As Color
             Certificates(main, Sub(form)
                                    ImportChain(form, certs)
                                    Act(form, Sub()
                                                  shown.AddRange({form.root_cn_self.Text, form.root_cn_from.Text, form.ca_cn_self.Text, form.ca_cn_from.Text,
                                                                  form.sign_cn_self.Text, form.sign_cn_from.Text, form.key_ok.Text})
-                                                 status = Pixel(form.chain_chk.Image)
                                              End Sub)
                                End Sub)
             Assert.Equal({main.getmsg(62, "") & vbCrLf & vbCrLf, main.getmsg(66, "")}, messages)
             Assert.Equal({"CN=.hcert.root", "CN=.hcert.root", "CN=.hcert.ca", "CN=.hcert.root", "CN=CS.hcert.signer", "CN=.hcert.ca", main.getmsg(57, "")}, shown)
-            Assert.Equal(Pixel(Global.Digital_Cinema_Package_Creator.My.Resources.pic_ok), status)
+            ' The status icons are blank placeholders here: the chain's status is read as the DCP forms read it.
+            Assert.Equal(0, main.checkchain())
             main.Close()
         Finally
             File.Delete(Db)
