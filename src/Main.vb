@@ -358,8 +358,8 @@ DemoKey:
             strText = Replace(strText, Mid$(strIn, iLsp, 1), Mid$(strIn, iLsp + 1, 1))
         Next
 
-        'Return
-        SonderzeichenEntfernen = strText
+        'Return ("" for an empty text: Replace gives Nothing there, which Mono's TextBox.Text takes as a change, so the TextChanged handlers that call this would recurse)
+        SonderzeichenEntfernen = If(strText, "")
 
     End Function
 
@@ -377,8 +377,8 @@ DemoKey:
             strText = Replace(strText, Mid$(strIn, iLsp, 1), Mid$(strIn, iLsp + 1, 1))
         Next
 
-        'Return
-        spaceEntfernen = strText
+        'Return ("" for an empty text, as in SonderzeichenEntfernen)
+        spaceEntfernen = If(strText, "")
 
     End Function
 
