@@ -16,6 +16,9 @@ Partial Public Class _2d4kfilm
         ' file name, the first index into frames, and a flag. Indices are converted from text
         ' implicitly, so non-numeric values throw here.
         Dim i As Integer = data(0)
+        ' A resume starts each worker 5 frames before its saved index; below the first frame it
+        ' starts at 0.
+        If i < 0 Then i = 0
         While i <= data(1)
             ' Empty slots skip conversion and the frame counter, but still advance i and rewrite
             ' the progress file below.

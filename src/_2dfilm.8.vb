@@ -16,6 +16,9 @@ Partial Public Class _2dfilm
         ' The call covers frame indices data(0) through data(1) inclusive of row data(3); the
         ' strings are converted implicitly, so each must hold a number.
         Dim i As Integer = data(0)
+        ' A resume starts each worker 5 frames before its saved index; below the first frame it
+        ' starts at 0.
+        If i < 0 Then i = 0
         While i <= data(1)
             ' An empty entry means no frame, and it is skipped without counting toward progress,
             ' but the index is still written to the progress file below.

@@ -35,6 +35,9 @@ Partial Public Class _3dfilm
         If data(5) = "right" Then frames = frames_right
 
         anz = data(0)
+        ' A resume starts each worker 5 frames before its saved index; below the first frame it
+        ' starts at 0.
+        If anz < 0 Then anz = 0
 
         Do While anz <= data(1)
 
