@@ -18,13 +18,13 @@ Public Class FilmFormsTests
         RunModal(Sub() button(main).PerformClick(),
                  Sub()
                      Dim form = WaitFor(typeName)
+                     Dim bar = form.Controls.Find("ProgressBar1", True).Cast(Of ProgressBar).SingleOrDefault()
                      fill(form)
                      Click(CType(form.Controls.Find("cmd_start", True).Single(), Button))
                      messages.Add(Answer("Yes"))
-                     Dim bar = form.Controls.Find("ProgressBar1", True).Cast(Of ProgressBar).SingleOrDefault()
                      If messages(0).StartsWith("Bereit") Then
                          WaitFor("MessageBoxForm", 300)
-                         If bar IsNot Nothing Then value = bar.Value
+                         If bar IsNot Nothing Then Act(form, Sub() value = bar.Value)
                          messages.Add(Answer(seconds:=300))
                      End If
                      WaitClosed(form)
@@ -46,7 +46,7 @@ Public Class FilmFormsTests
     ''' duration, each PKL asset's hash and size match its file (found through the ASSETMAP), and
     ''' VOLINDEX is there. Returns the CPL.
     ''' </summary>
-    Friend Shared Function CheckDcp(ByVal dcp As String, ByVal reels As Integer, ByVal kinds As String()) As XmlDocument
+    Private Shared Function CheckDcp(ByVal dcp As String, ByVal reels As Integer, ByVal kinds As String()) As XmlDocument
         Dim cpl As New XmlDocument
         cpl.Load(Directory.GetFiles(dcp, "CPL_*.xml").Single())
         Dim ns As New XmlNamespaceManager(cpl.NameTable)
@@ -79,7 +79,7 @@ Public Class FilmFormsTests
     End Function
 
     ''' <summary>A tiny MPEG-2 video elementary stream: one sequence header (1920x1080, 24 fps) and count pictures.</summary>
-    Friend Shared Function M2v(ByVal path As String, ByVal count As Integer) As String
+    Private Shared Function M2v(ByVal path As String, ByVal count As Integer) As String
         Dim bytes As New List(Of Byte)({0, 0, 1, &HB3, &H78, &H4, &H38, &H32, &HFF, &HFF, &HE0, &H18})
         For i = 0 To count - 1
             bytes.AddRange({0, 0, 1, 0, CByte(i >> 2), CByte(((i And 3) << 6) Or &H8), &HFF, &HF8})
@@ -159,8 +159,7 @@ Public Class FilmFormsTests
     End Sub
 
     ''' <summary>The check icon's tag, whether Start is enabled, and the field's tooltip after a picker's media check.</summary>
-    Private Shared Function Verdict(ByVal form As Form, ByVal field As Control, ByVal chk As PictureBox) As String
-        Dim tip = CType(form.GetType().GetField("_InfoTT", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form), ToolTip)
+    Private Shared Function Verdict(ByVal form As Form, ByVal tip As ToolTip, ByVal field As Control, ByVal chk As PictureBox) As String
         Dim start = CType(form.Controls.Find("cmd_start", True).Single(), Button)
         Dim result = ""
         Act(form, Sub() result = CStr(chk.Tag) & "|" & start.Enabled & "|" & tip.GetToolTip(field))
@@ -180,12 +179,12 @@ Public Class FilmFormsTests
                  Sub()
                      Dim form = CType(WaitFor("_2dfilm"), _2dfilm)
                      Click(form.Button1) : Choose(wrongSize)
-                     verdicts.Add(Verdict(form, form.pic_src, form.pic_src_chk))
+                     verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
                      Click(form.Button1) : Choose(pictures)
                      Click(form.Button2) : Choose(wav16)
-                     verdicts.Add(Verdict(form, form.l_src, form.l_src_chk))
+                     verdicts.Add(Verdict(form, form.InfoTT, form.l_src, form.l_src_chk))
                      Click(form.Button2) : Choose(wav24)
-                     verdicts.Add(Verdict(form, form.l_src, form.l_src_chk))
+                     verdicts.Add(Verdict(form, form.InfoTT, form.l_src, form.l_src_chk))
                      ' A name and a destination typed and deleted again leave empty fields.
                      Type(form.film_name, "Test Film") : Type(form.film_name, "")
                      Type(form.dcp_dst, "/tmp") : Type(form.dcp_dst, "")
@@ -203,10 +202,14 @@ Public Class FilmFormsTests
         Assert.Equal("Bitte ausgabe Verzeichniss angeben!", message)
     End Sub
 
+    ''' <summary>
+    ''' The picture checks the other forms rest on: the 4K form refuses 2K frames, the 3D form a
+    ''' right eye of another (2K) size than the left eye, the MPEG2 form a file that is no MPEG stream.
+    ''' </summary>
     <Fact>
-    Public Sub TwoDFilm4KRefuses2KFramesAndMpeg2RefusesAFileThatIsNoMpegStream()
+    Public Sub FilmFormsRefusePicturesOfAnotherSizeOrKind()
         Dim root = NewFolder("hfilm-refuse")
-        Dim frames2k = Frames(root & "/frames", "1998x1080", 1)
+        Dim frames2k = Frames(root & "/frames", "1998x1080", 1), scope = Frames(root & "/scope", "2048x858", 1)
         Dim notMpeg = root & "/film.m2v"
         File.WriteAllBytes(notMpeg, {&H47, &H40, 0, &H10, 0, 0, 1, &HB3})
         SeedSettings()
@@ -216,7 +219,17 @@ Public Class FilmFormsTests
                  Sub()
                      Dim form = CType(WaitFor("_2d4kfilm"), _2d4kfilm)
                      Click(form.Button1) : Choose(frames2k)
-                     verdicts.Add(Verdict(form, form.pic_src, form.pic_src_chk))
+                     verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
+                     Click(form.cmd_cancel)
+                     WaitClosed(form)
+                 End Sub)
+        RunModal(Sub() main.Button2_main.PerformClick(),
+                 Sub()
+                     Dim form = CType(WaitFor("_3dfilm"), _3dfilm)
+                     Click(form.Button1) : Choose(frames2k)
+                     verdicts.Add(Verdict(form, form.InfoTT, form.picl_src, form.picl_src_chk))
+                     Click(form.Button92) : Choose(scope)
+                     verdicts.Add(Verdict(form, form.InfoTT, form.picr_src, form.picr_src_chk))
                      Click(form.cmd_cancel)
                      WaitClosed(form)
                  End Sub)
@@ -224,14 +237,17 @@ Public Class FilmFormsTests
                  Sub()
                      Dim form = CType(WaitFor("mpeg2"), mpeg2)
                      Click(form.Button1) : Choose(notMpeg)
-                     verdicts.Add(Verdict(form, form.pic_src, form.pic_src_chk))
+                     verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
                      Click(form.cmd_cancel)
                      WaitClosed(form)
                  End Sub)
         main.Close()
         Assert.StartsWith("nok|False|", verdicts(0))
         Assert.Contains("Resolution: 1998x1080", verdicts(0))
-        Assert.Equal("nok|False|File Info: unkown", verdicts(1))
+        Assert.StartsWith("ok|True|", verdicts(1))
+        Assert.StartsWith("nok|False|", verdicts(2))
+        Assert.Contains("Resolution: 2048x858", verdicts(2))
+        Assert.Equal("nok|False|File Info: unkown", verdicts(3))
     End Sub
 
     ''' <summary>
