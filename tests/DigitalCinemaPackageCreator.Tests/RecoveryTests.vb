@@ -17,7 +17,7 @@ Public Class RecoveryTests
     ''' finish (it can't be stopped in-process: its build thread runs under On Error Resume Next,
     ''' which swallows a thread abort), then its DCP folder is replaced by the copy.
     ''' </summary>
-    Private Shared Sub StartAndStop(ByVal main As Main, ByVal mainButton As Button, ByVal formName As String, ByVal pictureButtons As String(), ByVal pictures As String(), ByVal wav As String, ByVal destination As String, ByVal progress As Dictionary(Of String, Integer))
+    Private Shared Sub StartAndStop(ByVal main As Main, ByVal mainButton As Button, ByVal formName As String, ByVal pictureButtons As String(), ByVal pictures As String(), ByVal wav As String, ByVal destination As String, ByVal progress As Dictionary(Of String, Integer), ByVal frameLists As String())
         Dim dcp = destination & "/DCP"
         Dim crash = destination & "/DCP-at-stop"
         Dim form As Form = Nothing
@@ -35,19 +35,35 @@ Public Class RecoveryTests
                      Click(CType(control("cmd_start"), Button))
                      Answer("Yes")
                      Dim until = DateTime.Now.AddSeconds(120)
+                     Dim seen As New List(Of String)
                      While Not progress.All(Function(p) ProgressIndex(dcp & "/" & p.Key) >= p.Value)
-                         If DateTime.Now > until Then Throw New TimeoutException("the build did not get far enough")
+                         Dim now = String.Join(",", progress.Keys.Select(Function(k) ProgressIndex(dcp & "/" & k)))
+                         If seen.Count = 0 OrElse seen.Last().Split(" "c)(1) <> now Then seen.Add(DateTime.Now.ToString("HH:mm:ss.fff") & " " & now)
+                         If DateTime.Now > until Then Throw New TimeoutException("the build did not get far enough: " & String.Join(" / ", seen))
                          Thread.Sleep(10)
                      End While
                      CopyFolder(dcp, crash)
+                     ' The build need not do the rest: its frame lists are emptied, so its workers pass over
+                     ' the frames left and it ends at once.
+                     For Each list In frameLists
+                         Dim frames = CType(form.GetType().GetField(list).GetValue(form), Array)
+                         Array.Clear(frames, 0, frames.Length)
+                     Next
                      Answer(seconds:=300)
                      WaitClosed(form)
+                     BuildEnded(form)
                  End Sub)
         ' A new process would start with a new form.
         form.Dispose()
         main.Close()
         Directory.Delete(dcp, True)
         Directory.Move(crash, dcp)
+    End Sub
+
+    ''' <summary>Waits until the film form's build thread (which closes the form itself) has ended.</summary>
+    Private Shared Sub BuildEnded(ByVal film As Form)
+        Dim build = CType(film.GetType().GetField("maincontrol", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(film), Thread)
+        Assert.True(build.Join(TimeSpan.FromSeconds(30)), "the build thread did not end")
     End Sub
 
     ''' <summary>Copies the progress files first, then everything else; files that go away meanwhile are left out.</summary>
@@ -73,10 +89,16 @@ Public Class RecoveryTests
         Return folder
     End Function
 
-    ''' <summary>The frame index a worker's proc_thr file reports (-1 while there is none).</summary>
+    ''' <summary>
+    ''' The frame index a worker's proc_thr file reports (-1 while there is none). The file is
+    ''' read sharing write access: Mono keeps Windows' file sharing within a process, and a worker
+    ''' that can't rewrite its file while it is read here would die.
+    ''' </summary>
     Private Shared Function ProgressIndex(ByVal file As String) As Integer
         Try
-            Return CInt(Split(IO.File.ReadAllText(file), "=")(1))
+            Using r As New StreamReader(New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite Or FileShare.Delete))
+                Return CInt(Split(r.ReadToEnd(), "=")(1))
+            End Using
         Catch
             Return -1
         End Try
@@ -106,7 +128,10 @@ Public Class RecoveryTests
                          message = Answer(seconds:=300)
                          If form.Visible Then Click(form.cmd_cancel)
                          Dim film = OpenForms().FirstOrDefault(Function(f) f.GetType().Name.EndsWith("film"))
-                         If film IsNot Nothing Then WaitClosed(film)
+                         If film IsNot Nothing Then
+                             WaitClosed(film)
+                             BuildEnded(film)
+                         End If
                      Finally
                          done.Set()
                      End Try
@@ -143,7 +168,7 @@ Public Class RecoveryTests
         ' frames 5 and 13. (A resume restarts each worker 5 frames back and counts the progress bar
         ' down as far, which a film of a few frames only stands when the workers got this far.)
         StartAndStop(main, main.Button1_main, "_2dfilm", {"Button1"}, {pictures}, Wav(root & "/s.wav", 16 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 13}})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 13}}, {"frames"})
         Assert.True(File.Exists(dcp & "/proc_recovery.txt"))
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(Directory.GetFiles(dcp & "/temp_j2c_1").Length, 1, 15)
@@ -172,7 +197,7 @@ Public Class RecoveryTests
         ' 2 workers: thread 1 takes frames 0-6, thread 2 frames 7-13; stopped once they have done
         ' frames 5 and 12.
         StartAndStop(main, main.Button5_main, "_2d4kfilm", {"Button1"}, {pictures}, Wav(root & "/s.wav", 14 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 12}})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 12}}, {"frames"})
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(Directory.GetFiles(dcp & "/temp_j2c_1").Length, 1, 13)
 
@@ -193,7 +218,7 @@ Public Class RecoveryTests
         ' 2 threads: one worker per eye, each over frames 0-23. Stopped after the first frames, so
         ' the resume's 5-frame rewind reaches below frame 0.
         StartAndStop(main, main.Button2_main, "_3dfilm", {"Button1", "Button92"}, {pictures, pictures}, Wav(root & "/s.wav", 24 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_left_1.txt", 0}, {"proc_thr_right_1.txt", 0}})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_left_1.txt", 0}, {"proc_thr_right_1.txt", 0}}, {"frames_left", "frames_right"})
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(ProgressIndex(dcp & "/proc_thr_left_1.txt"), 0, 4)
 
