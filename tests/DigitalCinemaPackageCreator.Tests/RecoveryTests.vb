@@ -17,7 +17,7 @@ Public Class RecoveryTests
     ''' finish (it can't be stopped in-process: its build thread runs under On Error Resume Next,
     ''' which swallows a thread abort), then its DCP folder is replaced by the copy.
     ''' </summary>
-    Private Shared Sub StartAndStop(ByVal main As Main, ByVal mainButton As Button, ByVal formName As String, ByVal pictureButtons As String(), ByVal pictures As String(), ByVal wav As String, ByVal destination As String, ByVal progress As Dictionary(Of String, Integer), ByVal frameLists As String())
+    Private Shared Sub StartAndStop(ByVal main As Main, ByVal mainButton As Button, ByVal formName As String, ByVal pictureButtons As String(), ByVal pictures As String(), ByVal wav As String, ByVal destination As String, ByVal progress As Dictionary(Of String, Integer))
         Dim dcp = destination & "/DCP"
         Dim crash = destination & "/DCP-at-stop"
         Dim form As Form = Nothing
@@ -43,12 +43,6 @@ Public Class RecoveryTests
                          Thread.Sleep(10)
                      End While
                      CopyFolder(dcp, crash)
-                     ' The build need not do the rest: its frame lists are emptied, so its workers pass over
-                     ' the frames left and it ends at once.
-                     For Each list In frameLists
-                         Dim frames = CType(form.GetType().GetField(list).GetValue(form), Array)
-                         Array.Clear(frames, 0, frames.Length)
-                     Next
                      Answer(seconds:=300)
                      WaitClosed(form)
                      BuildEnded(form)
@@ -168,7 +162,7 @@ Public Class RecoveryTests
         ' frames 5 and 13. (A resume restarts each worker 5 frames back and counts the progress bar
         ' down as far, which a film of a few frames only stands when the workers got this far.)
         StartAndStop(main, main.Button1_main, "_2dfilm", {"Button1"}, {pictures}, Wav(root & "/s.wav", 16 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 13}}, {"frames"})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 13}})
         Assert.True(File.Exists(dcp & "/proc_recovery.txt"))
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(Directory.GetFiles(dcp & "/temp_j2c_1").Length, 1, 15)
@@ -197,7 +191,7 @@ Public Class RecoveryTests
         ' 2 workers: thread 1 takes frames 0-6, thread 2 frames 7-13; stopped once they have done
         ' frames 5 and 12.
         StartAndStop(main, main.Button5_main, "_2d4kfilm", {"Button1"}, {pictures}, Wav(root & "/s.wav", 14 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 12}}, {"frames"})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_1.txt", 5}, {"proc_thr_2.txt", 12}})
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(Directory.GetFiles(dcp & "/temp_j2c_1").Length, 1, 13)
 
@@ -218,7 +212,7 @@ Public Class RecoveryTests
         ' 2 threads: one worker per eye, each over frames 0-23. Stopped after the first frames, so
         ' the resume's 5-frame rewind reaches below frame 0.
         StartAndStop(main, main.Button2_main, "_3dfilm", {"Button1", "Button92"}, {pictures, pictures}, Wav(root & "/s.wav", 24 / 24), out,
-                     New Dictionary(Of String, Integer) From {{"proc_thr_left_1.txt", 0}, {"proc_thr_right_1.txt", 0}}, {"frames_left", "frames_right"})
+                     New Dictionary(Of String, Integer) From {{"proc_thr_left_1.txt", 0}, {"proc_thr_right_1.txt", 0}})
         Assert.Empty(Directory.GetFiles(dcp, "v_*.mxf"))
         Assert.InRange(ProgressIndex(dcp & "/proc_thr_left_1.txt"), 0, 4)
 
