@@ -68,8 +68,10 @@ Public Module Ui
 
     ''' <summary>Runs action on the thread that owns control and waits for it, unless it opens a modal window.</summary>
     Public Sub Act(ByVal control As Control, ByVal action As Action, Optional ByVal wait As Boolean = True)
-        Dim result = control.BeginInvoke(action)
-        If wait Then control.EndInvoke(result)
+        ' Through the control's window: a control on a tab page not shown yet has no handle of its own.
+        Dim owner As Control = If(control.FindForm(), control)
+        Dim result = owner.BeginInvoke(action)
+        If wait Then owner.EndInvoke(result)
     End Sub
 
     ''' <summary>Clicks a button; the click may open a modal window, so it isn't waited for.</summary>
