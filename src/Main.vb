@@ -714,6 +714,7 @@ DemoKey:
 
         While reel_count <= reels
 
+            dcp_uuid = "1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111"
             dcp_uuid_get = kmuuidgen(dcp_uuid)
             obuid(reel_count) = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
             Dim videomxfinfo As New FileInfo(videomxffilename(filmname, outputdir, reel_count, videomxf, codec))
@@ -1378,6 +1379,20 @@ DemoKey:
 
 
     End Function
+
+    ''' <summary>
+    ''' Carries out an update of a window's control (a property set with CallType.Let, or a method
+    ''' call with CallType.Method) on the thread that owns the window, and waits for it. The build
+    ''' and encoding threads update their windows through it: Windows hands such calls to the
+    ''' window's thread itself, Mono carries them out on the calling thread, where libgdiplus breaks.
+    ''' </summary>
+    Public Shared Sub windowupdate(ByVal ctl As Control, ByVal member As String, ByVal kind As CallType, ByVal ParamArray args() As Object)
+        If ctl.InvokeRequired Then
+            ctl.Invoke(New Action(Of Control, String, CallType, Object())(AddressOf windowupdate), ctl, member, kind, args)
+        Else
+            CallByName(ctl, member, kind, args)
+        End If
+    End Sub
 
     Public Shared Function MD5StringHash(ByVal strString As String) As String
 

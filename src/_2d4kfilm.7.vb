@@ -58,7 +58,7 @@ Partial Public Class _2d4kfilm
         ' On resume the whole audio, subtitle and recovery-file section is skipped. The state
         ' comes from the rcv_ fields, which must be filled before this call.
         If recovery(0) = 1 Then ' recovery mode
-            Me.Activate()
+            Main.windowupdate(Me, "Activate", CallType.Method)
             fertig = 1 ' only second start
             ' Assigning an array variable shares the reference. videotrack and rcv_reelaktiv are
             ' then the same array.
@@ -77,21 +77,21 @@ Partial Public Class _2d4kfilm
         Else ' normal start, not recovery.
             ' The key is uppercased before it is used or saved, so a resume reuses the same text.
             If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked Then
-                enc_key.Text = Main.toupperchar(enc_key.Text)
+                Main.windowupdate(enc_key, "Text", CallType.Let, Main.toupperchar(enc_key.Text))
             End If
 
             'release name and film name must not be empty!
             If film_name.Text = "" Then
                 ' film_name also feeds fullfilename and so every output file name.
-                film_name.Text = "A Film"
+                Main.windowupdate(film_name, "Text", CallType.Let, "A Film")
             End If
 
             If film_bem.Text = "" Then
-                film_bem.Text = "A Film"
+                Main.windowupdate(film_bem, "Text", CallType.Let, "A Film")
             End If
 
             If film_erst.Text = "" Then
-                film_erst.Text = "none"
+                Main.windowupdate(film_erst, "Text", CallType.Let, "none")
             End If
 
 
@@ -417,10 +417,10 @@ Partial Public Class _2d4kfilm
                     ' and put some create blank audio.
 
                     If Main.feature(3) = "1" And (channel(reel) = 7 Or channel(reel) = 8) Then
-                        step_dis.Text = "Reel " & reel & " Creating blank track for 7.1..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Creating blank track for 7.1...")
                         Main.make_black_wav_file(dcp_dst.Text & "\DCP\temp\blankaudio.wav", wavlen_tmp, 48)
                     End If
-                    step_dis.Text = "Reel " & reel & " Audio Wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Audio Wrapping...")
                     Select Case reel
                         Case 1
 
@@ -709,7 +709,7 @@ Partial Public Class _2d4kfilm
             Loop
 
 
-            ProgressBar1.Value = 10
+            Main.windowupdate(ProgressBar1, "Value", CallType.Let, 10)
 
             'SUBPROC------------------------------------------------------------------------------
 
@@ -756,7 +756,7 @@ Partial Public Class _2d4kfilm
                         ' always named SUB_<name>_Reel<n>.xml in the DCP folder.
                         If work <> "" Then
 
-                            step_dis.Text = "Reel " & reel & " Subtitle processing..."
+                            Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Subtitle processing...")
                             ' CopyFile without overwrite raises if the target already exists. On
                             ' Error Resume Next then continues, and the existing copy is the one
                             ' parsed.
@@ -1055,7 +1055,7 @@ Partial Public Class _2d4kfilm
         ' Video ---------------------------------------------------------------------------------------------
 
 
-        step_dis.Text = "Video calculating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "Video calculating...")
 
 
         ' Creating Video wrapping -------------------------------------------------------------
@@ -1208,7 +1208,7 @@ Partial Public Class _2d4kfilm
                 ' from its source folder, whatever its own filetype is.
                 If Not filetype(1) = ".J2C" And Not filetype(1) = ".j2c" Then
 
-                    step_dis.Text = "Reel " & reel & " J2K Video compressing..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " J2K Video compressing...")
 
 
                     'J2KVideopreprocessing ------------------------------------------------------------------------
@@ -2116,7 +2116,7 @@ Partial Public Class _2d4kfilm
 
                     End If
 
-                    step_dis.Text = "Reel " & reel & " Video wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Video wrapping...")
 
                     ' The video wrap reads the encoded frames from the temp folder and passes the
                     ' same length value as the audio wrap.
@@ -2125,13 +2125,13 @@ Partial Public Class _2d4kfilm
 
                     ' With temp_hold set, the encoded frames stay on disk.
                     If Main.temp_hold = False Then
-                        step_dis.Text = "Reel " & reel & " Deleting temp files..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Deleting temp files...")
                         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP\temp_j2c_" & reel, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     End If
 
                 Else
 
-                    step_dis.Text = "Reel " & reel & " Video wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Video wrapping...")
                     Dim pic_src_abfrage As String
                     Select Case reel
                         Case 1
@@ -2177,13 +2177,13 @@ Partial Public Class _2d4kfilm
 
         'END of proc.    -------------------------------------------------------------------------
         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP\temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
-        ProgressBar1.Value = 92
-        step_dis.Text = "DCP Metadata creating..."
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 92)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP Metadata creating...")
 
 
         ' On resume, reelcount, the timecodes and the subtitle flags come from the rcv_ data.
         Main.mkasset("2D", dcp_dst.Text, fullfilename, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, reelcount, reeltimecodeneed_video, reeltimecodeneed_audio, subneeded, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
-        ProgressBar1.Value = 100
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 100)
         ' J2C runs never write recovery or progress files, so cleanup is skipped for them.
         If Main.temp_hold = False And Not filetype(1) = ".J2C" And Not filetype(1) = ".j2c" Then
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text & "\DCP\proc_recovery.txt")
@@ -2234,7 +2234,7 @@ Partial Public Class _2d4kfilm
 
         End If
 
-        step_dis.Text = "DCP finished"
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")
 
         ' The key file is made under the same condition that set key to "1".
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked Then
@@ -2245,19 +2245,19 @@ Partial Public Class _2d4kfilm
         End If
 
 
-        Me.Enabled = True
-        Me.step_dis.Text = "n/a"
-        Me.frame_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(Me.step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(Me.frame_dis, "Text", CallType.Let, "--")
         ' The form closes only on success. The ausgang path leaves it open.
-        Close()
+        Main.windowupdate(Me, "Close", CallType.Method)
 
         Exit Sub
 ' Reached only from the channel check. It resets the display fields as on success but leaves the
 ' form open.
 ausgang:
-        Me.Enabled = True
-        Me.step_dis.Text = "n/a"
-        Me.frame_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(Me.step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(Me.frame_dis, "Text", CallType.Let, "--")
 
 
     End Sub

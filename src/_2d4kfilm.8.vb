@@ -25,13 +25,13 @@ Partial Public Class _2d4kfilm
             If Not frames(data(3), i) = "" Then
                 ' This counter is never reset in this method, so it keeps counting across calls
                 ' and must be zeroed before a new run.
-                status_cur_frame = status_cur_frame + 1
-                frame_dis.Text = status_cur_frame & " / " & status_all_frame
+                Threading.Interlocked.Increment(status_cur_frame)
+                Main.windowupdate(frame_dis, "Text", CallType.Let, status_cur_frame & " / " & status_all_frame)
 
                 ' Maps progress onto 10..70 of the bar. For example, 300 of 1200 frames gives 60 /
                 ' 1200 * 300 = 15, so the value is 25. status_all_frame must be nonzero, or the
                 ' division yields Infinity and CInt throws.
-                ProgressBar1.Value = CInt(10 + Math.Round((60 / status_all_frame * status_cur_frame), 0))
+                Main.windowupdate(ProgressBar1, "Value", CallType.Let, CInt(10 + Math.Round((60 / status_all_frame * status_cur_frame), 0)))
                 ' data(4) is text compared against Boolean, so it must convert to one, such as
                 ' "True" or "False"; other text throws an InvalidCastException.
                 Select Case data(4)

@@ -65,7 +65,7 @@ Partial Public Class _2dfilm
         ' remaining state comes from the rcv_ fields. The jump skips audio wrapping, subtitle
         ' copying and writing proc_recovery.txt, all of which run before that file is written.
         If recovery(0) = 1 Then
-            Call Me.Activate()
+            Main.windowupdate(Me, "Activate", CallType.Method)
 
             rec_inprogress = True
             reel_is_active = rcv_reelaktiv
@@ -80,20 +80,20 @@ Partial Public Class _2dfilm
         End If
         ' The key is upper-cased only on a fresh run; the resume path jumps past this line.
         If Main.professional = 1 And System.Convert.ToString(Main.feature(1)) = "1" And enc_aktiv.Checked = True Then
-            enc_key.Text = Main.toupperchar(enc_key.Text)
+            Main.windowupdate(enc_key, "Text", CallType.Let, Main.toupperchar(enc_key.Text))
         End If
         ' film_name feeds framepath, which names every MXF, the subtitle copies and the
         ' filmdateiname entry. An empty name becomes "A Film" first.
         If film_name.Text = "" Then
-            film_name.Text = "A Film"
+            Main.windowupdate(film_name, "Text", CallType.Let, "A Film")
         End If
 
         If film_bem.Text = "" Then
-            film_bem.Text = "A Film"
+            Main.windowupdate(film_bem, "Text", CallType.Let, "A Film")
         End If
 
         If film_erst.Text = "" Then
-            film_erst.Text = "none"
+            Main.windowupdate(film_erst, "Text", CallType.Let, "none")
         End If
 
         Dim audio_channels(9) As Integer
@@ -338,10 +338,10 @@ Partial Public Class _2dfilm
                 ' path in DCP\temp. It is deleted after the reel is wrapped, so every 7.1 reel
                 ' gets a fresh one.
                 If System.Convert.ToString(Main.feature(3)) = "1" And (audio_channels(i) = 7 Or audio_channels(i) = 8) Then
-                    step_dis.Text = "Reel " + System.Convert.ToString(i) + " Creating blank track for 7.1..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Creating blank track for 7.1...")
                     Main.make_black_wav_file(dcp_dst.Text + "\DCP\temp\blankaudio.wav", audiolen, "48")
                 End If
-                step_dis.Text = "Reel " + System.Convert.ToString(i) + " Audio Wrapping..."
+                Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Audio Wrapping...")
 
                 If i = 1 Then
                     ' Six channels or fewer: only the last field of each layout is tested. A
@@ -639,7 +639,7 @@ Partial Public Class _2dfilm
 
         ' Progress is set at fixed points: 10 after audio wrapping, 92 after picture wrapping, 100
         ' after metadata.
-        ProgressBar1.Value = 10
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 10)
 
         ' Subtitles are handled only in professional mode with feature 4. Otherwise no subtitle
         ' file is copied and subs_av stays all zero below.
@@ -667,7 +667,7 @@ Partial Public Class _2dfilm
                     End If
                     If filepath_sub(i) <> "" Then
 
-                        step_dis.Text = "Reel " + System.Convert.ToString(i) + " Subtitle processing..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Subtitle processing...")
                         ' The subtitle XML is copied into the package first and then the copy is
                         ' parsed, so fonts are read from the file that ships.
                         My.Computer.FileSystem.CopyFile(filepath_sub(i), dcp_dst.Text + "\DCP\" + "SUB_" + framepath + "_Reel" + System.Convert.ToString(i) + ".xml")
@@ -926,7 +926,7 @@ Partial Public Class _2dfilm
 ' count and framepath already restored.
 skipdcp:
         'Video re-reading and calculating
-        step_dis.Text = "Video calculating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "Video calculating...")
 
         Dim reel_frames(9) As Integer
         Dim frames_for_thread(9) As Integer
@@ -1041,7 +1041,7 @@ skipdcp:
             ' The loop counter is advanced by hand below so a resume can start at any reel.
             If reel_is_active(i) = True Then
                 If file_type(1) <> ".J2C" And file_type(1) <> ".j2c" Then
-                    step_dis.Text = "Reel " + System.Convert.ToString(i) + " J2K Video compressing..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " J2K Video compressing...")
 
                     ' Only the saved reel uses the recovery ranges. Later reels start fresh with
                     ' their own temp_j2c folder.
@@ -1915,7 +1915,7 @@ skipdcp:
 
                 End If
 
-                step_dis.Text = "Reel " + System.Convert.ToString(i) + " Video wrapping..."
+                Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Video wrapping...")
 
                 ' The J2C test is again on reel 1. With J2C input every reel is wrapped from its
                 ' own source folder.
@@ -1951,7 +1951,7 @@ skipdcp:
 
                     ' If temp_hold is anything but 0, the compressed frames are kept on disk.
                     If Main.temp_hold = 0 Then
-                        step_dis.Text = "Reel " + System.Convert.ToString(i) + " Deleting temp files..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Deleting temp files...")
                         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text + "\DCP\temp_j2c_" + System.Convert.ToString(i), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     End If
 
@@ -1964,15 +1964,15 @@ skipdcp:
         ' Removes DCP\temp; in this method it only ever holds the blank 7.1 track.
         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text + "\DCP\temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-        ProgressBar1.Value = 92
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 92)
 
-        step_dis.Text = "DCP Metadata creating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP Metadata creating...")
 
         ' Metadata uses reel_count, the nine timecode pairs and subs_av, either built above or
         ' restored on resume.
         Call Main.mkasset("2D", dcp_dst.Text, framepath, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, reel_count, reeltimecode_video, reeltimecode_audio, subs_av, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
 
-        ProgressBar1.Value = 100
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 100)
 
         ' Cleanup runs only when temp files are not held and the input was compressed; the
         ' recovery and reel files are only written for compressed input. proc_thr files are
@@ -2011,7 +2011,7 @@ skipdcp:
                 End If
             Next
         End If
-        step_dis.Text = "DCP finished"
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")
 
         ' The key file is produced under the same three conditions that set encrypt.
         If Main.professional = 1 And System.Convert.ToString(Main.feature(1)) = "1" And enc_aktiv.Checked = True Then
@@ -2020,20 +2020,20 @@ skipdcp:
         Else
             MsgBox(Main.getmsg(12, ""))
         End If
-        Me.Enabled = True
-        step_dis.Text = "n/a"
-        frame_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(frame_dis, "Text", CallType.Let, "--")
 
         ' Only the success path closes the form; the break path leaves it open and enabled.
-        Me.Close()
+        Main.windowupdate(Me, "Close", CallType.Method)
         Return
 
 ' Reached when a reel has too many channels for the current mode. Nothing has been created on disk
 ' at that point.
 break:
-        Me.Enabled = True
-        step_dis.Text = "n/a"
-        frame_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(frame_dis, "Text", CallType.Let, "--")
 
         Return
 

@@ -23,11 +23,11 @@ Partial Public Class _2dfilm
             ' An empty entry means no frame, and it is skipped without counting toward progress,
             ' but the index is still written to the progress file below.
             If frames(data(3), i) <> "" Then
-                status_cur_frame = status_cur_frame + 1
-                frame_dis.Text = status_cur_frame & " / " & status_all_frame
+                Threading.Interlocked.Increment(status_cur_frame)
+                Main.windowupdate(frame_dis, "Text", CallType.Let, status_cur_frame & " / " & status_all_frame)
                 ' Conversion fills the bar from 10 to 70. For example, 50 of 200 frames gives 10 +
                 ' Round(15) = 25.
-                ProgressBar1.Value = 10 + Math.Round(60 / status_all_frame * status_cur_frame, 0)
+                Main.windowupdate(ProgressBar1, "Value", CallType.Let, 10 + Math.Round(60 / status_all_frame * status_cur_frame, 0))
                 ' data(4) arrives as a string and is compared against Boolean literals, so only
                 ' text that converts to True or False selects a mode. It is passed to maketif as 1
                 ' or 0.
@@ -42,18 +42,18 @@ Partial Public Class _2dfilm
                         Main.maketif(frames(data(3), i), dcp_dst.Text + "\DCP\temp\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".tif", 1)
                 End Select
 
-                ' Only 24, 25, 30 and 50 produce a .j2c. The first two pass 24 and the last two
-                ' pass 48, so 25 and 50 do not reach make_j2c_file as given.
+                ' Only 24, 25, 30, 48 and 50 produce a .j2c. The first two pass 24 and the last three
+                ' pass 48, so 25, 30 and 50 do not reach make_j2c_file as given.
                 If framerate.Text = "24" Or framerate.Text = "25" Then
                     ' Output goes to a folder per row, temp_j2c_ followed by data(3), so rows
                     ' never share a .j2c path.
                     Main.make_j2c_file(dcp_dst.Text + "\DCP\temp\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".tif", dcp_dst.Text + "\DCP\temp_j2c_" + data(3) + "\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".j2c", Main.quality, 24, "2K")
                 End If
-                If framerate.Text = "30" Or framerate.Text = "50" Then
+                If framerate.Text = "30" Or framerate.Text = "48" Or framerate.Text = "50" Then
                     Main.make_j2c_file(dcp_dst.Text + "\DCP\temp\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".tif", dcp_dst.Text + "\DCP\temp_j2c_" + data(3) + "\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".j2c", Main.quality, 48, "2K")
                 End If
                 ' The TIFF is deleted after encoding whatever the frame rate, so a rate outside
-                ' the four above leaves neither file for that frame.
+                ' the five above leaves neither file for that frame.
                 My.Computer.FileSystem.DeleteFile(dcp_dst.Text + "\DCP\temp\" + Replace(Path.GetFileName(frames(data(3), i)), Path.GetExtension(frames(data(3), i)), "") + ".tif")
             End If
 

@@ -71,7 +71,7 @@ Partial Public Class _3dfilm
         ' A resume takes all per-reel state from the rcv_ fields and skips audio wrapping,
         ' subtitle copying and rewriting proc_recovery.txt, going straight to video.
         If recovery(0) = 1 Then
-            Me.Activate()
+            Main.windowupdate(Me, "Activate", CallType.Method)
             ' restartvalue only changes handling of the reel numbered recovery(2); later reels run
             ' as on a fresh start.
             restartvalue = True
@@ -87,18 +87,18 @@ Partial Public Class _3dfilm
             ' The key is uppercased before it is used for the MXF files and before it is written
             ' to the recovery file.
             If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
-                enc_key.Text = Main.toupperchar(enc_key.Text)
+                Main.windowupdate(enc_key, "Text", CallType.Let, Main.toupperchar(enc_key.Text))
             End If
             ' The defaults ensure the file name and the metadata fields are never empty, and ef is
             ' derived after them.
             If film_name.Text = "" Then
-                film_name.Text = "A Film"
+                Main.windowupdate(film_name, "Text", CallType.Let, "A Film")
             End If
             If film_bem.Text = "" Then
-                film_bem.Text = "A Film"
+                Main.windowupdate(film_bem, "Text", CallType.Let, "A Film")
             End If
             If film_erst.Text = "" Then
-                film_erst.Text = "none"
+                Main.windowupdate(film_erst, "Text", CallType.Let, "none")
             End If
 
             ' Each reel owns eight chanlist entries: reel n uses 8(n-1)+1 .. 8n, so reel 3 uses
@@ -341,11 +341,11 @@ Partial Public Class _3dfilm
                     ' after the reel's audio wrap. The next reel therefore never reuses a file of
                     ' the wrong length.
                     If Main.feature(3) = "1" And (subs(countdd) = 7 Or subs(countdd) = 8) Then
-                        step_dis.Text = "Reel " & countdd & " Creating blank track for 7.1..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & countdd & " Creating blank track for 7.1...")
                         Main.make_black_wav_file(dcp_dst.Text & "\DCP\temp\blankaudio.wav", audion1, 48)
                     End If
 
-                    step_dis.Text = "Reel " & countdd & " Audio Wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & countdd & " Audio Wrapping...")
                     Select Case countdd
                         Case 1
                             ' The layout is chosen by the highest filled field. Rs gives 6 paths,
@@ -521,7 +521,7 @@ Partial Public Class _3dfilm
                 countdd = countdd + 1
             End While
 
-            ProgressBar1.Value = 10
+            Main.windowupdate(ProgressBar1, "Value", CallType.Let, 10)
 
             ' Subtitles are handled only with the professional flag and feature(4). The same test
             ' sets subcheck below, so SUB files exist exactly where subcheck tells mkasset to
@@ -551,7 +551,7 @@ Partial Public Class _3dfilm
                                 subb = sub_src9.Text
                         End Select
                         If subb <> "" Then
-                            step_dis.Text = "Reel " & ccoputil & " Subtitle processing..."
+                            Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & ccoputil & " Subtitle processing...")
                             ' This copies without overwrite. If SUB_..._ReelN.xml already exists,
                             ' the call fails and the parsing below reads the file already there.
                             My.Computer.FileSystem.CopyFile(subb, dcp_dst.Text & "\DCP\SUB_" & ef & "_Reel" & ccoputil & ".xml")
@@ -799,7 +799,7 @@ Partial Public Class _3dfilm
             End If
         End If
 
-        step_dis.Text = "Video calculating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "Video calculating...")
         ReDim lenmax(9), lenmax2(9), lengthreel(9)
         countdd = 1
         ' Frame listing and compression depend only on reel 1's type, whatever the other reels
@@ -980,7 +980,7 @@ Partial Public Class _3dfilm
         While pason <= 9
             If reelaktiv(pason) = True Then
                 If filetype(1) <> ".J2C" And filetype(1) <> ".j2c" Then
-                    step_dis.Text = "Reel " & pason & " J2K Video compressing..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & pason & " J2K Video compressing...")
                     ' On resume, the first reel handled is the one saved in recovery(2). Its
                     ' worker ranges come from recovery(3) onward: worker k's line is
                     ' recovery(k+2), written as "leftPos|leftEnd|rightPos|rightEnd". This block
@@ -1814,21 +1814,21 @@ Partial Public Class _3dfilm
                         thread8_right.Join()
                     End If
 
-                    step_dis.Text = "Reel " & pason & " Video wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & pason & " Video wrapping...")
                     ' The duration passed is the same audiolenframes value used for this reel's
                     ' audio, so the picture and sound MXFs get the same length argument.
                     Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & ef & "_Reel" & pason & ".J2KS.mxf", dcp_dst.Text & "\DCP\temp_j2c_left_" & pason, dcp_dst.Text & "\DCP\temp_j2c_right_" & pason, 1, enctx, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenframes(pason), 0, 0)
                     ' With temp_hold set to a nonzero value, the per-reel J2C folders stay after
                     ' wrapping.
                     If Main.temp_hold = 0 Then
-                        step_dis.Text = "Reel " & pason & " Deleting temp files..."
+                        Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & pason & " Deleting temp files...")
                         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP\temp_j2c_left_" & pason, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP\temp_j2c_right_" & pason, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     End If
                 Else
                     ' J2C sources are wrapped straight from the left and right picture folders. No
                     ' recovery or progress files are involved.
-                    step_dis.Text = "Reel " & pason & " Video wrapping..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & pason & " Video wrapping...")
                     Select Case pason
                         Case 1
                             lookleft = picl_src.Text
@@ -1871,15 +1871,15 @@ Partial Public Class _3dfilm
         End If
 
         ' 10 after audio, 92 after all video, 100 after metadata.
-        ProgressBar1.Value = 92
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 92)
 
-        step_dis.Text = "DCP Metadata creating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP Metadata creating...")
 
         ' The arrays are indexed by reel 1..9. reelcount and subcheck must agree with the reels
         ' actually wrapped.
         Main.mkasset("3D", dcp_dst.Text, ef, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, reelcount, reeltimecode1, reeltimecode_audio1, subcheck, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
 
-        ProgressBar1.Value = 100
+        Main.windowupdate(ProgressBar1, "Value", CallType.Let, 100)
 
         ' Progress files are removed only when temp_hold is 0 and compression ran. The proc_thr
         ' files cover slices 1..threads/2: 6 threads remove slices 1..3, and 16 threads remove
@@ -1924,7 +1924,7 @@ Partial Public Class _3dfilm
             End While
         End If
 
-        step_dis.Text = "DCP finished"
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")
         ' The key file uses the same condition as enctx, so it is written exactly when the MXFs
         ' were wrapped with encryption on.
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
@@ -1934,19 +1934,19 @@ Partial Public Class _3dfilm
             MsgBox(Main.getmsg(12, ""))
         End If
 
-        Me.Enabled = True
-        step_dis.Text = "n/a"
-        framel_dis.Text = "--"
-        framer_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(framel_dis, "Text", CallType.Let, "--")
+        Main.windowupdate(framer_dis, "Text", CallType.Let, "--")
         ' Success closes the form. The skipeverything path leaves it open and re-enabled so the
         ' settings can be changed.
-        Me.Close()
+        Main.windowupdate(Me, "Close", CallType.Method)
         Exit Sub
 skipeverything:
-        Me.Enabled = True
-        step_dis.Text = "n/a"
-        framel_dis.Text = "--"
-        framer_dis.Text = "--"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(framel_dis, "Text", CallType.Let, "--")
+        Main.windowupdate(framer_dis, "Text", CallType.Let, "--")
 
     End Sub
 

@@ -45,16 +45,16 @@ Partial Public Class _3dfilm
             ' written for its index.
             If frames(data(3), anz) <> "" Then
                 If data(5) = "left" Then
-                    status_cur_framel = status_cur_framel + 1
-                    framel_dis.Text = status_cur_framel & " / " & status_all_frame
+                    Threading.Interlocked.Increment(status_cur_framel)
+                    Main.windowupdate(framel_dis, "Text", CallType.Let, status_cur_framel & " / " & status_all_frame)
                     ' Only the left eye moves the bar, which fills the span from 10 to 70. For
                     ' example, 120 of 240 frames gives 10 + Round(60 / 240 * 120) = 40.
                     ' status_all_frame must be above zero before this runs.
-                    ProgressBar1.Value = 10 + Math.Round(60 / status_all_frame * status_cur_framel, 0)
+                    Main.windowupdate(ProgressBar1, "Value", CallType.Let, 10 + Math.Round(60 / status_all_frame * status_cur_framel, 0))
                 End If
                 If data(5) = "right" Then
-                    status_cur_framer = status_cur_framer + 1
-                    framer_dis.Text = status_cur_framer & " / " & status_all_frame
+                    Threading.Interlocked.Increment(status_cur_framer)
+                    Main.windowupdate(framer_dis, "Text", CallType.Let, status_cur_framer & " / " & status_all_frame)
                 End If
 
                 ' data(4) changes only the last argument of maketif: 0 for False and 1 for True.

@@ -35,7 +35,7 @@ Partial Public Class mpeg2
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
             ' The key is rewritten in its text box before any wrap, so make_mxf_file and mkkeyfile
             ' both receive the same converted text.
-            enc_key.Text = Main.toupperchar(enc_key.Text)
+            Main.windowupdate(enc_key, "Text", CallType.Let, Main.toupperchar(enc_key.Text))
         End If
         If Main.professional = 1 And Main.feature(3) = "1" And atmos_active.Checked = True Then
             atmos = 1
@@ -181,12 +181,12 @@ Partial Public Class mpeg2
                 ' blank track exists during this reel's wrap, and it is gone before the next reel
                 ' writes its own under the same name with its own length.
                 If Main.feature(3) = "1" And (summe(counter) = 7 Or summe(counter) = 8) Then
-                    step_dis.Text = "Reel " & counter & " Creating blank track for 7.1..."
+                    Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & counter & " Creating blank track for 7.1...")
                     Main.make_black_wav_file(dcp_dst.Text & "\DCP\temp\blankaudio.wav", textduration, 48)
                 End If
                 ' Audio files are named a_<name>_Reel<n>.PCM.mxf and video files
                 ' v_<name>_Reel<n>.M2V.mxf, with n being the reel number.
-                step_dis.Text = "Reel " & counter & " Audio Wrapping..."
+                Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & counter & " Audio Wrapping...")
                 Select Case counter
                     Case 1
                         ' For six or fewer channels the layout is picked from the highest filled
@@ -517,7 +517,7 @@ Partial Public Class mpeg2
 
         For counter = 1 To 9
             If reelaktiv(counter) = True Then
-                step_dis.Text = "Reel " & counter & " Video wrapping..."
+                Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & counter & " Video wrapping...")
                 ' Each reel wraps its own picture source (pic_src, pic_src2 ... pic_src9). This call
                 ' passes 0 where the audio calls pass Main.mxfmodus and atmos.
                 Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & localsourcename & "_Reel" & counter & ".M2V.mxf", Choose(counter, pic_src, pic_src2, pic_src3, pic_src4, pic_src5, pic_src6, pic_src7, pic_src8, pic_src9).Text, 0, 0, beideaudio, enc_key.Text, 0, framerate.Text, durationwrap(counter), 0, 0)
@@ -527,7 +527,7 @@ Partial Public Class mpeg2
         ' Removes temp together with anything left in it. This must follow the last wrap, since
         ' the blank tracks were written there.
         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP" & "\temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
-        step_dis.Text = "DCP Metadata creating..."
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP Metadata creating...")
 
         ' All nine frame durations go to mkasset as 0.
         frameduration(1) = 0
@@ -545,7 +545,7 @@ Partial Public Class mpeg2
         Main.mkasset("2D", dcp_dst.Text, localsourcename, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, anzahlreels, bildname, tonname, frameduration, enc_aktiv.Checked, "M2V", Nothing, Nothing)
 
 
-        step_dis.Text = "DCP finished"
+        Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")
 
 
         ' A key file is written only under the same condition that turned on encrypted wrapping.
@@ -561,16 +561,16 @@ Partial Public Class mpeg2
 
         ' The form is re-enabled on both exits. Exit Sub keeps the success path from running the
         ' label's lines.
-        Me.Enabled = True
-        step_dis.Text = "n/a"
-        Me.Close()
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
+        Main.windowupdate(Me, "Close", CallType.Method)
         Exit Sub
 
 ' Reached only from the channel-sum check. The form stays open there, so the settings can be
 ' changed and the step started again.
 ERR_mpeg2_encode:
-        Me.Enabled = True
-        step_dis.Text = "n/a"
+        Main.windowupdate(Me, "Enabled", CallType.Let, True)
+        Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
     End Sub
 
 

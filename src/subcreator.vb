@@ -249,9 +249,9 @@ Public Class subcreator
                     ' blank line, so only one text line per block is kept.
                     Select Case readstate
                         Case 0 : subnum = subtextline : readstate += 1
-                        ' Only the first " --> " split is used. SRT commas become colons, so
-                        ' "00:01:02,500" is stored as "00:01:02:500".
-                        Case 1 : Dim splitline() = Split(subtextline, " --> ") : subtime = Replace(splitline(0), ",", ":") : tbuf1 = Replace(splitline(1), ",", ":") : readstate += 1
+                        ' Only the first " --> " split is used. SRT milliseconds become DCSubtitle's
+                        ' ticks of 4 ms, so "00:01:02,500" is stored as "00:01:02:125".
+                        Case 1 : Dim splitline() = Split(subtextline, " --> ") : subtime = Mid(splitline(0), 1, 8) & ":" & Format(Mid(splitline(0), 10, 3) \ 4, "000") : tbuf1 = Mid(splitline(1), 1, 8) & ":" & Format(Mid(splitline(1), 10, 3) \ 4, "000") : readstate += 1
                         Case 2 : tbuf2 = subtextline : readstate += 1
                     End Select
                 End If

@@ -286,6 +286,7 @@ Public Class FilmFormsTests
             Assert.Contains(out, messages(1))
             Dim cpl = CheckDcp(out & "/DCP", 2, {"Picture", "Sound"})
             Assert.Equal({"1", "1", "2", "2"}, cpl.GetElementsByTagName("Duration").Cast(Of XmlElement).Select(Function(d) d.InnerText))
+            Assert.All(cpl.GetElementsByTagName("Reel").Cast(Of XmlElement), Sub(r) Assert.Matches("^urn:uuid:[0-9a-f]{8}(-[0-9a-f]{4}){3}-[0-9a-f]{12}$", r("Id").InnerText))
             Dim keys As New XmlDocument
             keys.Load(out & "/key_Test_Film_DIGEST.xml")
             Dim keyIds = Directory.GetFiles(out & "/DCP", "*.mxf").Select(Function(m) MxfValue(m, "CryptographicKeyID")).ToList()

@@ -1,8 +1,8 @@
 Imports System.Xml
 
 Public Class FilmTests
-    ''' <summary>Fills the 2D 2K form as a user does: picture folder, left and right WAV, destination, then Start.</summary>
-    Friend Shared Function Build2K(ByVal pictures As String, ByVal left As String, ByVal right As String, ByVal destination As String) As List(Of String)
+    ''' <summary>Fills the 2D 2K form as a user does: frame rate, picture folder, left and right WAV, destination, then Start.</summary>
+    Friend Shared Function Build2K(ByVal pictures As String, ByVal left As String, ByVal right As String, ByVal destination As String, Optional ByVal framerate As String = "24") As List(Of String)
         SeedSettings()
         Dim main = StartMain()
         Dim messages As New List(Of String)
@@ -10,6 +10,7 @@ Public Class FilmTests
                  Sub()
                      Dim form = CType(WaitFor("_2dfilm"), _2dfilm)
                      Type(form.film_name, "Test Film")
+                     Act(form, Sub() form.framerate.SelectedItem = framerate)
                      Click(form.Button1) : Choose(pictures)
                      Click(form.Button2) : Choose(left)
                      Click(form.Button3) : Choose(right)
@@ -40,5 +41,19 @@ Public Class FilmTests
         Assert.Equal("3", MxfValue(picture, "ContainerDuration"))
         Assert.True(File.Exists(dcp & "/ASSETMAP") Or File.Exists(dcp & "/ASSETMAP.xml"))
         Assert.True(File.Exists(dcp & "/VOLINDEX") Or File.Exists(dcp & "/VOLINDEX.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub TwoDFilm2KAt48FpsBuildsACompleteDcp()
+        Dim root = NewFolder("film2k48")
+        Dim out = NewFolder("film2k48-out")
+        Dim messages = Build2K(Frames(root & "/frames", "1998x1080", 2), Wav(root & "/l.wav", 2 / 48), Wav(root & "/r.wav", 2 / 48), out, "48")
+        Assert.Equal("DCP wurde erstellt...", Split(messages(1), vbCrLf)(0))
+        Dim cpl As New XmlDocument
+        cpl.Load(Directory.GetFiles(out & "/DCP", "CPL_*.xml").Single())
+        Assert.Equal({"48 1", "48 1"}, cpl.GetElementsByTagName("EditRate").Cast(Of XmlElement).Select(Function(e) e.InnerText))
+        Assert.Single(Directory.GetFiles(out & "/DCP", "v_*.mxf"))
+        Assert.Single(Directory.GetFiles(out & "/DCP", "PKL_*.xml"))
+        Assert.Single(Directory.GetFiles(out & "/DCP", "ASSETMAP*"))
     End Sub
 End Class

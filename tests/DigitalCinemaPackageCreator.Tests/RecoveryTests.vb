@@ -60,18 +60,13 @@ Public Class RecoveryTests
         Assert.True(build.Join(TimeSpan.FromSeconds(30)), "the build thread did not end")
     End Sub
 
-    ''' <summary>Copies the progress files first, then everything else; files that go away meanwhile are left out.</summary>
+    ''' <summary>
+    ''' Copies the progress files first, then everything else, with cp outside this process (see
+    ''' ProgressIndex); files that go away meanwhile are left out.
+    ''' </summary>
     Private Shared Sub CopyFolder(ByVal source As String, ByVal target As String)
         Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source, "proc_thr_*").Concat(Directory.GetFiles(source).Where(Function(x) Not IO.Path.GetFileName(x).StartsWith("proc_thr_")))
-            Try
-                File.Copy(f, IO.Path.Combine(target, IO.Path.GetFileName(f)))
-            Catch ex As FileNotFoundException
-            End Try
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, IO.Path.Combine(target, IO.Path.GetFileName(d)))
-        Next
+        Process.Start(New ProcessStartInfo("/bin/sh", "-c ""cp '" & source & "'/proc_thr_* '" & target & "'/; cp -rn '" & source & "'/. '" & target & "'/ 2>/dev/null""") With {.UseShellExecute = False}).WaitForExit()
     End Sub
 
     ''' <summary>Writes count 8-bit zip-compressed TIFF frames frame01.tif ... (a 4K frame so takes 30 KB, not 50 MB).</summary>
@@ -85,17 +80,15 @@ Public Class RecoveryTests
 
     ''' <summary>
     ''' The frame index a worker's proc_thr file reports (-1 while there is none). The file is
-    ''' read sharing write access: Mono keeps Windows' file sharing within a process, and a worker
-    ''' that can't rewrite its file while it is read here would die.
+    ''' read by cat, outside this process: Mono keeps Windows' file sharing within a process, and a
+    ''' worker whose rewrite of its file meets a reader here stops writing it.
     ''' </summary>
     Private Shared Function ProgressIndex(ByVal file As String) As Integer
-        Try
-            Using r As New StreamReader(New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite Or FileShare.Delete))
-                Return CInt(Split(r.ReadToEnd(), "=")(1))
-            End Using
-        Catch
-            Return -1
-        End Try
+        Using cat = Process.Start(New ProcessStartInfo("/bin/cat", "'" & file & "'") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim parts = Split(cat.StandardOutput.ReadToEnd(), "=")
+            cat.WaitForExit()
+            Return If(parts.Length = 2 AndAlso IsNumeric(parts(1)), CInt(parts(1)), -1)
+        End Using
     End Function
 
     ''' <summary>

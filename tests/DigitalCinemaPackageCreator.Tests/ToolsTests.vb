@@ -152,8 +152,8 @@ Public Class ToolsTests
         Dim root = NewFolder("tools-sub")
         Dim srt = root & "/film.srt"
         File.WriteAllText(srt, "1" & vbCrLf & "00:00:01,000 --> 00:00:02,500" & vbCrLf & "First line" & vbCrLf & vbCrLf &
-                               "2" & vbCrLf & "00:00:03,000 --> 00:00:04,000" & vbCrLf & "Second line" & vbCrLf & vbCrLf &
-                               "3" & vbCrLf & "00:01:05,250 --> 00:01:07,000" & vbCrLf & "Third line" & vbCrLf)
+                               "2" & vbCrLf & "00:00:03,000 --> 00:00:04,004" & vbCrLf & "Second line" & vbCrLf & vbCrLf &
+                               "3" & vbCrLf & "00:01:05,996 --> 00:01:07,000" & vbCrLf & "Third line" & vbCrLf)
         Dim xml = root & "/film.xml"
         Dim main = StartLicensed("0000100000000000000")
         Dim message As String = Nothing
@@ -179,7 +179,7 @@ Public Class ToolsTests
         Assert.Equal("DejaVuSansMono.ttf", doc.SelectSingleNode("/DCSubtitle/LoadFont/@URI").Value)
         Assert.Equal("Test Film", doc.SelectSingleNode("/DCSubtitle/MovieTitle").InnerText)
         Dim cues = doc.SelectNodes("/DCSubtitle/Font/Subtitle").Cast(Of XmlElement)
-        Assert.Equal({"00:00:01:000 00:00:02:500 First line", "00:00:03:000 00:00:04:000 Second line", "00:01:05:250 00:01:07:000 Third line"},
+        Assert.Equal({"00:00:01:000 00:00:02:125 First line", "00:00:03:000 00:00:04:001 Second line", "00:01:05:249 00:01:07:000 Third line"},
                      cues.Select(Function(c) c.GetAttribute("TimeIn") & " " & c.GetAttribute("TimeOut") & " " & c.InnerText.Trim()))
     End Sub
 
