@@ -10,7 +10,7 @@ Imports System.Security.Cryptography
 
 Partial Public Class Main
 
-    Dim DS_DSIG() As String = {"", " xmlns:dsig=" & Chr(34) & "http://www.w3.org/2000/09/xmldsig#" & Chr(34)}
+    Shared DS_DSIG() As String = {"", " xmlns:dsig=" & Chr(34) & "http://www.w3.org/2000/09/xmldsig#" & Chr(34)}
 
     '----------------------------------------------------------------------------------------------------------------
     'variablen vom einstellungsdialog (main_load / dcpclib.dll Version = dllver_req)
@@ -327,7 +327,7 @@ DemoKey:
         Button7_main.Enabled = False
     End Sub
 
-    Public Function toupperchar(ByVal strText As String) As String
+    Public Shared Function toupperchar(ByVal strText As String) As String
 
         Dim iLsp As Long
         Dim strIn As String
@@ -384,7 +384,7 @@ DemoKey:
 
     End Function
 
-    Public Function whitetounderline(ByVal strText As String) As String
+    Public Shared Function whitetounderline(ByVal strText As String) As String
 
         Dim iLsp As Long
         Dim strIn As String
@@ -402,7 +402,7 @@ DemoKey:
 
     End Function
 
-    Public Function waveinfo(ByVal info As String, ByVal datei As String, Optional ByVal fps As Integer = 24) As String
+    Public Shared Function waveinfo(ByVal info As String, ByVal datei As String, Optional ByVal fps As Integer = 24) As String
 
         Dim chan As Integer
         Dim codec As Integer
@@ -566,7 +566,7 @@ DemoKey:
         End If
     End Function
 
-    Public Function hex2ascii(ByVal hextext As String) As String
+    Public Shared Function hex2ascii(ByVal hextext As String) As String
         'hexblock -> <char>(block für block)
         Dim counter As Integer
         Dim hexdigit As String
@@ -595,7 +595,7 @@ DemoKey:
 
     End Function
 
-    Private Function videomxffilename(ByVal filmname As String, ByVal outputdir As String, ByVal reel As Integer, ByVal mxf() As String, ByVal codec As String) As String
+    Private Shared Function videomxffilename(ByVal filmname As String, ByVal outputdir As String, ByVal reel As Integer, ByVal mxf() As String, ByVal codec As String) As String
         Dim mxffilename As String
         If mxf Is Nothing Then
             mxffilename = outputdir & "\DCP\v_" & filmname & "_Reel" & reel & "." & codec & ".mxf"
@@ -605,7 +605,7 @@ DemoKey:
         Return mxffilename
     End Function
 
-    Private Sub checkdcppath(ByVal basedir As String, ByVal relpath As String)
+    Private Shared Sub checkdcppath(ByVal basedir As String, ByVal relpath As String)
         Dim basefull As String = Path.GetFullPath(basedir).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
         Dim fullpath As String = Path.GetFullPath(basedir & "\" & relpath)
         If Not fullpath.StartsWith(basefull, StringComparison.OrdinalIgnoreCase) Then
@@ -613,7 +613,7 @@ DemoKey:
         End If
     End Sub
 
-    Private Function audiomxffilename(ByVal filmname As String, ByVal outputdir As String, ByVal reel As Integer, ByVal mxf() As String)
+    Private Shared Function audiomxffilename(ByVal filmname As String, ByVal outputdir As String, ByVal reel As Integer, ByVal mxf() As String)
         Dim mxffilename As String
         If mxf Is Nothing Then
             mxffilename = outputdir & "\DCP\a_" & filmname & "_Reel" & reel & ".PCM.mxf"
@@ -623,7 +623,7 @@ DemoKey:
         Return mxffilename
     End Function
 
-    Public Sub mkasset(ByVal mode As String, ByVal outputdir As String, ByVal filmname As String, ByVal titel As String, ByVal annotation As String, ByVal kind As String, ByVal issuer As String, ByVal framerate As Integer, ByVal reels As Integer, ByVal reeltimecode_video() As String, ByVal reeltimecode_audio() As String, ByVal subs() As Integer, ByVal encryption As Boolean, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
+    Public Shared Sub mkasset(ByVal mode As String, ByVal outputdir As String, ByVal filmname As String, ByVal titel As String, ByVal annotation As String, ByVal kind As String, ByVal issuer As String, ByVal framerate As Integer, ByVal reels As Integer, ByVal reeltimecode_video() As String, ByVal reeltimecode_audio() As String, ByVal subs() As Integer, ByVal encryption As Boolean, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
 
         Dim dcp_uuid As String = "1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111"
         Dim cpl_uuid As String
@@ -1140,7 +1140,7 @@ DemoKey:
 
     End Sub
 
-    Public Sub mkkeyfile(ByVal outputdir As String, ByVal key As String, ByVal smpte As Integer, ByVal filmname As String, ByVal annotation As String, ByVal titel As String, ByVal reels As Integer, ByVal mode As String, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
+    Public Shared Sub mkkeyfile(ByVal outputdir As String, ByVal key As String, ByVal smpte As Integer, ByVal filmname As String, ByVal annotation As String, ByVal titel As String, ByVal reels As Integer, ByVal mode As String, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
         'Keys liegen im CPL vor also laden und schreiben
         Dim sound_uuid(9) As String
         Dim movie_uuid(9) As String
@@ -1394,6 +1394,12 @@ DemoKey:
         End If
     End Sub
 
+    ''' <summary>Shows MsgBox on the thread that owns window and waits for the answer (see windowupdate).</summary>
+    Public Shared Function windowmsgbox(ByVal window As Control, ByVal prompt As Object, Optional ByVal buttons As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
+        If window.InvokeRequired Then Return window.Invoke(New Func(Of Control, Object, MsgBoxStyle, MsgBoxResult)(AddressOf windowmsgbox), window, prompt, buttons)
+        Return MsgBox(prompt, buttons)
+    End Function
+
     Public Shared Function MD5StringHash(ByVal strString As String) As String
 
         '----------------------------------------------------------------------------
@@ -1425,7 +1431,7 @@ DemoKey:
 
     End Function
 
-    Public Function mxffile_info(ByVal filename As String, ByVal mode As String, ByVal element As String) As String
+    Public Shared Function mxffile_info(ByVal filename As String, ByVal mode As String, ByVal element As String) As String
 
         Dim info_str As String   'String um die DAten aufzufangen
         info_str = "999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999"
@@ -1444,7 +1450,7 @@ DemoKey:
 
     End Function
 
-    Public Function getmsg(ByVal msgnum As Integer, Optional ByVal zusatz As String = "")
+    Public Shared Function getmsg(ByVal msgnum As Integer, Optional ByVal zusatz As String = "")
 
         If language > 0 Then
             Dim msgload As New System.Xml.XmlDocument
@@ -1630,7 +1636,7 @@ DemoKey:
         Return Ergebnis
     End Function
 
-    Public Sub maketif(ByVal input As String, ByVal output As String, ByVal xyz As Integer)
+    Public Shared Sub maketif(ByVal input As String, ByVal output As String, ByVal xyz As Integer)
         Dim colormatrix1 As New ColorMatrix(3)  'Farbraum nach DCI xyz definieren
         colormatrix1(0, 0) = 0.4124564
         colormatrix1(1, 0) = 0.3575761

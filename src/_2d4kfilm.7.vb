@@ -196,7 +196,7 @@ Partial Public Class _2d4kfilm
                 ' Otherwise the run stops at ausgang before any folder is created.
                 If channel(y1) >= 7 Then
                     If Main.feature(3) = "0" Or Main.professional = 0 Then
-                        MsgBox(Main.getmsg(29, ""))
+                        Main.windowmsgbox(Me, Main.getmsg(29, ""))
                         GoTo ausgang
                     End If
                 End If
@@ -2239,9 +2239,9 @@ Partial Public Class _2d4kfilm
         ' The key file is made under the same condition that set key to "1".
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked Then
             Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, fullfilename, film_bem.Text, film_name.Text, reelcount, "2D", "J2KS", Nothing, Nothing)
-            MsgBox(Main.getmsg(12, "") & vbNewLine & vbNewLine & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, "") & vbNewLine & vbNewLine & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
         Else
-            MsgBox(Main.getmsg(12, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, ""))
         End If
 
 

@@ -158,7 +158,7 @@ Partial Public Class _2dfilm
             ' and feature 3 is enabled. This check comes before any folder or file is created.
             ' GoTo break re-enables the form without closing it.
             If audio_channels(ii) >= 7 And (System.Convert.ToString(Main.feature(3)) = "0" Or Main.professional = 0) Then
-                MsgBox(Main.getmsg(29, ""))
+                Main.windowmsgbox(Me, Main.getmsg(29, ""))
                 GoTo break
             End If
         Next
@@ -2016,9 +2016,9 @@ skipdcp:
         ' The key file is produced under the same three conditions that set encrypt.
         If Main.professional = 1 And System.Convert.ToString(Main.feature(1)) = "1" And enc_aktiv.Checked = True Then
             Call Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, framepath, film_bem.Text, film_name.Text, reel_count, "2D", "J2KS", Nothing, Nothing)
-            MsgBox(Main.getmsg(12, "") & vbCrLf & vbCrLf & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, "") & vbCrLf & vbCrLf & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
         Else
-            MsgBox(Main.getmsg(12, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, ""))
         End If
         Main.windowupdate(Me, "Enabled", CallType.Let, True)
         Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")

@@ -160,7 +160,7 @@ Partial Public Class _3dfilm
             ' Otherwise the run stops here, before any folder is created, and the form stays open.
             For countersub = 1 To 9
                 If subs(countersub) >= 7 And (Main.feature(3) = "0" Or Main.professional = 0) Then
-                    MsgBox(Main.getmsg(29, ""))
+                    Main.windowmsgbox(Me, Main.getmsg(29, ""))
                     GoTo skipeverything
                 End If
             Next
@@ -1929,9 +1929,9 @@ Partial Public Class _3dfilm
         ' were wrapped with encryption on.
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
             Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, ef, film_bem.Text, film_name.Text, reelcount, "3D", "J2KS", Nothing, Nothing)
-            MsgBox(Main.getmsg(12, "") & vbNewLine & vbNewLine & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, "") & vbNewLine & vbNewLine & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
         Else
-            MsgBox(Main.getmsg(12, ""))
+            Main.windowmsgbox(Me, Main.getmsg(12, ""))
         End If
 
         Main.windowupdate(Me, "Enabled", CallType.Let, True)

@@ -110,7 +110,7 @@ Partial Public Class mpeg2
             ' unless both the professional licence and feature(3) are present. The jump comes
             ' before the MkDir calls, so nothing is written.
             If summe(counter) >= 7 And (Main.feature(3) = "0" Or Main.professional = 0) Then
-                MsgBox(Main.getmsg(29, ""))
+                Main.windowmsgbox(Me, Main.getmsg(29, ""))
                 GoTo ERR_mpeg2_encode
             End If
         Next
@@ -554,9 +554,9 @@ Partial Public Class mpeg2
             Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, localsourcename, film_bem.Text, film_name.Text, anzahlreels, "2D", "M2V", Nothing, Nothing)
             ' Messages 14 and 15 frame the destination folder in the text shown after an encrypted
             ' build.
-            MsgBox(Main.getmsg(12, "") & vbCrLf & vbCrLf & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""), 0)
+            Main.windowmsgbox(Me, Main.getmsg(12, "") & vbCrLf & vbCrLf & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""), 0)
         Else
-            MsgBox(Main.getmsg(12, ""), 0)
+            Main.windowmsgbox(Me, Main.getmsg(12, ""), 0)
         End If
 
         ' The form is re-enabled on both exits. Exit Sub keeps the success path from running the
