@@ -1385,6 +1385,8 @@ DemoKey:
     ''' call with CallType.Method) on the thread that owns the window, and waits for it. The build
     ''' and encoding threads update their windows through it: Windows hands such calls to the
     ''' window's thread itself, Mono carries them out on the calling thread, where libgdiplus breaks.
+    ''' The Main members that these threads call are Shared for the same reason: named on another
+    ''' thread, Main's default instance would be a new window, built on that thread.
     ''' </summary>
     Public Shared Sub windowupdate(ByVal ctl As Control, ByVal member As String, ByVal kind As CallType, ByVal ParamArray args() As Object)
         If ctl.InvokeRequired Then
