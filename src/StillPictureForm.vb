@@ -11,7 +11,7 @@ Public Class StillPictureForm
     ''' </summary>
     Sub ordnerauswahl(ByVal dst)
         Dim objshell As Object = CreateObject("Shell.Application")
-        Dim objFolder As Object = objshell.BrowseForFolder(0, "Ordner auswählen", &H1000, 17)
+        Dim objFolder As Object = objshell.BrowseForFolder(0, "Ordner auswählen", 0, 17)
         Dim folderPath As String
         On Error Resume Next
         ' A cancelled dialog leaves objFolder Nothing. The error is skipped, folderPath stays
@@ -70,22 +70,22 @@ Public Class StillPictureForm
 
     Private Sub pic_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pic_duration.KeyPress
         Dim keyCode As Integer = Asc(e.KeyChar)
-        ' Accepts digits, backspace (8) and space (32). Every other key is swallowed.
-        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8 OrElse keyCode = 32) Then
+        ' Accepts digits and backspace (8). Every other key is swallowed.
+        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8) Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub swstart_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles swstart_duration.KeyPress
         Dim keyCode As Integer = Asc(e.KeyChar)
-        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8 OrElse keyCode = 32) Then
+        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8) Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub swend_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles swend_duration.KeyPress
         Dim keyCode As Integer = Asc(e.KeyChar)
-        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8 OrElse keyCode = 32) Then
+        If Not (keyCode >= 48 AndAlso keyCode <= 57 OrElse keyCode = 8) Then
             e.Handled = True
         End If
     End Sub
@@ -153,7 +153,7 @@ Public Class StillPictureForm
         Dim x As ImageMagickObject.MagickImage = New ImageMagickObject.MagickImage()
         ' Unchecked lead-in or lead-out is forced to 0 so the confirmation dialog and the totals
         ' show 0.
-        If Check_blkstart.Checked = False Then
+        If Check_blkstart.Checked = False Or swstart_duration.Text = "" Then
             swstart_duration.Text = 0
         End If
         If Check_blkend.Checked = False Then
@@ -542,10 +542,12 @@ weiter2:
                     Dim gesamt As Integer = Integer.Parse(swstart_duration.Text)
 
                     ' Every file name must carry its frame count after a "-", as in BILD2-48
-                    ' (shown for 48 frames). Segments are appended in the order GetFiles returns
-                    ' them. Example: 24 black, BILD1-48, BILD2-24 gives frames 24..71, then
+                    ' (shown for 48 frames). Segments are appended in the order of the image
+                    ' number x. Example: 24 black, BILD1-48, BILD2-24 gives frames 24..71, then
                     ' 72..95.
-                    For Each files In Directory.GetFiles(dcp_dst.Text & "\DCP\temp\")
+                    Dim tempfiles() As String = Directory.GetFiles(dcp_dst.Text & "\DCP\temp\")
+                    Array.Sort(Of String)(tempfiles, AddressOf bildvergleich)
+                    For Each files In tempfiles
                         Dim parts() As String = Split(IO.Path.GetFileNameWithoutExtension(files), "-")
                         gesamt = Integer.Parse(parts(1)) + gesamt
 
@@ -604,6 +606,22 @@ weiter2:
         End If
 
     End Sub
+
+    Private Function bildnummer(ByVal f As String) As Integer
+        Dim teil As String = Split(Path.GetFileNameWithoutExtension(f), "-")(0)
+        Dim n As Integer = teil.Length
+        While n > 0 AndAlso Char.IsDigit(teil(n - 1))
+            n = n - 1
+        End While
+        If n = teil.Length Then Return 0
+        Return Integer.Parse(teil.Substring(n))
+    End Function
+
+    Private Function bildvergleich(ByVal a As String, ByVal b As String) As Integer
+        Dim c As Integer = bildnummer(a).CompareTo(bildnummer(b))
+        If c <> 0 Then Return c
+        Return String.Compare(a, b, StringComparison.Ordinal)
+    End Function
 
     Private Sub film_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_name.TextChanged
         film_name.Text = Main.SonderzeichenEntfernen(film_name.Text)
