@@ -11,7 +11,7 @@ Public Class TwoD4kStillForm
         Dim objShell As Object
         ' If the user cancels, the chain below throws and path stays Nothing. Nothing equals "" in
         ' a VB string comparison, so the Sub returns without touching dst.
-        objShell = CreateObject("Shell.Application").BrowseForFolder(0, "Ordner auswählen", &H1000, 17)
+        objShell = CreateObject("Shell.Application").BrowseForFolder(0, "Ordner auswählen", 0, 17)
         On Error Resume Next ' ignore user cancel
         Dim path As String = objShell.items.Item.Path
         If path = "" Then Return
@@ -65,11 +65,11 @@ Public Class TwoD4kStillForm
     End Sub
 
     ''' <summary>
-    ''' Only digits, backspace (8) and space (32) get through. Pasted text is not filtered.
+    ''' Only digits and backspace (8) get through. Pasted text is not filtered.
     ''' </summary>
     Private Sub pic_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pic_duration.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 48 To 57, 8, 32
+            Case 48 To 57, 8
             Case Else
                 e.Handled = True
         End Select
@@ -77,7 +77,7 @@ Public Class TwoD4kStillForm
 
     Private Sub swstart_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles swstart_duration.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 48 To 57, 8, 32
+            Case 48 To 57, 8
             Case Else
                 e.Handled = True
         End Select
@@ -85,7 +85,7 @@ Public Class TwoD4kStillForm
 
     Private Sub swend_duration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles swend_duration.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 48 To 57, 8, 32
+            Case 48 To 57, 8
             Case Else
                 e.Handled = True
         End Select
@@ -143,9 +143,9 @@ Public Class TwoD4kStillForm
         posername = "ok"
         Dim o As ImageMagickObject.MagickImage = New ImageMagickObject.MagickImageClass
         Dim imageType As String
-        ' An unchecked box forces its count to 0, so the summary dialog and the frame arithmetic
-        ' both see 0.
-        If (Check_blkstart.Checked = False) Then
+        ' An unchecked box, or a start box with an empty count, forces its count to 0, so the
+        ' summary dialog and the frame arithmetic both see 0.
+        If (Check_blkstart.Checked = False Or swstart_duration.Text = "") Then
             swstart_duration.Text = 0
         End If
         If (Check_blkend.Checked = False) Then
@@ -432,9 +432,11 @@ nextdircheck:
                         Dim schleifen As Integer = Integer.Parse(swstart_duration.Text)
                         Dim dst_file As String
                         ' By now temp holds only .j2c files, because each .tif was deleted after
-                        ' encoding and audio.wav is written later. Frames follow the order
-                        ' Directory.GetFiles returns. The x number in the name is never parsed.
-                        For Each dst_file In Directory.GetFiles(dcp_dst.Text & "\DCP\temp\")
+                        ' encoding and audio.wav is written later. Frames follow the x number
+                        ' in each name, as read by bildnummer.
+                        Dim j2c_files() As String = Directory.GetFiles(dcp_dst.Text & "\DCP\temp\")
+                        Array.Sort(Of String)(j2c_files, AddressOf bildvergleich)
+                        For Each dst_file In j2c_files
                             Dim test2, test3 As Array
                             ' The part after the first "-" is the frame count. For example,
                             ' BILD2-48.j2c gives "48", so that image fills 48 frames. A name
@@ -579,6 +581,19 @@ nextdircheck:
         ' This describes the BILDx-y naming that the folder loop parses for the y part.
         MsgBox("Dateiname für mehrere Bilder: BILDx-y.dpx" & vbNewLine & "x = Bildnummer (reihenfolge), y = anzahl der Frames die das Bild angezeigt wird" & vbNewLine & "z.b. Bild Nr2 für 48 Frames: BILD2-48.dpx", MsgBoxStyle.OkOnly, "Hilfe")
     End Sub
+
+    Private Function bildnummer(ByVal datei As String) As Double
+        Dim name As String = Split(Path.GetFileNameWithoutExtension(datei), "-")(0)
+        Dim ziffern As String = ""
+        For Each ch As Char In name
+            If Char.IsDigit(ch) Then ziffern &= ch
+        Next
+        Return Val(ziffern)
+    End Function
+
+    Private Function bildvergleich(ByVal a As String, ByVal b As String) As Integer
+        Return bildnummer(a).CompareTo(bildnummer(b))
+    End Function
 
     Private Sub clearfields()
         pic_src.Clear()
