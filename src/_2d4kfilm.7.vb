@@ -757,10 +757,9 @@ Partial Public Class _2d4kfilm
                         If work <> "" Then
 
                             Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Subtitle processing...")
-                            ' CopyFile without overwrite raises if the target already exists. On
-                            ' Error Resume Next then continues, and the existing copy is the one
-                            ' parsed.
-                            My.Computer.FileSystem.CopyFile(work, dcp_dst.Text & "\DCP\SUB_" & fullfilename & "_Reel" & reel & ".xml")
+                            ' Overwrite is on, so a copy left by an earlier run is replaced by the
+                            ' current subtitle file before it is parsed.
+                            My.Computer.FileSystem.CopyFile(work, dcp_dst.Text & "\DCP\SUB_" & fullfilename & "_Reel" & reel & ".xml", True)
 
                             Dim integl As Integer
                             integl = 0
