@@ -17,6 +17,14 @@ Partial Public Class _2d4kfilm
         pic_src8.Clear()
         pic_src9.Clear()
         sub_src.Clear()
+        sub_src2.Clear()
+        sub_src3.Clear()
+        sub_src4.Clear()
+        sub_src5.Clear()
+        sub_src6.Clear()
+        sub_src7.Clear()
+        sub_src8.Clear()
+        sub_src9.Clear()
         ' Text is a String, so the Integer 24 is converted implicitly here. That conversion needs
         ' Option Strict Off.
         framerate.Text = 24
