@@ -300,10 +300,10 @@ Partial Public Class _2dfilm
                     ' files. If the measured value compares greater than the count, the count
                     ' replaces it. The capped value is what both MXF calls receive and what the
                     ' recovery file saves as audiolenN.
-                    If audiolen_temp2(i) > audiolen_temp Then
+                    If Val(audiolen_temp2(i)) > Val(audiolen_temp) Then
                         audiolen_temp2(i) = audiolen_temp
                     Else
-                        If audiolen_temp > audiolen_temp2(i) Then
+                        If Val(audiolen_temp) > Val(audiolen_temp2(i)) Then
                             audiolen_temp2(i) = audiolen_temp2(i)
                         End If
                     End If
