@@ -20,6 +20,14 @@ Partial Public Class _2dfilm
         Me.pic_src8.Clear()
         Me.pic_src9.Clear()
         Me.sub_src.Clear()
+        Me.sub_src2.Clear()
+        Me.sub_src3.Clear()
+        Me.sub_src4.Clear()
+        Me.sub_src5.Clear()
+        Me.sub_src6.Clear()
+        Me.sub_src7.Clear()
+        Me.sub_src8.Clear()
+        Me.sub_src9.Clear()
         ' An Integer is assigned to Text, and the implicit conversion yields "24", the frame rate
         ' a fresh film starts with.
         Me.framerate.Text = 24
