@@ -421,7 +421,7 @@ Public Class _2dstillp
         lengh_sec.BackColor = Color.Red
         Dim lenghtwert() As String
         If e.KeyCode = Keys.Enter Then
-            If piclist.Count > 0 Then
+            If piclist.Count > 0 And lengh.Text <> "" Then
                 cmd_insert.Focus()
                 lengh.BackColor = Color.FromArgb(128, 255, 255)
                 lengh_sec.BackColor = Color.FromArgb(128, 255, 255)
@@ -440,7 +440,7 @@ Public Class _2dstillp
             If piclist.Count > 0 Then
                 ' Seconds are converted to frames at 24 fps, for example 2 s becomes 48 frames.
                 ' The same Enter event is then passed on to commit the value.
-                lengh.Text = lengh_sec.Text * 24
+                lengh.Text = CInt(lengh_sec.Text * 24)
                 lengh_KeyDown(sender, e)
             End If
         End If
@@ -531,8 +531,8 @@ Public Class _2dstillp
         End If
     End Sub
     Private Sub cmd_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_start.Click
-        ' With On Error Resume Next, any failing step is skipped and the run continues. A failed
-        ' encode or copy can therefore still end in the success message below.
+        ' On Error Resume Next covers the checks and folder creation below. From the build steps
+        ' on, a failure stops the run and shows its error instead of the success message.
         On Error Resume Next
         Dim check As String = "ok"
         Dim message As String
@@ -607,6 +607,7 @@ Public Class _2dstillp
                     MkDir(dcp_dst.Text & "\DCP")
                     MkDir(dcp_dst.Text & "\DCP\temp")
                     MkDir(dcp_dst.Text & "\DCP\temp_j2c")
+                    On Error GoTo builderr
                     '// make the TIFF file for j2c transcoding
                     Dim oneframe() As String
                     Dim ii As Integer
@@ -729,5 +730,8 @@ Public Class _2dstillp
                 MsgBox(message)
             End If
         End If
+        Exit Sub
+builderr:
+        MsgBox(Err.Description)
     End Sub
 End Class
