@@ -133,10 +133,15 @@ Partial Public Class _3dfilm
             MsgBox(ex.StackTrace.ToString)
             errorstate = True
         Catch ex As Exception
-            ' Any failure shows the stack trace, and Finally then adds a general notice. By then
-            ' the text box may already hold the new file name while chk keeps its old state.
+            ' Any failure shows the stack trace, and Finally then adds a general notice. If the
+            ' text box already holds the new file name, chk is marked nok and start is disabled.
             MsgBox(ex.StackTrace.ToString)
             errorstate = True
+            If neu.FileName <> "" AndAlso dst.Text = neu.FileName Then
+                chk.image = My.Resources.pic_nok
+                chk.tag = "nok"
+                cmd_start.Enabled = False
+            End If
         Finally
             If errorstate = True Then
                 MsgBox("Program executed with some errors!!!")
