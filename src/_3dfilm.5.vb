@@ -257,6 +257,7 @@ Partial Public Class _3dfilm
         ReDim remotethr1_right(8)
 
         wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & video_proc_reel & ".txt") 'read video reel
+        Try
 
         ' Lines are read as "key=value". Unknown keys are skipped. A matching key with no "=" or a
         ' non-integer value throws. Text after a second "=" is dropped.
@@ -300,7 +301,9 @@ Partial Public Class _3dfilm
             End Select
 
         End While
-        wavio.Close()
+        Finally
+            wavio.Close()
+        End Try
 
         Dim rthr1_left(8) As Integer
         Dim rthr1_right(8) As Integer
@@ -312,15 +315,21 @@ Partial Public Class _3dfilm
             ' Only the first line of each per-thread file is read, and the integer after its "="
             ' is kept.
             wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_left_" & cnt & ".txt")
-            Dim existtest() As String = Split(wavio.ReadLine(), "=")
-            rthr1_left(cnt) = CInt(existtest(1))
-            wavio.Close()
+            Try
+                Dim existtest() As String = Split(wavio.ReadLine(), "=")
+                rthr1_left(cnt) = CInt(existtest(1))
+            Finally
+                wavio.Close()
+            End Try
         Next
         For cnt = 1 To Main.threads / 2 'lese proc. anzahl
             wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_right_" & cnt & ".txt")
-            Dim existtest() As String = Split(wavio.ReadLine(), "=")
-            rthr1_right(cnt) = CInt(existtest(1))
-            wavio.Close()
+            Try
+                Dim existtest() As String = Split(wavio.ReadLine(), "=")
+                rthr1_right(cnt) = CInt(existtest(1))
+            Finally
+                wavio.Close()
+            End Try
         Next
 
         ' Setting Text here fires the TextChanged handlers, which may rewrite the displayed value.
