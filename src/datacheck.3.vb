@@ -1242,6 +1242,7 @@ Partial Public Class datacheck
                 type_l.Text = "unkown"
                 l_format_nok.Visible = True
             End If
+            Rreader.Close()
             '################################################################ sound
             '################################################################ sound
             Dim s1_ok_t As Integer = 0
