@@ -20,6 +20,9 @@ Module dbhandler
             myConnection.Close()
         Catch system_err
             erg = "fehler"
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            myConnection.Close()
         End Try
         Return erg
     End Function
@@ -36,6 +39,8 @@ Module dbhandler
             Return 0
         Catch system_err As Exception
             Return 1
+        Finally
+            myConnection.Close()
         End Try
     End Function
     Public Function deletefromdb(table As String, suchfeldname As String, suchfeldinfo As String) As String
@@ -52,6 +57,8 @@ Module dbhandler
             Return 0
         Catch system_err As Exception
             Return 1
+        Finally
+            myConnection.Close()
         End Try
     End Function
     Public Function read_cert(cert As String) As String
@@ -73,6 +80,9 @@ Module dbhandler
             myConnection.Close()
         Catch system_err
             erg = "fehler"
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            myConnection.Close()
         End Try
         Return erg
     End Function
