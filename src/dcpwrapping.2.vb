@@ -387,6 +387,7 @@ err:
                     ' If DCP already exists, MkDir fails and the error is skipped, so files are
                     ' written into the existing folder.
                     MkDir(dcp_dst.Text & "\DCP")
+                    Err.Clear()
                     For i = 1 To 9
                         If reel_aktiv(i) = True Then
                             ' Only the *_org values and video/audio_mxf for index i change per
@@ -456,10 +457,9 @@ err:
                                 IO.File.Copy(ton_src_org, dcp_dst.Text & "\DCP\" & IO.Path.GetFileName(ton_src_org), True)
                             End If
                             If sub_src_org <> "" Then
-                                ' This call has no overwrite flag, so an existing target raises an
-                                ' error that is skipped. The Load below then reads whatever file
-                                ' is already there.
-                                My.Computer.FileSystem.CopyFile(sub_src_org, dcp_dst.Text & "\DCP\SUB_" & title_save & "_Reel" & CStr(i) & ".xml")
+                                ' An existing target is overwritten, so the Load below reads the
+                                ' newly chosen subtitle file.
+                                My.Computer.FileSystem.CopyFile(sub_src_org, dcp_dst.Text & "\DCP\SUB_" & title_save & "_Reel" & CStr(i) & ".xml", True)
                                 Dim j As Integer = 0
                                 ' Room for at most 100 LoadFont URIs per subtitle file.
                                 Dim fonts(99) As String
@@ -517,6 +517,10 @@ err:
                     End If
 
 
+                    If Err.Number <> 0 Then
+                        MsgBox("Program executed with some errors!!!")
+                        Exit Sub
+                    End If
                     MsgBox("DCP wurde erstellt...")
                     Me.Close()
 
