@@ -74,16 +74,19 @@ Module mediacheck
         Dim filecheck As String
         Dim filestatus As String
 
-        readstream.BaseStream.Seek(0, System.IO.SeekOrigin.Begin)
-        ' The first three bytes must be 00 00 01, the MPEG start code prefix.
-        If Hex(readstream.ReadByte) = 0 And Hex(readstream.ReadByte) = 0 And Hex(readstream.ReadByte) = 1 Then
-            filecheck = "MPEG PES"
-            filestatus = "1"
-        Else
-            filecheck = "unkown"
-            filestatus = "0"
-        End If
-        mpegstream.Close()
+        Try
+            readstream.BaseStream.Seek(0, System.IO.SeekOrigin.Begin)
+            ' The first three bytes must be 00 00 01, the MPEG start code prefix.
+            If readstream.ReadByte = 0 And readstream.ReadByte = 0 And readstream.ReadByte = 1 Then
+                filecheck = "MPEG PES"
+                filestatus = "1"
+            Else
+                filecheck = "unkown"
+                filestatus = "0"
+            End If
+        Finally
+            mpegstream.Close()
+        End Try
         Return filestatus + "|" + "File Info: " + filecheck
     End Function
 
@@ -99,12 +102,14 @@ Module mediacheck
         modulecheck(2) = 0 'File uri
 
         fontcounter = 0
+        Dim fontfailed As Boolean = False
         ' The flag lives at module level, so it is reset on every call before the event handler
         ' can clear it.
         xmlisValid = True
 
+        Dim textreader As XmlTextReader = Nothing
         Try
-            Dim textreader As New XmlTextReader(filename)
+            textreader = New XmlTextReader(filename)
             ' No external resources such as DTDs are fetched while reading.
             textreader.XmlResolver = Nothing
             Dim validatingreader As New XmlValidatingReader(textreader)
@@ -125,6 +130,10 @@ Module mediacheck
         Catch ex As Exception
             xmlisValid = False
             Return "0" + "|" + "Error"
+        Finally
+            If textreader IsNot Nothing Then
+                textreader.Close()
+            End If
         End Try
 
         If xmlisValid = True Then
@@ -181,11 +190,15 @@ Module mediacheck
 
             Catch e As Exception
                 Console.Write(e.ToString)
+                fontfailed = True
             End Try
             k = 0
             ' With no LoadFont entries the loop below never runs and this flag stays 1, so a file
             ' without fonts passes and the report shows empty font fields.
             modulecheck(2) = 1
+            If fontfailed Then
+                modulecheck(2) = 0
+            End If
             While (k < fontcounter)
                 If fontconfig(k, 2) <> 1 Then
                     modulecheck(2) = 0
