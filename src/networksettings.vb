@@ -104,10 +104,10 @@ Public Class networksettings
     Function CheckIPRegExp(ByVal sIP As String) As Boolean
         Dim strIPRegEx As String
         Dim regEx As System.Text.RegularExpressions.Regex
-        strIPRegEx = "\b(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\." & _
+        strIPRegEx = "^(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\." & _
                     "(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\." & _
                     "(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\." & _
-                    "(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\b"
+                    "(25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)$"
         regEx = New System.Text.RegularExpressions.Regex(strIPRegEx)
         CheckIPRegExp = regEx.IsMatch(sIP)
     End Function
@@ -233,6 +233,7 @@ Public Class networksettings
         While counter < 5 And msgbuffer = ""
             counter += 1
             Thread.Sleep(550)
+            Application.DoEvents()
         End While
         If msgbuffer <> "" Then
             readresult = msgbuffer
