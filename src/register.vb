@@ -74,9 +74,8 @@ Public Class register
 
 
         For i = 0 To doc.DocumentElement.ChildNodes(CInt(lang)).ChildNodes.Count - 1
-            ' Only direct children are matched, so the buttons inside TableLayoutPanel1 keep their
-            ' texts.
-            For Each ctrl As Control In Me.Controls
+            ' Nested controls are searched too, so the buttons inside TableLayoutPanel1 are matched.
+            For Each ctrl As Control In Me.Controls.Find(doc.DocumentElement.ChildNodes(CInt(lang)).ChildNodes(i).Name, True)
                 If ctrl.Name = doc.DocumentElement.ChildNodes(CInt(lang)).ChildNodes(i).Name Then
                     ctrl.Text = doc.DocumentElement.ChildNodes(CInt(lang)).ChildNodes(i).InnerText
                 End If
