@@ -5,8 +5,6 @@ Public Class status
 
     Private Sub status_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Refresh repaints the form and its labels synchronously.
-        Do
-            Refresh()
-        Loop
+        Refresh()
     End Sub
 End Class
