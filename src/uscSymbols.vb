@@ -138,11 +138,13 @@ Public Class uscSymbols
                 ' numbers.
                 GP.AddEllipse(2, 2, Me.Width - 5, Me.Height - 5)
                 Me.Region = New Region(GP)
+                GP.Dispose()
             Case Else
                 GP = New System.Drawing.Drawing2D.GraphicsPath
                 RECT = New System.Drawing.Rectangle(0, 0, Me.Width, Me.Height)
                 GP.AddRectangle(RECT)
                 Me.Region = New Region(GP)
+                GP.Dispose()
         End Select
 
     End Sub
@@ -164,21 +166,25 @@ Public Class uscSymbols
                     Dim KreisSymbol As System.Drawing.Pen = New Pen(_RandFarbe, _RandDicke)
                     Dim Breit As System.Drawing.Rectangle = New System.Drawing.Rectangle(2, 2, Width - 5, Height - 5)
                     e.Graphics.DrawEllipse(KreisSymbol, Breit)
+                    KreisSymbol.Dispose()
                 End If
             Case FormArtEnum.Rechteck, FormArtEnum.Quadrat
                 If RandSichtbar Then
                     Dim RechtEck As System.Drawing.Pen = New Pen(_RandFarbe, _RandDicke)
-                    Dim Breit As System.Drawing.Rectangle = New System.Drawing.Rectangle(0, 0, Width, Height)
+                    Dim Breit As System.Drawing.Rectangle = New System.Drawing.Rectangle(0, 0, Width - 1, Height - 1)
                     e.Graphics.DrawRectangle(RechtEck, Breit)
+                    RechtEck.Dispose()
                 End If
             Case FormArtEnum.LinksOben_RechtsUnten
                 ' Lines are drawn whether or not RandSichtbar is set. The FormArt setter also
                 ' forces it on.
                 Dim MeinStrich As New System.Drawing.Pen(_RandFarbe, _RandDicke)
                 e.Graphics.DrawLine(MeinStrich, 0, 0, Me.Width, Me.Height)
+                MeinStrich.Dispose()
             Case FormArtEnum.RechtsOben_LinksUnten
                 Dim MeinStrich As New System.Drawing.Pen(_RandFarbe, _RandDicke)
                 e.Graphics.DrawLine(MeinStrich, Me.Width, 0, 0, Me.Height)
+                MeinStrich.Dispose()
         End Select
     End Sub
 
@@ -190,8 +196,12 @@ Public Class uscSymbols
         Select Case _FormArt
             Case FormArtEnum.Quadrat
                 If Not Me.Width = Me.Height Then
-                    ' Width drives the square. Height follows it.
-                    Me.Height = Me.Width
+                    ' Width drives the square. Height follows it, unless the height is locked.
+                    If _SizeHeightLock Then
+                        Me.Width = Me.Height
+                    Else
+                        Me.Height = Me.Width
+                    End If
                 End If
         End Select
         '=== Höhe sperren? ====
