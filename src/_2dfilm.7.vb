@@ -670,7 +670,7 @@ Partial Public Class _2dfilm
                         Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " + System.Convert.ToString(i) + " Subtitle processing...")
                         ' The subtitle XML is copied into the package first and then the copy is
                         ' parsed, so fonts are read from the file that ships.
-                        My.Computer.FileSystem.CopyFile(filepath_sub(i), dcp_dst.Text + "\DCP\" + "SUB_" + framepath + "_Reel" + System.Convert.ToString(i) + ".xml")
+                        My.Computer.FileSystem.CopyFile(filepath_sub(i), dcp_dst.Text + "\DCP\" + "SUB_" + framepath + "_Reel" + System.Convert.ToString(i) + ".xml", True)
                         Dim font_counter As Integer = 0
                         Dim font_section As Integer = 0
                         ' Room for 100 font entries (indices 0-99).

@@ -552,9 +552,9 @@ Partial Public Class _3dfilm
                         End Select
                         If subb <> "" Then
                             Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & ccoputil & " Subtitle processing...")
-                            ' This copies without overwrite. If SUB_..._ReelN.xml already exists,
-                            ' the call fails and the parsing below reads the file already there.
-                            My.Computer.FileSystem.CopyFile(subb, dcp_dst.Text & "\DCP\SUB_" & ef & "_Reel" & ccoputil & ".xml")
+                            ' Overwrite is on, so a copy left by an earlier run is replaced by the
+                            ' current subtitle file before it is parsed.
+                            My.Computer.FileSystem.CopyFile(subb, dcp_dst.Text & "\DCP\SUB_" & ef & "_Reel" & ccoputil & ".xml", True)
                             Dim ffgen As Integer
                             ffgen = 0
 
