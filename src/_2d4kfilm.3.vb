@@ -97,8 +97,7 @@ Partial Public Class _2d4kfilm
                     ' Shared with the folder and XML pickers, so the next dialog of any kind opens
                     ' here.
                     Main.lastinputpath = System.IO.Path.GetDirectoryName(file.FileName)
-                    ' The path is shown before checking, so after an exception the box shows the
-                    ' file while the icon keeps its old state.
+                    ' The path is shown before checking; after an exception the Catch marks it nok.
                     dst.Text = .FileName
                     ress = mediacheck.audiocheck(.FileName, maxchannel)
                     a = Split(ress, "|")
@@ -122,6 +121,11 @@ Partial Public Class _2d4kfilm
         Catch ex As Exception
             MsgBox(ex.StackTrace.ToString)
             err = True
+            If file.FileName <> "" AndAlso dst.Text = file.FileName Then
+                chk.Image = My.Resources.pic_nok
+                chk.Tag = "nok"
+                cmd_start.Enabled = False
+            End If
         Finally
             If err Then
                 MsgBox("Program executed with some errors!!!")

@@ -114,6 +114,11 @@ Partial Public Class _2dfilm
         Catch ex As Exception
             MsgBox((ex.StackTrace.ToString))
             viderror = True
+            If dateiwahl.FileName <> "" AndAlso dst.Text = dateiwahl.FileName Then
+                chk.image = My.Resources.pic_nok
+                chk.tag = "nok"
+                cmd_start.Enabled = False
+            End If
         Finally
             ' The summary message appears only when a Catch ran, after its stack trace was shown.
             If viderror Then
