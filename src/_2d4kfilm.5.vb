@@ -131,6 +131,7 @@ Partial Public Class _2d4kfilm
 
         Dim rd_reel As System.IO.StreamReader
         rd_reel = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & reel_nr & ".txt")
+        Try
         While rd_reel.Peek <> -1
             Dim arr_reel() As String
             ' Lines have the form "thrN=value". Keys other than thr1 to thr16 are skipped. A value
@@ -177,7 +178,9 @@ Partial Public Class _2d4kfilm
 
 
 
-        rd_reel.Close()
+        Finally
+            rd_reel.Close()
+        End Try
 
         ' Second saved value per worker, read from its own proc_thr_N.txt file.
         Dim audiospeed(16) As Integer
@@ -190,12 +193,15 @@ Partial Public Class _2d4kfilm
         While aind <= Main.threads
 
             rd_reel = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_" & aind & ".txt")
-            Dim arr_reel() As String
-            arr_reel = Split(rd_reel.ReadLine, "=")
+            Try
+                Dim arr_reel() As String
+                arr_reel = Split(rd_reel.ReadLine, "=")
 
-            audiospeed(aind) = CInt(arr_reel(1))
+                audiospeed(aind) = CInt(arr_reel(1))
 
-            rd_reel.Close()
+            Finally
+                rd_reel.Close()
+            End Try
             aind = aind + 1
         End While
 

@@ -110,6 +110,7 @@ Partial Public Class _2dfilm
         Dim startpoint(16) As Integer
 
         Dim start_reader As IO.StreamReader = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & proc_reel & ".txt")
+        Try
         ' Each line is "key=value". Lines with other keys are ignored. For a matching key the
         ' value is converted implicitly to Integer, so it must be numeric and the line must
         ' contain "=".
@@ -150,7 +151,9 @@ Partial Public Class _2dfilm
                     startpoint(16) = help_array(1)
             End Select
         Loop
-        start_reader.Close()
+        Finally
+            start_reader.Close()
+        End Try
 
         ' Sized for 16 workers, like startpoint. Main.threads must not exceed 16 or the loop below
         ' indexes past the end.
@@ -160,9 +163,12 @@ Partial Public Class _2dfilm
             ' Only the first line of each worker file is read, and only the part after "=" is
             ' kept. Every proc_thr_1 to proc_thr_<Main.threads> file must exist.
             start_reader = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_" & i & ".txt")
-            Dim help_array() As String = Split(start_reader.ReadLine, "=")
-            restzaehler(i) = help_array(1)
-            start_reader.Close()
+            Try
+                Dim help_array() As String = Split(start_reader.ReadLine, "=")
+                restzaehler(i) = help_array(1)
+            Finally
+                start_reader.Close()
+            End Try
             i = i + 1
         Loop
 
