@@ -204,7 +204,7 @@ Public Class FilmFormsTests
 
     ''' <summary>
     ''' The picture checks the other forms rest on: the 4K form refuses 2K frames, the 3D form a
-    ''' right eye of another (2K) size than the left eye, the MPEG2 form a file that is no MPEG stream.
+    ''' right eye of another (2K) size than the left eye, the MPEG2 form two files that are no MPEG stream.
     ''' </summary>
     <Fact>
     Public Sub FilmFormsRefusePicturesOfAnotherSizeOrKind()
@@ -212,6 +212,8 @@ Public Class FilmFormsTests
         Dim frames2k = Frames(root & "/frames", "1998x1080", 1), scope = Frames(root & "/scope", "2048x858", 1)
         Dim notMpeg = root & "/film.m2v"
         File.WriteAllBytes(notMpeg, {&H47, &H40, 0, &H10, 0, 0, 1, &HB3})
+        Dim jpeg = root & "/photo.m2v"
+        File.WriteAllBytes(jpeg, {&HFF, &HD8, &HFF, &HE0, 0, &H10})
         SeedSettings()
         Dim main = StartMain()
         Dim verdicts As New List(Of String)
@@ -236,6 +238,8 @@ Public Class FilmFormsTests
         RunModal(Sub() main.Button7_main.PerformClick(),
                  Sub()
                      Dim form = CType(WaitFor("mpeg2"), mpeg2)
+                     Click(form.Button1) : Choose(jpeg)
+                     verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
                      Click(form.Button1) : Choose(notMpeg)
                      verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
                      Click(form.cmd_cancel)
@@ -248,6 +252,7 @@ Public Class FilmFormsTests
         Assert.StartsWith("nok|False|", verdicts(2))
         Assert.Contains("Resolution: 2048x858", verdicts(2))
         Assert.Equal("nok|False|File Info: unkown", verdicts(3))
+        Assert.Equal("nok|False|File Info: unkown", verdicts(4))
     End Sub
 
     ''' <summary>

@@ -56,4 +56,14 @@ Public Class FilmTests
         Assert.Single(Directory.GetFiles(out & "/DCP", "PKL_*.xml"))
         Assert.Single(Directory.GetFiles(out & "/DCP", "ASSETMAP*"))
     End Sub
+
+    ''' <summary>With frame alignment on (as seeded), 12 frames of sound are cut to the 9 pictures.</summary>
+    <Fact>
+    Public Sub TwoDFilm2KWithFrameAlignmentCutsLongerSoundToThePictureCount()
+        Dim root = NewFolder("film2k-align")
+        Dim out = NewFolder("film2k-align-out")
+        Dim messages = Build2K(Frames(root & "/frames", "1998x1080", 9), Wav(root & "/l.wav", 12 / 24), Wav(root & "/r.wav", 12 / 24), out)
+        Assert.Equal("DCP wurde erstellt...", Split(messages(1), vbCrLf)(0))
+        Assert.Equal("9", MxfValue(Directory.GetFiles(out & "/DCP", "a_*.mxf").Single(), "ContainerDuration"))
+    End Sub
 End Class

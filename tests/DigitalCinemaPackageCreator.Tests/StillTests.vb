@@ -128,6 +128,28 @@ Public Class StillTests
         Assert.True(blocked)
     End Sub
 
+    ''' <summary>Enter in the seconds field, which shows 25 frames as 1.04 s, keeps the whole count of 25 frames.</summary>
+    <Fact>
+    Public Sub TwoDStillsKeepAWholeFrameCountWhenEnterIsPressedInTheSecondsField()
+        Dim root = NewFolder("still2d-seconds")
+        Frames(root, "1998x1080", 1)
+        SeedSettings()
+        Dim main = StartMain()
+        Dim counts As String = Nothing
+        RunModal(Sub() main.Button6_main.PerformClick(),
+                 Sub()
+                     Dim form = CType(WaitFor("_2dstillp"), _2dstillp)
+                     Click(form.cmd_insert) : Choose(root & "/frame01.bmp")
+                     Type(form.lengh, "25") : Enter(form.lengh)
+                     Enter(form.lengh_sec)
+                     counts = form.lengh.Text & "|" & form.vdcp_len.Text
+                     Click(form.cmd_cancel)
+                     WaitClosed(form)
+                 End Sub)
+        main.Close()
+        Assert.Equal("25|25", counts)
+    End Sub
+
     ''' <summary>Opens the 3D still form from the main window with a left and a right still, 1 s long.</summary>
     Private Shared Sub Open3DStills(ByVal left As String, ByVal right As String, ByVal destination As String, ByVal script As Action(Of _3dstillp, datacheck))
         SeedSettings()
