@@ -1,5 +1,5 @@
 ' Stand-in for the ImageMagickObject COM object (ImageMagickObject.MagickImage), which cannot be
-' used here: Mono has no COM. The program makes it with New (datacheck.3.vb), so a plain class
+' used here: Mono has no COM. The program makes it with New (datacheck.SourceChecks.vb), so a plain class
 ' in namespace ImageMagickObject is all it needs. It hands the work on to Debian's imagemagick:
 ' Identify runs `identify` from /usr/bin (Debian package imagemagick) with the arguments as
 ' given and returns what it printed.

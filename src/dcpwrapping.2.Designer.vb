@@ -1,4 +1,0 @@
-Partial Class dcpwrapping
-    Inherits System.Windows.Forms.Form
-
-End Class
