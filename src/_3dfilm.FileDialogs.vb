@@ -10,8 +10,8 @@ Partial Public Class _3dfilm
     ''' src just fills the text.
     ''' </summary>
     Sub ordnerauswahl(ByVal dst As Object, Optional ByVal newdir As Integer = 0, Optional ByVal src As Integer = 0, Optional ByVal chk As Object = "") 'newdir 0=input 1:output
-        Dim dataname As New System.Windows.Forms.FolderBrowserDialog
-        With dataname
+        Dim ordnerwahl As New System.Windows.Forms.FolderBrowserDialog
+        With ordnerwahl
             Select Case newdir
                 Case 0
                     .SelectedPath = Main.lastinputpath
@@ -87,13 +87,13 @@ Partial Public Class _3dfilm
     ''' mediacheck.audiocheck together with the file name.
     ''' </summary>
     Sub dateiauswahlwave(ByVal dst As Object, ByVal chk As Object, ByVal maxchannel As Integer, ByVal channelid As Integer)
-        Dim neu As New System.Windows.Forms.OpenFileDialog
+        Dim dateiwahl As New System.Windows.Forms.OpenFileDialog
         Dim audiocheck As String
         Dim audiochecksplit As Array
         Dim errorstate As Boolean
         Try
 
-            With neu
+            With dateiwahl
                 .AddExtension = True
                 .Multiselect = False
                 .InitialDirectory = Main.lastinputpath
@@ -137,7 +137,7 @@ Partial Public Class _3dfilm
             ' text box already holds the new file name, chk is marked nok and start is disabled.
             MsgBox(ex.StackTrace.ToString)
             errorstate = True
-            If neu.FileName <> "" AndAlso dst.Text = neu.FileName Then
+            If dateiwahl.FileName <> "" AndAlso dst.Text = dateiwahl.FileName Then
                 chk.image = My.Resources.pic_nok
                 chk.tag = "nok"
                 cmd_start.Enabled = False

@@ -215,7 +215,7 @@ Partial Public Class _3dfilm
         ' 0 means no proc_reel file was found.
         Dim video_proc_reel As Integer = 0
         '1.2.0               
-        Dim wavio As IO.StreamReader
+        Dim start_reader As IO.StreamReader
         Dim remotethr1_left() As Integer
         Dim remotethr1_right() As Integer
 
@@ -256,53 +256,53 @@ Partial Public Class _3dfilm
         ReDim remotethr1_left(8)
         ReDim remotethr1_right(8)
 
-        wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & video_proc_reel & ".txt") 'read video reel
+        start_reader = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & video_proc_reel & ".txt") 'read video reel
         Try
 
         ' Lines are read as "key=value". Unknown keys are skipped. A matching key with no "=" or a
         ' non-integer value throws. Text after a second "=" is dropped.
-        While wavio.Peek <> -1
-            Dim existtest2() As String = Split(wavio.ReadLine(), "=")
+        While start_reader.Peek <> -1
+            Dim help_array() As String = Split(start_reader.ReadLine(), "=")
 
-            Select Case existtest2(0)
+            Select Case help_array(0)
                 Case Is = "thr1_left"
-                    remotethr1_left(1) = CInt(existtest2(1))
+                    remotethr1_left(1) = CInt(help_array(1))
                 Case Is = "thr2_left"
-                    remotethr1_left(2) = CInt(existtest2(1))
+                    remotethr1_left(2) = CInt(help_array(1))
                 Case Is = "thr3_left"
-                    remotethr1_left(3) = CInt(existtest2(1))
+                    remotethr1_left(3) = CInt(help_array(1))
                 Case Is = "thr4_left"
-                    remotethr1_left(4) = CInt(existtest2(1))
+                    remotethr1_left(4) = CInt(help_array(1))
                 Case Is = "thr5_left"
-                    remotethr1_left(5) = CInt(existtest2(1))
+                    remotethr1_left(5) = CInt(help_array(1))
                 Case Is = "thr6_left"
-                    remotethr1_left(6) = CInt(existtest2(1))
+                    remotethr1_left(6) = CInt(help_array(1))
                 Case Is = "thr7_left"
-                    remotethr1_left(7) = CInt(existtest2(1))
+                    remotethr1_left(7) = CInt(help_array(1))
                 Case Is = "thr8_left"
-                    remotethr1_left(8) = CInt(existtest2(1))
+                    remotethr1_left(8) = CInt(help_array(1))
                 Case Is = "thr1_right"
-                    remotethr1_right(1) = CInt(existtest2(1))
+                    remotethr1_right(1) = CInt(help_array(1))
                 Case Is = "thr2_right"
-                    remotethr1_right(2) = CInt(existtest2(1))
+                    remotethr1_right(2) = CInt(help_array(1))
                 Case Is = "thr3_right"
-                    remotethr1_right(3) = CInt(existtest2(1))
+                    remotethr1_right(3) = CInt(help_array(1))
                 Case Is = "thr4_right"
-                    remotethr1_right(4) = CInt(existtest2(1))
+                    remotethr1_right(4) = CInt(help_array(1))
                 Case Is = "thr5_right"
-                    remotethr1_right(5) = CInt(existtest2(1))
+                    remotethr1_right(5) = CInt(help_array(1))
                 Case Is = "thr6_right"
-                    remotethr1_right(6) = CInt(existtest2(1))
+                    remotethr1_right(6) = CInt(help_array(1))
                 Case Is = "thr7_right"
-                    remotethr1_right(7) = CInt(existtest2(1))
+                    remotethr1_right(7) = CInt(help_array(1))
                 Case Is = "thr8_right"
-                    remotethr1_right(8) = CInt(existtest2(1))
+                    remotethr1_right(8) = CInt(help_array(1))
 
             End Select
 
         End While
         Finally
-            wavio.Close()
+            start_reader.Close()
         End Try
 
         Dim rthr1_left(8) As Integer
@@ -314,21 +314,21 @@ Partial Public Class _3dfilm
         For cnt = 1 To Main.threads / 2 'lese proc. anzahl
             ' Only the first line of each per-thread file is read, and the integer after its "="
             ' is kept.
-            wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_left_" & cnt & ".txt")
+            start_reader = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_left_" & cnt & ".txt")
             Try
-                Dim existtest() As String = Split(wavio.ReadLine(), "=")
-                rthr1_left(cnt) = CInt(existtest(1))
+                Dim help_array() As String = Split(start_reader.ReadLine(), "=")
+                rthr1_left(cnt) = CInt(help_array(1))
             Finally
-                wavio.Close()
+                start_reader.Close()
             End Try
         Next
         For cnt = 1 To Main.threads / 2 'lese proc. anzahl
-            wavio = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_right_" & cnt & ".txt")
+            start_reader = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_thr_right_" & cnt & ".txt")
             Try
-                Dim existtest() As String = Split(wavio.ReadLine(), "=")
-                rthr1_right(cnt) = CInt(existtest(1))
+                Dim help_array() As String = Split(start_reader.ReadLine(), "=")
+                rthr1_right(cnt) = CInt(help_array(1))
             Finally
-                wavio.Close()
+                start_reader.Close()
             End Try
         Next
 
@@ -375,108 +375,108 @@ Partial Public Class _3dfilm
         For x = 1 To 9 'lese Reel timecode aus
             ' The arrays are read from index 1 to 9 and index 0 is skipped, so callers must pass
             ' at least ten elements, each shaped as "start|duration".
-            Dim syncntrack() As String = Split(rreeltimecode_video(x), "|")
+            Dim timecodes() As String = Split(rreeltimecode_video(x), "|")
             Select Case x
                 Case 1
                     ' The String is compared with a number, so it is converted to Double, and a
                     ' non-numeric or empty start throws. A start of exactly 1000000 leaves that
                     ' reel's fields untouched. Element 1 exists only when the entry contains a
                     ' "|".
-                    If syncntrack(0) <> 1000000 Then
+                    If timecodes(0) <> 1000000 Then
                         ' Assigning Text directly bypasses the digit-only KeyPress filters, so
                         ' restored values are shown exactly as received.
-                        Me.pic_start.Text = syncntrack(0)
-                        Me.pic_duration.Text = syncntrack(1)
+                        Me.pic_start.Text = timecodes(0)
+                        Me.pic_duration.Text = timecodes(1)
                     End If
                 Case 2
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start2.Text = syncntrack(0)
-                        Me.pic_duration2.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start2.Text = timecodes(0)
+                        Me.pic_duration2.Text = timecodes(1)
                     End If
                 Case 3
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start3.Text = syncntrack(0)
-                        Me.pic_duration3.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start3.Text = timecodes(0)
+                        Me.pic_duration3.Text = timecodes(1)
                     End If
                 Case 4
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start4.Text = syncntrack(0)
-                        Me.pic_duration4.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start4.Text = timecodes(0)
+                        Me.pic_duration4.Text = timecodes(1)
                     End If
                 Case 5
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start5.Text = syncntrack(0)
-                        Me.pic_duration5.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start5.Text = timecodes(0)
+                        Me.pic_duration5.Text = timecodes(1)
                     End If
                 Case 6
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start6.Text = syncntrack(0)
-                        Me.pic_duration6.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start6.Text = timecodes(0)
+                        Me.pic_duration6.Text = timecodes(1)
                     End If
                 Case 7
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start7.Text = syncntrack(0)
-                        Me.pic_duration7.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start7.Text = timecodes(0)
+                        Me.pic_duration7.Text = timecodes(1)
                     End If
                 Case 8
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start8.Text = syncntrack(0)
-                        Me.pic_duration8.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start8.Text = timecodes(0)
+                        Me.pic_duration8.Text = timecodes(1)
                     End If
                 Case 9
-                    If syncntrack(0) <> 1000000 Then
-                        Me.pic_start9.Text = syncntrack(0)
-                        Me.pic_duration9.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.pic_start9.Text = timecodes(0)
+                        Me.pic_duration9.Text = timecodes(1)
                     End If
             End Select
         Next
         For x = 1 To 9 'lese Reel timecode aus
-            Dim syncntrack() As String = Split(rreeltimecode_audio(x), "|")
+            Dim timecodes() As String = Split(rreeltimecode_audio(x), "|")
             Select Case x
                 Case 1
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start.Text = syncntrack(0)
-                        Me.snd_duration.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start.Text = timecodes(0)
+                        Me.snd_duration.Text = timecodes(1)
                     End If
                 Case 2
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start2.Text = syncntrack(0)
-                        Me.snd_duration2.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start2.Text = timecodes(0)
+                        Me.snd_duration2.Text = timecodes(1)
                     End If
                 Case 3
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start3.Text = syncntrack(0)
-                        Me.snd_duration3.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start3.Text = timecodes(0)
+                        Me.snd_duration3.Text = timecodes(1)
                     End If
                 Case 4
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start4.Text = syncntrack(0)
-                        Me.snd_duration4.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start4.Text = timecodes(0)
+                        Me.snd_duration4.Text = timecodes(1)
                     End If
                 Case 5
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start5.Text = syncntrack(0)
-                        Me.snd_duration5.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start5.Text = timecodes(0)
+                        Me.snd_duration5.Text = timecodes(1)
                     End If
                 Case 6
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start6.Text = syncntrack(0)
-                        Me.snd_duration6.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start6.Text = timecodes(0)
+                        Me.snd_duration6.Text = timecodes(1)
                     End If
                 Case 7
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start7.Text = syncntrack(0)
-                        Me.snd_duration7.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start7.Text = timecodes(0)
+                        Me.snd_duration7.Text = timecodes(1)
                     End If
                 Case 8
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start8.Text = syncntrack(0)
-                        Me.snd_duration8.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start8.Text = timecodes(0)
+                        Me.snd_duration8.Text = timecodes(1)
                     End If
                 Case 9
-                    If syncntrack(0) <> 1000000 Then
-                        Me.snd_start9.Text = syncntrack(0)
-                        Me.snd_duration9.Text = syncntrack(1)
+                    If timecodes(0) <> 1000000 Then
+                        Me.snd_start9.Text = timecodes(0)
+                        Me.snd_duration9.Text = timecodes(1)
                     End If
             End Select
         Next
@@ -554,23 +554,23 @@ Partial Public Class _3dfilm
 
 
         ' Slot 0 is always 1, slot 1 the film file name and slot 2 the reel found above.
-        Dim Argument1(18) As String
-        Argument1(0) = 1
-        Argument1(1) = rfilmdateiname
-        Argument1(2) = video_proc_reel
+        Dim parameters(18) As String
+        parameters(0) = 1
+        parameters(1) = rfilmdateiname
+        parameters(2) = video_proc_reel
         ' Each slot from 3 upward packs one thread pair as "file count left|reel count left|file
         ' count right|reel count right". For example, 120, 118, 121 and 117 give
         ' "120|118|121|117". With 4 threads only slots 3 and 4 are filled, and the rest stay
         ' Nothing.
         For cnt = 1 To Main.threads / 2
-            Argument1(cnt + 2) = rthr1_left(cnt) & "|" & remotethr1_left(cnt) & "|" & rthr1_right(cnt) & "|" & remotethr1_right(cnt)
+            parameters(cnt + 2) = rthr1_left(cnt) & "|" & remotethr1_left(cnt) & "|" & rthr1_right(cnt) & "|" & remotethr1_right(cnt)
         Next
 
         maincontrol = New Thread(AddressOf maincontrolproc)
         ' As a background thread it does not keep the process alive once the last foreground
         ' thread ends.
         maincontrol.IsBackground = True
-        maincontrol.Start(Argument1)
+        maincontrol.Start(parameters)
 
     End Sub
 End Class

@@ -12,28 +12,28 @@ Partial Public Class _3dfilm
   ''' </summary>
   Public Sub dateiauswahlxml(ByVal dst, ByVal chk)
     Dim err As Boolean
-    Dim fock As New OpenFileDialog
-    Dim files As String, seperatorFile As Array
+    Dim dateiwahl As New OpenFileDialog
+    Dim inforesult As String, raw As Array
     Dim result As DialogResult
     Try
-      fock.AddExtension = True
-      fock.Multiselect = False
+      dateiwahl.AddExtension = True
+      dateiwahl.Multiselect = False
       ' The chosen folder is written back to Main.lastinputpath below, so the next picker of any
       ' kind opens where the user last was.
-      fock.InitialDirectory = Main.lastinputpath
-      fock.Filter = "Untertitel XML (*.xml)|*.xml"
-      result = fock.ShowDialog()
-      If result = DialogResult.OK AndAlso (fock.CheckFileExists And fock.CheckPathExists) Then
-        Main.lastinputpath = Path.GetDirectoryName(fock.FileName)
-        dst.Text = fock.FileName
+      dateiwahl.InitialDirectory = Main.lastinputpath
+      dateiwahl.Filter = "Untertitel XML (*.xml)|*.xml"
+      result = dateiwahl.ShowDialog()
+      If result = DialogResult.OK AndAlso (dateiwahl.CheckFileExists And dateiwahl.CheckPathExists) Then
+        Main.lastinputpath = Path.GetDirectoryName(dateiwahl.FileName)
+        dst.Text = dateiwahl.FileName
         ' subcheck is expected to return "flag|message", with flag 1 meaning the subtitle file
         ' passed. The message part becomes the tooltip either way.
-        files = subcheck(fock.FileName)
-        seperatorFile = Split(files, "|")
+        inforesult = subcheck(dateiwahl.FileName)
+        raw = Split(inforesult, "|")
         ' The element is a string compared with an Integer, so it is converted at run time. A
         ' non-numeric flag throws InvalidCastException, and a result without "|" makes index 1
         ' throw. Both land in the generic handler below.
-        If seperatorFile(0) = 1 Then
+        If raw(0) = 1 Then
           chk.image = My.Resources.pic_ok
           chk.tag = "ok"
           ' A pass does not enable Start by itself. errorcheck enables it only if no other input
@@ -45,7 +45,7 @@ Partial Public Class _3dfilm
           ' A failure disables Start at once, whatever the state of the other inputs.
           cmd_start.Enabled = False
         End If
-        InfoTT.SetToolTip(dst, seperatorFile(1))
+        InfoTT.SetToolTip(dst, raw(1))
       End If
     Catch ex1 As AccessViolationException
       MsgBox(ex1.StackTrace.ToString)
@@ -66,75 +66,75 @@ Partial Public Class _3dfilm
   ''' the pickers that find a failing input.
   ''' </summary>
   Private Sub errorcheck()
-    Dim tonnok As Integer = 0
+    Dim fehler As Integer = 0
 
     For Each cntrltonbox As Control In Ton_box.Controls
       ' A single "nok" anywhere in the nine sound boxes or nine picture boxes keeps Start
       ' disabled.
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrltonbox As Control In Ton_box2.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrltonbox As Control In Ton_box3.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrltonbox As Control In Ton_box4.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrltonbox As Control In Ton_box5.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrltonbox As Control In Ton_box6.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrltonbox As Control In Ton_box7.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrltonbox As Control In Ton_box8.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrltonbox As Control In Ton_box9.Controls
-      If cntrltonbox.tag = "nok" Then tonnok = 1
+      If cntrltonbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrlpicbox As Control In Bild_box.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrlpicbox As Control In Bild_box2.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box3.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box4.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box5.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
 
     For Each cntrlpicbox As Control In Bild_box6.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box7.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box8.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
     For Each cntrlpicbox As Control In Bild_box9.Controls
-      If cntrlpicbox.tag = "nok" Then tonnok = 1
+      If cntrlpicbox.tag = "nok" Then fehler = 1
     Next
 
-    ' Reached with tonnok still 0 only when none of the eighteen boxes holds a "nok" control.
-    If tonnok = 0 Then cmd_start.Enabled = True
+    ' Reached with fehler still 0 only when none of the eighteen boxes holds a "nok" control.
+    If fehler = 0 Then cmd_start.Enabled = True
   End Sub
 
   Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click

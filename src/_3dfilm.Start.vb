@@ -49,11 +49,11 @@ Partial Public Class _3dfilm
         ' Reel 9 is the leftmost digit and reel 1 is always a fixed "1". For example, reels 1 to 3
         ' give "000000011", which is accepted as 3, while reels 1 and 3 give "000000101" and are
         ' refused.
-        Dim channels As Integer = Main.Bin_To_Dec(Convert.ToInt32(reel9aktiv.Checked) & Convert.ToInt32(reel8aktiv.Checked) & Convert.ToInt32(reel7aktiv.Checked) & Convert.ToInt32(reel6aktiv.Checked) & Convert.ToInt32(reel5aktiv.Checked) & Convert.ToInt32(reel4aktiv.Checked) & Convert.ToInt32(reel3aktiv.Checked) & Convert.ToInt32(reel2aktiv.Checked) & "1")
+        Dim aktrls As Integer = Main.Bin_To_Dec(Convert.ToInt32(reel9aktiv.Checked) & Convert.ToInt32(reel8aktiv.Checked) & Convert.ToInt32(reel7aktiv.Checked) & Convert.ToInt32(reel6aktiv.Checked) & Convert.ToInt32(reel5aktiv.Checked) & Convert.ToInt32(reel4aktiv.Checked) & Convert.ToInt32(reel3aktiv.Checked) & Convert.ToInt32(reel2aktiv.Checked) & "1")
 
         ' The accepted values 1, 3, 7 ... 511 are the all-ones patterns. Only reels enabled in an
         ' unbroken run from reel 1 pass, so no reel can be skipped.
-        If channels <> 1 And channels <> 3 And channels <> 7 And channels <> 15 And channels <> 31 And channels <> 63 And channels <> 127 And channels <> 255 And channels <> 511 Then
+        If aktrls <> 1 And aktrls <> 3 And aktrls <> 7 And aktrls <> 15 And aktrls <> 31 And aktrls <> 63 And aktrls <> 127 And aktrls <> 255 And aktrls <> 511 Then
             msg2 = Main.getmsg(38, "")
             chk = "err"
             GoTo weiter
