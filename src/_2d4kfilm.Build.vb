@@ -24,51 +24,51 @@ Partial Public Class _2d4kfilm
         On Error Resume Next
         Dim fullfilename As String
         Dim reel As Integer
-        Dim key As String
-        Dim videotrack(9) As Boolean
+        Dim encrypt As String
+        Dim reel_is_active(9) As Boolean
         ' Reel 1 is always active. Reels 2 to 9 depend on their checkboxes. Index 0 of all the
         ' reel arrays is unused.
-        videotrack(1) = 1
+        reel_is_active(1) = 1
         Dim subneeded(9) As Integer
         reel = 1
         Dim filetype(9) As String
-        Dim fertig As Boolean
-        fertig = 0
-        Dim audiolenregistry(9) As String
+        Dim rec_inprogress As Boolean
+        rec_inprogress = 0
+        Dim audiolen(9) As String
         Dim reeltimecodeneed_video(9) As String
         Dim reeltimecodeneed_audio(9) As String
-        Dim muxingaudio As Integer
+        Dim atmos_supp As Integer
         Dim reelcount As Integer
 
 
-        ' key holds "1" or "0" as a string and is passed that way to every make_mxf_file call.
+        ' encrypt holds "1" or "0" as a string and is passed that way to every make_mxf_file call.
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked Then
-            key = 1
+            encrypt = 1
         Else
-            key = 0
+            encrypt = 0
         End If
 
-        ' muxingaudio applies to the audio wraps only. Video wraps always pass 0.
+        ' atmos_supp applies to the audio wraps only. Video wraps always pass 0.
         If Main.professional = 1 And Main.feature(3) = "1" And atmos_active.Checked Then
-            muxingaudio = 1
+            atmos_supp = 1
         Else
-            muxingaudio = 0
+            atmos_supp = 0
         End If
 
         ' On resume the whole audio, subtitle and recovery-file section is skipped. The state
         ' comes from the rcv_ fields, which must be filled before this call.
         If recovery(0) = 1 Then ' recovery mode
             Main.windowupdate(Me, "Activate", CallType.Method)
-            fertig = 1 ' only second start
-            ' Assigning an array variable shares the reference. videotrack and rcv_reelaktiv are
+            rec_inprogress = 1 ' only second start
+            ' Assigning an array variable shares the reference. reel_is_active and rcv_reelaktiv are
             ' then the same array.
-            videotrack = rcv_reelaktiv ' Which reel is active?
+            reel_is_active = rcv_reelaktiv ' Which reel is active?
             subneeded = rcv_subs ' hold subs
             ' The base name comes from the recovery data and is not rebuilt from film_name. This
             ' keeps file names identical to the first run.
             fullfilename = recovery(1) ' get filename back...
             filetype = rcv_filetype
-            audiolenregistry = rcv_audiolen
+            audiolen = rcv_audiolen
             reelcount = rcv_reelcount
             reeltimecodeneed_audio = rcv_reeltimecode_audio
             reeltimecodeneed_video = rcv_reeltimecode_video
@@ -106,11 +106,11 @@ Partial Public Class _2d4kfilm
                 channel(1) = channel(1) + chanlist(x1)
             Next
 
-            ' An unchecked reel keeps videotrack False and channel 0, and is skipped by every
+            ' An unchecked reel keeps reel_is_active False and channel 0, and is skipped by every
             ' later loop.
             If reel2aktiv.Checked = True Then
 
-                videotrack(2) = True
+                reel_is_active(2) = True
                 For x1 = 9 To 16
                     channel(2) = channel(2) + chanlist(x1)
                 Next
@@ -118,7 +118,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel3aktiv.Checked = True Then
 
-                videotrack(3) = True
+                reel_is_active(3) = True
 
                 For x1 = 17 To 24
                     channel(3) = channel(3) + chanlist(x1)
@@ -128,7 +128,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel4aktiv.Checked = True Then
 
-                videotrack(4) = True
+                reel_is_active(4) = True
 
                 For x1 = 25 To 32
                     channel(4) = channel(4) + chanlist(x1)
@@ -138,7 +138,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel5aktiv.Checked = True Then
 
-                videotrack(5) = True
+                reel_is_active(5) = True
 
                 For x1 = 33 To 40
                     channel(5) = channel(5) + chanlist(x1)
@@ -148,7 +148,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel6aktiv.Checked = True Then
 
-                videotrack(6) = True
+                reel_is_active(6) = True
 
                 For x1 = 41 To 48
                     channel(6) = channel(6) + chanlist(x1)
@@ -158,7 +158,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel7aktiv.Checked = True Then
 
-                videotrack(7) = True
+                reel_is_active(7) = True
 
                 For x1 = 49 To 56
                     channel(7) = channel(7) + chanlist(x1)
@@ -168,7 +168,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel8aktiv.Checked = True Then
 
-                videotrack(8) = True
+                reel_is_active(8) = True
 
                 For x1 = 57 To 64
                     channel(8) = channel(8) + chanlist(x1)
@@ -178,7 +178,7 @@ Partial Public Class _2d4kfilm
             End If
             If reel9aktiv.Checked = True Then
 
-                videotrack(9) = True
+                reel_is_active(9) = True
 
                 For x1 = 65 To 72
                     channel(9) = channel(9) + chanlist(x1)
@@ -218,10 +218,10 @@ Partial Public Class _2d4kfilm
 
 
             Dim wavlen_tmp As String, fileanz As Integer
-            Dim pngfileanz(9) As String
+            Dim bildanzahl(9) As String
             Do While reel <= 9
 
-                If videotrack(reel) = True Then
+                If reel_is_active(reel) = True Then
 
                     Select Case reel
                         Case 1
@@ -320,53 +320,53 @@ Partial Public Class _2d4kfilm
                             Case 1
 
 
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src.Text, framerate.Text)
-                                ' pngfileanz counts only files with the chosen extension, whatever
+                                audiolen(reel) = Main.waveinfo("length", l_src.Text, framerate.Text)
+                                ' bildanzahl counts only files with the chosen extension, whatever
                                 ' that extension is.
-                                pngfileanz(reel) = Directory.GetFiles(pic_src.Text, "*" & filetype(reel)).Length
+                                bildanzahl(reel) = Directory.GetFiles(pic_src.Text, "*" & filetype(reel)).Length
 
                             Case 2
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src2.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src2.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src2.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src2.Text, "*" & filetype(reel)).Length
 
                             Case 3
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src3.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src3.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src3.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src3.Text, "*" & filetype(reel)).Length
 
                             Case 4
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src4.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src4.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src4.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src4.Text, "*" & filetype(reel)).Length
                             Case 5
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src5.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src5.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src5.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src5.Text, "*" & filetype(reel)).Length
                             Case 6
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src6.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src6.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src6.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src6.Text, "*" & filetype(reel)).Length
                             Case 7
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src7.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src7.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src7.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src7.Text, "*" & filetype(reel)).Length
                             Case 8
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src8.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src8.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src8.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src8.Text, "*" & filetype(reel)).Length
                             Case 9
-                                audiolenregistry(reel) = Main.waveinfo("length", l_src9.Text, framerate.Text)
-                                pngfileanz(reel) = Directory.GetFiles(pic_src9.Text, "*" & filetype(reel)).Length
+                                audiolen(reel) = Main.waveinfo("length", l_src9.Text, framerate.Text)
+                                bildanzahl(reel) = Directory.GetFiles(pic_src9.Text, "*" & filetype(reel)).Length
                         End Select
 
 
                         ' Val turns a non-numeric string into 0. Example: audio 1500 and pictures
                         ' 1440 give 1440.
-                        If Val(audiolenregistry(reel)) > Val(pngfileanz(reel)) Then
-                            audiolenregistry(reel) = pngfileanz(reel)
+                        If Val(audiolen(reel)) > Val(bildanzahl(reel)) Then
+                            audiolen(reel) = bildanzahl(reel)
                         Else
-                            If Val(pngfileanz(reel)) > Val(audiolenregistry(reel)) Then
-                                audiolenregistry(reel) = (audiolenregistry(reel))
+                            If Val(bildanzahl(reel)) > Val(audiolen(reel)) Then
+                                audiolen(reel) = (audiolen(reel))
                             End If
                         End If
 
 
                         ' wavlen_tmp sizes the blank track below.
-                        wavlen_tmp = audiolenregistry(reel)
+                        wavlen_tmp = audiolen(reel)
                     Else
 
                         ' Without alignment the measured length only sizes the blank track. The
@@ -407,7 +407,7 @@ Partial Public Class _2d4kfilm
 
                         ' This fixed value is what goes to the audio wrap, the video wrap and the
                         ' recovery file for this reel.
-                        audiolenregistry(reel) = 429496729
+                        audiolen(reel) = 429496729
 
                     End If
 
@@ -431,15 +431,15 @@ Partial Public Class _2d4kfilm
                             ' list order L|R|C|LFE|Ls|Rs is the channel order.
                             If channel(reel) <= 6 Then
                                 If rsr_src.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -452,9 +452,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src.Text & "|" & rbsr_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src.Text & "|" & rbsr_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -467,15 +467,15 @@ Partial Public Class _2d4kfilm
                         Case 2
                             If channel(reel) <= 6 Then
                                 If rsr_src2.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src2.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src2.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -483,9 +483,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src2.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src2.Text & "|" & rbsr_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src2.Text & "|" & rbsr_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src2.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src2.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -496,15 +496,15 @@ Partial Public Class _2d4kfilm
                         Case 3
                             If channel(reel) <= 6 Then
                                 If rsr_src3.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src3.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src3.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -512,9 +512,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src3.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src3.Text & "|" & rbsr_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src3.Text & "|" & rbsr_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src3.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src3.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -525,15 +525,15 @@ Partial Public Class _2d4kfilm
                         Case 4
                             If channel(reel) <= 6 Then
                                 If rsr_src4.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src4.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src4.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -541,9 +541,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src4.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src4.Text & "|" & rbsr_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src4.Text & "|" & rbsr_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src4.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src4.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -554,15 +554,15 @@ Partial Public Class _2d4kfilm
                         Case 5
                             If channel(reel) <= 6 Then
                                 If rsr_src5.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src5.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src5.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -570,9 +570,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src5.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src5.Text & "|" & rbsr_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src5.Text & "|" & rbsr_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src5.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src5.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -585,15 +585,15 @@ Partial Public Class _2d4kfilm
                             If channel(reel) <= 6 Then
 
                                 If rsr_src6.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src6.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src6.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -601,9 +601,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src6.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src6.Text & "|" & rbsr_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src6.Text & "|" & rbsr_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src6.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src6.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
                                     End If
                                 End If
@@ -615,15 +615,15 @@ Partial Public Class _2d4kfilm
                             If channel(reel) <= 6 Then
 
                                 If rsr_src7.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src7.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src7.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -631,9 +631,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src7.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src7.Text & "|" & rbsr_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src7.Text & "|" & rbsr_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src7.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src7.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
                                     End If
                                 End If
@@ -644,15 +644,15 @@ Partial Public Class _2d4kfilm
                         Case 8
                             If channel(reel) <= 6 Then
                                 If rsr_src8.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src8.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src8.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -660,9 +660,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src8.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src8.Text & "|" & rbsr_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src8.Text & "|" & rbsr_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src8.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src8.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
 
                                     End If
@@ -673,15 +673,15 @@ Partial Public Class _2d4kfilm
                         Case 9
                             If channel(reel) <= 6 Then
                                 If rsr_src9.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                 Else
                                     If lfe_src9.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
                                     Else
                                         If r_src9.Text <> "" Then
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 2.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 2.0
                                         Else
-                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 1.0
+                                            Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 1.0
                                         End If
                                     End If
                                 End If
@@ -689,9 +689,9 @@ Partial Public Class _2d4kfilm
                                 If channel(reel) = 7 Or channel(reel) = 8 Then
 
                                     If lsr_src9.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src9.Text & "|" & rbsr_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 7.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lbsr_src9.Text & "|" & rbsr_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 7.1
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src9.Text, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", muxingaudio) 'Audio 5.1
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & fullfilename & "_Reel" & reel & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & lfe_src9.Text, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", atmos_supp) 'Audio 5.1
 
                                     End If
                                 End If
@@ -717,52 +717,52 @@ Partial Public Class _2d4kfilm
 
                 ' The audio loop left reel at 10, so the count starts again.
                 reel = 1
-                Dim work As String
+                Dim filepath_sub As String
                 Do While reel <= 9
-                    If videotrack(reel) = True Then
+                    If reel_is_active(reel) = True Then
                         Select Case reel
                             Case 1
 
-                                work = sub_src.Text
+                                filepath_sub = sub_src.Text
                             Case 2
 
-                                work = sub_src2.Text
+                                filepath_sub = sub_src2.Text
                             Case 3
 
-                                work = sub_src3.Text
+                                filepath_sub = sub_src3.Text
                             Case 4
 
-                                work = sub_src4.Text
+                                filepath_sub = sub_src4.Text
                             Case 5
 
-                                work = sub_src5.Text
+                                filepath_sub = sub_src5.Text
                             Case 6
 
-                                work = sub_src6.Text
+                                filepath_sub = sub_src6.Text
                             Case 7
 
-                                work = sub_src7.Text
+                                filepath_sub = sub_src7.Text
                             Case 8
 
-                                work = sub_src8.Text
+                                filepath_sub = sub_src8.Text
                             Case 9
 
-                                work = sub_src9.Text
+                                filepath_sub = sub_src9.Text
 
                         End Select
 
 
                         ' An empty subtitle path means the reel has no subtitle. The copy is
                         ' always named SUB_<name>_Reel<n>.xml in the DCP folder.
-                        If work <> "" Then
+                        If filepath_sub <> "" Then
 
                             Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & reel & " Subtitle processing...")
                             ' Overwrite is on, so a copy left by an earlier run is replaced by the
                             ' current subtitle file before it is parsed.
-                            My.Computer.FileSystem.CopyFile(work, dcp_dst.Text & "\DCP\SUB_" & fullfilename & "_Reel" & reel & ".xml", True)
+                            My.Computer.FileSystem.CopyFile(filepath_sub, dcp_dst.Text & "\DCP\SUB_" & fullfilename & "_Reel" & reel & ".xml", True)
 
-                            Dim integl As Integer
-                            integl = 0
+                            Dim font_pos As Integer
+                            font_pos = 0
                             Dim gefundeneschriften(99) As String ' max. 99 fonts. 
                             Dim anzahlfonts As Integer
                             anzahlfonts = 0
@@ -771,22 +771,22 @@ Partial Public Class _2d4kfilm
                             Dim node As XmlNode
                             xml.Load(dcp_dst.Text & "\DCP\SUB_" & fullfilename & "_Reel" & reel & ".xml")
                             ' "/DCSubtitle" selects only the document root, so this loop sees at
-                            ' most one node. That is why integl is never reset.
+                            ' most one node. That is why font_pos is never reset.
                             nodes = xml.SelectNodes("/DCSubtitle")
                             For Each node In nodes
-                                Dim countr As Integer = node.ChildNodes.Count
-                                Do While integl < countr
+                                Dim font_section As Integer = node.ChildNodes.Count
+                                Do While font_pos < font_section
 
                                     ' Only direct children of the root named LoadFont are read.
                                     ' Nested elements are not searched.
-                                    If (node.ChildNodes.Item(integl).Name = "LoadFont") Then
+                                    If (node.ChildNodes.Item(font_pos).Name = "LoadFont") Then
 
-                                        gefundeneschriften(anzahlfonts) = node.ChildNodes.Item(integl).Attributes.GetNamedItem("URI").Value
+                                        gefundeneschriften(anzahlfonts) = node.ChildNodes.Item(font_pos).Attributes.GetNamedItem("URI").Value
                                         anzahlfonts = anzahlfonts + 1
 
                                     End If
 
-                                    integl = integl + 1
+                                    font_pos = font_pos + 1
                                 Loop
                             Next
 
@@ -796,12 +796,12 @@ Partial Public Class _2d4kfilm
                             For Each font As String In gefundeneschriften
                                 ' A font URI is taken as relative to the subtitle file's folder.
                                 ' It keeps the same relative path under DCP.
-                                Dim fontquelle As String = Path.GetDirectoryName(work) & "\" & font
+                                Dim fontquelle As String = Path.GetDirectoryName(filepath_sub) & "\" & font
                                 Dim fontziel As String = dcp_dst.Text & "\DCP\" & font
                                 ' The font is copied only when its source stays inside the
                                 ' subtitle's folder and its target stays inside the DCP folder.
                                 ' URIs that climb out with ".." or carry a drive are skipped.
-                                If liegtinordner(Path.GetDirectoryName(work), fontquelle) And liegtinordner(dcp_dst.Text & "\DCP", fontziel) Then
+                                If liegtinordner(Path.GetDirectoryName(filepath_sub), fontquelle) And liegtinordner(dcp_dst.Text & "\DCP", fontziel) Then
                                     ' Overwrite is on, so a font already copied for an earlier
                                     ' reel is replaced rather than raising.
                                     My.Computer.FileSystem.CopyFile(fontquelle, fontziel, True)
@@ -904,7 +904,7 @@ Partial Public Class _2d4kfilm
             End If
 
 
-            ' These flags test only the subtitle path fields, not videotrack. They feed the
+            ' These flags test only the subtitle path fields, not reel_is_active. They feed the
             ' metadata step and the recovery file.
             If Main.professional = 1 And Main.feature(4) = "1" Then
                 ' Here we need to check if there was an subtitle or not, because we have to use this for refreshing functions...
@@ -1024,20 +1024,20 @@ Partial Public Class _2d4kfilm
                 w0.Write("filetype7=" & filetype(7) & vbNewLine)
                 w0.Write("filetype8=" & filetype(8) & vbNewLine)
                 w0.Write("filetype9=" & filetype(9) & vbNewLine)
-                w0.Write("audiolen1=" & audiolenregistry(1) & vbNewLine)
-                w0.Write("audiolen2=" & audiolenregistry(2) & vbNewLine)
-                w0.Write("audiolen3=" & audiolenregistry(3) & vbNewLine)
-                w0.Write("audiolen4=" & audiolenregistry(4) & vbNewLine)
-                w0.Write("audiolen5=" & audiolenregistry(5) & vbNewLine)
-                w0.Write("audiolen6=" & audiolenregistry(6) & vbNewLine)
-                w0.Write("audiolen7=" & audiolenregistry(7) & vbNewLine)
-                w0.Write("audiolen8=" & audiolenregistry(8) & vbNewLine)
-                w0.Write("audiolen9=" & audiolenregistry(9) & vbNewLine)
+                w0.Write("audiolen1=" & audiolen(1) & vbNewLine)
+                w0.Write("audiolen2=" & audiolen(2) & vbNewLine)
+                w0.Write("audiolen3=" & audiolen(3) & vbNewLine)
+                w0.Write("audiolen4=" & audiolen(4) & vbNewLine)
+                w0.Write("audiolen5=" & audiolen(5) & vbNewLine)
+                w0.Write("audiolen6=" & audiolen(6) & vbNewLine)
+                w0.Write("audiolen7=" & audiolen(7) & vbNewLine)
+                w0.Write("audiolen8=" & audiolen(8) & vbNewLine)
+                w0.Write("audiolen9=" & audiolen(9) & vbNewLine)
                 w0.Write("reelcount=" & reelcount & vbNewLine)
 
 
                 ' The key is written only under this condition, which differs from the one that
-                ' sets key above.
+                ' sets encrypt above.
                 If enc_box.Enabled And enc_aktiv.Checked = True Then
                     w0.Write("enc_key=" & enc_key.Text & vbNewLine)
                 End If
@@ -1060,8 +1060,8 @@ Partial Public Class _2d4kfilm
         ' Creating Video wrapping -------------------------------------------------------------
 
         Dim anzahlbilderves(9) As Integer
-        ' movieachtel(reel) holds that reel's segment length in frames per thread.
-        Dim movieachtel(9) As Integer
+        ' frames_for_thread(reel) holds that reel's segment length in frames per thread.
+        Dim frames_for_thread(9) As Integer
 
 
         reel = 1
@@ -1072,7 +1072,7 @@ Partial Public Class _2d4kfilm
 
 
             Do While reel <= 9
-                If videotrack(reel) = True Then ' is video "1" = true
+                If reel_is_active(reel) = True Then ' is video "1" = true
                     Select Case reel
                         Case 1
 
@@ -1186,7 +1186,7 @@ Partial Public Class _2d4kfilm
 
             '-------------------------------------------------------------------
 
-            If fertig = True Then
+            If rec_inprogress = True Then
                 ' A resume starts at the saved reel. All lower reels are skipped, including their
                 ' video wrap.
                 reel = recovery(2)
@@ -1200,7 +1200,7 @@ Partial Public Class _2d4kfilm
         ' case no converter starts, and the reel goes straight to wrapping whatever is in its temp
         ' folder.
         Do While reel <= 9
-            If videotrack(reel) = True Then ' is video "1" = true
+            If reel_is_active(reel) = True Then ' is video "1" = true
 
 
                 ' This test uses only reel 1's extension. If reel 1 is .J2C, every reel is wrapped
@@ -1211,7 +1211,7 @@ Partial Public Class _2d4kfilm
 
 
                     'J2KVideopreprocessing ------------------------------------------------------------------------
-                    If fertig = True And reel = recovery(2) Then
+                    If rec_inprogress = True And reel = recovery(2) Then
                         Dim jumpout() As String
                         jumpout = Split(recovery(3), "|")
                         status_cur_frame = jumpout(0)
@@ -1254,14 +1254,14 @@ Partial Public Class _2d4kfilm
                         ' Math.Round rounds halves to even, so 1001 frames give 500.5, which
                         ' becomes 500. Thread 1 then takes 0..499 and thread 2 takes 500..1000.
                         ' The last thread always ends at count - 1, so it absorbs any remainder.
-                        movieachtel(reel) = Round(anzahlbilderves(reel) / 2)
+                        frames_for_thread(reel) = Round(anzahlbilderves(reel) / 2)
 
                         ' first thread create modell array
 
                         Dim thr1(4) As String
                         Dim thr2(4) As String
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(3), "|")
                             ' The saved position is a string, and VB converts it for the
@@ -1272,7 +1272,7 @@ Partial Public Class _2d4kfilm
                             thr1(1) = jumpout(1)
                         Else
                             thr1(0) = 0
-                            thr1(1) = movieachtel(reel) - 1
+                            thr1(1) = frames_for_thread(reel) - 1
                         End If
                         ' Layout of every thrN array: (0) first frame index, (1) last frame index
                         ' inclusive, (2) thread number, (3) reel, (4) xyzmode. All values are
@@ -1281,7 +1281,7 @@ Partial Public Class _2d4kfilm
                         thr1(3) = reel
                         thr1(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
 
                             Dim jumpout() As String
                             jumpout = Split(recovery(4), "|")
@@ -1289,7 +1289,7 @@ Partial Public Class _2d4kfilm
                             thr2(1) = jumpout(1)
                         Else
 
-                            thr2(0) = movieachtel(reel)
+                            thr2(0) = frames_for_thread(reel)
                             thr2(1) = anzahlbilderves(reel) - 1
 
                         End If
@@ -1316,7 +1316,7 @@ Partial Public Class _2d4kfilm
 
                         ' On resume the proc_reel file from the first run is left as it is. Only
                         ' the fresh-start branch writes it.
-                        If fertig = True And reel = recovery(2) Then
+                        If rec_inprogress = True And reel = recovery(2) Then
                             Console.WriteLine()
                         Else
                             ' proc_reel_<reel>.txt records each thread's last frame index as
@@ -1342,7 +1342,7 @@ Partial Public Class _2d4kfilm
                         ' Example: 1002 frames / 4 = 250.5, which rounds to 250. The segments are
                         ' 0..249, 250..499, 500..749 and 750..1001. Segment k starts at (k - 1)
                         ' times the segment length.
-                        movieachtel(reel) = Round(anzahlbilderves(reel) / 4)
+                        frames_for_thread(reel) = Round(anzahlbilderves(reel) / 4)
 
                         ' first thread create modell array
 
@@ -1350,53 +1350,53 @@ Partial Public Class _2d4kfilm
                         Dim thr2(4) As String
                         Dim thr3(4) As String
                         Dim thr4(4) As String
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(3), "|")
                             thr1(0) = jumpout(0) - 5
                             thr1(1) = jumpout(1)
                         Else
                             thr1(0) = 0
-                            thr1(1) = movieachtel(reel) - 1
+                            thr1(1) = frames_for_thread(reel) - 1
                         End If
                         thr1(2) = 1
                         thr1(3) = reel
                         thr1(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(4), "|")
                             thr2(0) = jumpout(0) - 5
                             thr2(1) = jumpout(1)
                         Else
-                            thr2(0) = movieachtel(reel)
-                            thr2(1) = (movieachtel(reel) * 2) - 1
+                            thr2(0) = frames_for_thread(reel)
+                            thr2(1) = (frames_for_thread(reel) * 2) - 1
                         End If
                         thr2(2) = 2
                         thr2(3) = reel
                         thr2(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(5), "|")
                             thr3(0) = jumpout(0) - 5
                             thr3(1) = jumpout(1)
                         Else
-                            thr3(0) = (movieachtel(reel) * 2)
-                            thr3(1) = (movieachtel(reel) * 3) - 1
+                            thr3(0) = (frames_for_thread(reel) * 2)
+                            thr3(1) = (frames_for_thread(reel) * 3) - 1
                         End If
                         thr3(2) = 3
                         thr3(3) = reel
                         thr3(4) = Main.xyzmode
 
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(6), "|")
                             thr4(0) = jumpout(0) - 5
                             thr4(1) = jumpout(1)
                         Else
-                            thr4(0) = (movieachtel(reel) * 3)
+                            thr4(0) = (frames_for_thread(reel) * 3)
                             thr4(1) = anzahlbilderves(reel) - 1
                         End If
 
@@ -1421,7 +1421,7 @@ Partial Public Class _2d4kfilm
                         thread4.IsBackground = True
                         thread4.Start(thr4)
 
-                        If fertig = True And reel = recovery(2) Then
+                        If rec_inprogress = True And reel = recovery(2) Then
                             Console.WriteLine()
                         Else
                             Dim fs36 As FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_reel_" & reel & ".txt", FileMode.Create)
@@ -1442,7 +1442,7 @@ Partial Public Class _2d4kfilm
                     End If
 
                     If Main.threads = 6 Then
-                        movieachtel(reel) = Round(anzahlbilderves(reel) / 6)
+                        frames_for_thread(reel) = Round(anzahlbilderves(reel) / 6)
 
                         ' first thread create modell array
 
@@ -1454,78 +1454,78 @@ Partial Public Class _2d4kfilm
                         Dim thr6(4) As String
 
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(3), "|")
                             thr1(0) = jumpout(0) - 5
                             thr1(1) = jumpout(1)
                         Else
                             thr1(0) = 0
-                            thr1(1) = movieachtel(reel) - 1
+                            thr1(1) = frames_for_thread(reel) - 1
                         End If
                         thr1(2) = 1
                         thr1(3) = reel
                         thr1(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(4), "|")
                             thr2(0) = jumpout(0) - 5
                             thr2(1) = jumpout(1)
                         Else
-                            thr2(0) = movieachtel(reel)
-                            thr2(1) = (movieachtel(reel) * 2) - 1
+                            thr2(0) = frames_for_thread(reel)
+                            thr2(1) = (frames_for_thread(reel) * 2) - 1
                         End If
                         thr2(2) = 2
                         thr2(3) = reel
                         thr2(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(5), "|")
                             thr3(0) = jumpout(0) - 5
                             thr3(1) = jumpout(1)
                         Else
-                            thr3(0) = (movieachtel(reel) * 2)
-                            thr3(1) = (movieachtel(reel) * 3) - 1
+                            thr3(0) = (frames_for_thread(reel) * 2)
+                            thr3(1) = (frames_for_thread(reel) * 3) - 1
                         End If
                         thr3(2) = 3
                         thr3(3) = reel
                         thr3(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(6), "|")
                             thr4(0) = jumpout(0) - 5
                             thr4(1) = jumpout(1)
                         Else
-                            thr4(0) = (movieachtel(reel) * 3)
-                            thr4(1) = (movieachtel(reel) * 4) - 1
+                            thr4(0) = (frames_for_thread(reel) * 3)
+                            thr4(1) = (frames_for_thread(reel) * 4) - 1
                         End If
                         thr4(2) = 4
                         thr4(3) = reel
                         thr4(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(7), "|")
                             thr5(0) = jumpout(0) - 5
                             thr5(1) = jumpout(1)
                         Else
-                            thr5(0) = (movieachtel(reel) * 4)
-                            thr5(1) = (movieachtel(reel) * 5) - 1
+                            thr5(0) = (frames_for_thread(reel) * 4)
+                            thr5(1) = (frames_for_thread(reel) * 5) - 1
                         End If
                         thr5(2) = 5
                         thr5(3) = reel
                         thr5(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(8), "|")
                             thr6(0) = jumpout(0) - 5
                             thr6(1) = jumpout(1)
                         Else
-                            thr6(0) = (movieachtel(reel) * 5)
+                            thr6(0) = (frames_for_thread(reel) * 5)
                             thr6(1) = anzahlbilderves(reel) - 1
                         End If
                         thr6(2) = 6
@@ -1558,7 +1558,7 @@ Partial Public Class _2d4kfilm
                         thread6.IsBackground = True
                         thread6.Start(thr6)
 
-                        If fertig = True And reel = recovery(2) Then
+                        If rec_inprogress = True And reel = recovery(2) Then
                             Console.WriteLine()
                         Else
                             Dim fs36 As FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_reel_" & reel & ".txt", FileMode.Create)
@@ -1585,7 +1585,7 @@ Partial Public Class _2d4kfilm
                     If Main.threads = 8 Then
 
 
-                        movieachtel(reel) = Round(anzahlbilderves(reel) / 8)
+                        frames_for_thread(reel) = Round(anzahlbilderves(reel) / 8)
 
                         ' first thread create modell array
 
@@ -1599,104 +1599,104 @@ Partial Public Class _2d4kfilm
                         Dim thr8(4) As String
 
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(3), "|")
                             thr1(0) = jumpout(0) - 5
                             thr1(1) = jumpout(1)
                         Else
                             thr1(0) = 0
-                            thr1(1) = movieachtel(reel) - 1
+                            thr1(1) = frames_for_thread(reel) - 1
                         End If
                         thr1(2) = 1
                         thr1(3) = reel
                         thr1(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(4), "|")
                             thr2(0) = jumpout(0) - 5
                             thr2(1) = jumpout(1)
                         Else
-                            thr2(0) = movieachtel(reel)
-                            thr2(1) = (movieachtel(reel) * 2) - 1
+                            thr2(0) = frames_for_thread(reel)
+                            thr2(1) = (frames_for_thread(reel) * 2) - 1
                         End If
                         thr2(2) = 2
                         thr2(3) = reel
                         thr2(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(5), "|")
                             thr3(0) = jumpout(0) - 5
                             thr3(1) = jumpout(1)
                         Else
-                            thr3(0) = (movieachtel(reel) * 2)
-                            thr3(1) = (movieachtel(reel) * 3) - 1
+                            thr3(0) = (frames_for_thread(reel) * 2)
+                            thr3(1) = (frames_for_thread(reel) * 3) - 1
                         End If
                         thr3(2) = 3
                         thr3(3) = reel
                         thr3(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(6), "|")
                             thr4(0) = jumpout(0) - 5
                             thr4(1) = jumpout(1)
                         Else
-                            thr4(0) = (movieachtel(reel) * 3)
-                            thr4(1) = (movieachtel(reel) * 4) - 1
+                            thr4(0) = (frames_for_thread(reel) * 3)
+                            thr4(1) = (frames_for_thread(reel) * 4) - 1
                         End If
                         thr4(2) = 4
                         thr4(3) = reel
                         thr4(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(7), "|")
                             thr5(0) = jumpout(0) - 5
                             thr5(1) = jumpout(1)
                         Else
-                            thr5(0) = (movieachtel(reel) * 4)
-                            thr5(1) = (movieachtel(reel) * 5) - 1
+                            thr5(0) = (frames_for_thread(reel) * 4)
+                            thr5(1) = (frames_for_thread(reel) * 5) - 1
                         End If
                         thr5(2) = 5
                         thr5(3) = reel
                         thr5(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(8), "|")
                             thr6(0) = jumpout(0) - 5
                             thr6(1) = jumpout(1)
                         Else
-                            thr6(0) = (movieachtel(reel) * 5)
-                            thr6(1) = (movieachtel(reel) * 6) - 1
+                            thr6(0) = (frames_for_thread(reel) * 5)
+                            thr6(1) = (frames_for_thread(reel) * 6) - 1
                         End If
                         thr6(2) = 6
                         thr6(3) = reel
                         thr6(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(9), "|")
                             thr7(0) = jumpout(0) - 5
                             thr7(1) = jumpout(1)
                         Else
-                            thr7(0) = (movieachtel(reel) * 6)
-                            thr7(1) = (movieachtel(reel) * 7) - 1
+                            thr7(0) = (frames_for_thread(reel) * 6)
+                            thr7(1) = (frames_for_thread(reel) * 7) - 1
                         End If
                         thr7(2) = 7
                         thr7(3) = reel
                         thr7(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(10), "|")
                             thr8(0) = jumpout(0) - 5
                             thr8(1) = jumpout(1)
                         Else
-                            thr8(0) = (movieachtel(reel) * 7)
+                            thr8(0) = (frames_for_thread(reel) * 7)
                             thr8(1) = anzahlbilderves(reel) - 1
                         End If
                         thr8(2) = 8
@@ -1736,7 +1736,7 @@ Partial Public Class _2d4kfilm
                         thread8.Start(thr8)
 
 
-                        If fertig = True And reel = recovery(2) Then
+                        If rec_inprogress = True And reel = recovery(2) Then
                             Console.WriteLine()
                         Else
                             Dim fs36 As FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_reel_" & reel & ".txt", FileMode.Create)
@@ -1772,7 +1772,7 @@ Partial Public Class _2d4kfilm
                         ' example, 10 frames / 16 = 0.625, which rounds to 1. The later threads
                         ' then get start indexes at or past the last frame, and the last thread
                         ' gets a start above its end.
-                        movieachtel(reel) = Round(anzahlbilderves(reel) / 16)
+                        frames_for_thread(reel) = Round(anzahlbilderves(reel) / 16)
 
                         ' first thread create modell array
 
@@ -1794,208 +1794,208 @@ Partial Public Class _2d4kfilm
                         Dim thr16(4) As String
 
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(3), "|")
                             thr1(0) = jumpout(0) - 5
                             thr1(1) = jumpout(1)
                         Else
                             thr1(0) = 0
-                            thr1(1) = movieachtel(reel) - 1
+                            thr1(1) = frames_for_thread(reel) - 1
                         End If
                         thr1(2) = 1
                         thr1(3) = reel
                         thr1(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(4), "|")
                             thr2(0) = jumpout(0) - 5
                             thr2(1) = jumpout(1)
                         Else
-                            thr2(0) = movieachtel(reel)
-                            thr2(1) = (movieachtel(reel) * 2) - 1
+                            thr2(0) = frames_for_thread(reel)
+                            thr2(1) = (frames_for_thread(reel) * 2) - 1
                         End If
                         thr2(2) = 2
                         thr2(3) = reel
                         thr2(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(5), "|")
                             thr3(0) = jumpout(0) - 5
                             thr3(1) = jumpout(1)
                         Else
-                            thr3(0) = (movieachtel(reel) * 2)
-                            thr3(1) = (movieachtel(reel) * 3) - 1
+                            thr3(0) = (frames_for_thread(reel) * 2)
+                            thr3(1) = (frames_for_thread(reel) * 3) - 1
                         End If
                         thr3(2) = 3
                         thr3(3) = reel
                         thr3(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(6), "|")
                             thr4(0) = jumpout(0) - 5
                             thr4(1) = jumpout(1)
                         Else
-                            thr4(0) = (movieachtel(reel) * 3)
-                            thr4(1) = (movieachtel(reel) * 4) - 1
+                            thr4(0) = (frames_for_thread(reel) * 3)
+                            thr4(1) = (frames_for_thread(reel) * 4) - 1
                         End If
                         thr4(2) = 4
                         thr4(3) = reel
                         thr4(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(7), "|")
                             thr5(0) = jumpout(0) - 5
                             thr5(1) = jumpout(1)
                         Else
-                            thr5(0) = (movieachtel(reel) * 4)
-                            thr5(1) = (movieachtel(reel) * 5) - 1
+                            thr5(0) = (frames_for_thread(reel) * 4)
+                            thr5(1) = (frames_for_thread(reel) * 5) - 1
                         End If
                         thr5(2) = 5
                         thr5(3) = reel
                         thr5(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(8), "|")
                             thr6(0) = jumpout(0) - 5
                             thr6(1) = jumpout(1)
                         Else
-                            thr6(0) = (movieachtel(reel) * 5)
-                            thr6(1) = (movieachtel(reel) * 6) - 1
+                            thr6(0) = (frames_for_thread(reel) * 5)
+                            thr6(1) = (frames_for_thread(reel) * 6) - 1
                         End If
                         thr6(2) = 6
                         thr6(3) = reel
                         thr6(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(9), "|")
                             thr7(0) = jumpout(0) - 5
                             thr7(1) = jumpout(1)
                         Else
-                            thr7(0) = (movieachtel(reel) * 6)
-                            thr7(1) = (movieachtel(reel) * 7) - 1
+                            thr7(0) = (frames_for_thread(reel) * 6)
+                            thr7(1) = (frames_for_thread(reel) * 7) - 1
                         End If
                         thr7(2) = 7
                         thr7(3) = reel
                         thr7(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(10), "|")
                             thr8(0) = jumpout(0) - 5
                             thr8(1) = jumpout(1)
                         Else
-                            thr8(0) = (movieachtel(reel) * 7)
-                            thr8(1) = (movieachtel(reel) * 8) - 1
+                            thr8(0) = (frames_for_thread(reel) * 7)
+                            thr8(1) = (frames_for_thread(reel) * 8) - 1
                         End If
                         thr8(2) = 8
                         thr8(3) = reel
                         thr8(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(11), "|")
                             thr9(0) = jumpout(0) - 5
                             thr9(1) = jumpout(1)
                         Else
-                            thr9(0) = (movieachtel(reel) * 8)
-                            thr9(1) = (movieachtel(reel) * 9) - 1
+                            thr9(0) = (frames_for_thread(reel) * 8)
+                            thr9(1) = (frames_for_thread(reel) * 9) - 1
                         End If
                         thr9(2) = 9
                         thr9(3) = reel
                         thr9(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(12), "|")
                             thr10(0) = jumpout(0) - 5
                             thr10(1) = jumpout(1)
                         Else
-                            thr10(0) = (movieachtel(reel) * 9)
-                            thr10(1) = (movieachtel(reel) * 10) - 1
+                            thr10(0) = (frames_for_thread(reel) * 9)
+                            thr10(1) = (frames_for_thread(reel) * 10) - 1
                         End If
                         thr10(2) = 10
                         thr10(3) = reel
                         thr10(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(13), "|")
                             thr11(0) = jumpout(0) - 5
                             thr11(1) = jumpout(1)
                         Else
-                            thr11(0) = (movieachtel(reel) * 10)
-                            thr11(1) = (movieachtel(reel) * 11) - 1
+                            thr11(0) = (frames_for_thread(reel) * 10)
+                            thr11(1) = (frames_for_thread(reel) * 11) - 1
                         End If
                         thr11(2) = 11
                         thr11(3) = reel
                         thr11(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(14), "|")
                             thr12(0) = jumpout(0) - 5
                             thr12(1) = jumpout(1)
                         Else
-                            thr12(0) = (movieachtel(reel) * 11)
-                            thr12(1) = (movieachtel(reel) * 12) - 1
+                            thr12(0) = (frames_for_thread(reel) * 11)
+                            thr12(1) = (frames_for_thread(reel) * 12) - 1
                         End If
                         thr12(2) = 12
                         thr12(3) = reel
                         thr12(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(15), "|")
                             thr13(0) = jumpout(0) - 5
                             thr13(1) = jumpout(1)
                         Else
-                            thr13(0) = (movieachtel(reel) * 12)
-                            thr13(1) = (movieachtel(reel) * 13) - 1
+                            thr13(0) = (frames_for_thread(reel) * 12)
+                            thr13(1) = (frames_for_thread(reel) * 13) - 1
                         End If
                         thr13(2) = 13
                         thr13(3) = reel
                         thr13(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(16), "|")
                             thr14(0) = jumpout(0) - 5
                             thr14(1) = jumpout(1)
                         Else
-                            thr14(0) = (movieachtel(reel) * 13)
-                            thr14(1) = (movieachtel(reel) * 14) - 1
+                            thr14(0) = (frames_for_thread(reel) * 13)
+                            thr14(1) = (frames_for_thread(reel) * 14) - 1
                         End If
                         thr14(2) = 14
                         thr14(3) = reel
                         thr14(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(17), "|")
                             thr15(0) = jumpout(0) - 5
                             thr15(1) = jumpout(1)
                         Else
-                            thr15(0) = (movieachtel(reel) * 14)
-                            thr15(1) = (movieachtel(reel) * 15) - 1
+                            thr15(0) = (frames_for_thread(reel) * 14)
+                            thr15(1) = (frames_for_thread(reel) * 15) - 1
                         End If
                         thr15(2) = 15
                         thr15(3) = reel
                         thr15(4) = Main.xyzmode
 
-                        If fertig = True And reel = recovery(2) Then ' if recovery, than...
+                        If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
                             Dim jumpout() As String
                             jumpout = Split(recovery(18), "|")
                             thr16(0) = jumpout(0) - 5
                             thr16(1) = jumpout(1)
                         Else
-                            thr16(0) = (movieachtel(reel) * 15)
+                            thr16(0) = (frames_for_thread(reel) * 15)
                             thr16(1) = anzahlbilderves(reel) - 1
                         End If
                         thr16(2) = 16
@@ -2068,7 +2068,7 @@ Partial Public Class _2d4kfilm
                         thread16.Start(thr16)
 
 
-                        If fertig = True And reel = recovery(2) Then
+                        If rec_inprogress = True And reel = recovery(2) Then
                             Console.WriteLine()
                         Else
                             Dim fs36 As FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_reel_" & reel & ".txt", FileMode.Create)
@@ -2119,7 +2119,7 @@ Partial Public Class _2d4kfilm
 
                     ' The video wrap reads the encoded frames from the temp folder and passes the
                     ' same length value as the audio wrap.
-                    Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & fullfilename & "_Reel" & reel & ".J2KS.mxf", dcp_dst.Text & "\DCP\temp_j2c_" & reel, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", 0)
+                    Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & fullfilename & "_Reel" & reel & ".J2KS.mxf", dcp_dst.Text & "\DCP\temp_j2c_" & reel, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", 0)
 
 
                     ' With temp_hold set, the encoded frames stay on disk.
@@ -2162,7 +2162,7 @@ Partial Public Class _2d4kfilm
                             pic_src_abfrage = pic_src9.Text
                     End Select
                     ' J2C input is wrapped straight from the source folder without encoding.
-                    Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & fullfilename & "_Reel" & reel & ".J2KS.mxf", pic_src_abfrage, "0", 0, key, enc_key.Text, Main.mxfmodus, framerate.Text, audiolenregistry(reel), "0", 0)
+                    Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & fullfilename & "_Reel" & reel & ".J2KS.mxf", pic_src_abfrage, "0", 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, audiolen(reel), "0", 0)
 
 
                 End If
@@ -2222,7 +2222,7 @@ Partial Public Class _2d4kfilm
 
             reel = 1
             Do While reel <= 9
-                If videotrack(reel) = True Then
+                If reel_is_active(reel) = True Then
 
                     ' Only active reels had a proc_reel file written.
                     My.Computer.FileSystem.DeleteFile(dcp_dst.Text & "\DCP\proc_reel_" & reel & ".txt")
@@ -2235,7 +2235,7 @@ Partial Public Class _2d4kfilm
 
         Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")
 
-        ' The key file is made under the same condition that set key to "1".
+        ' The key file is made under the same condition that set encrypt to "1".
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked Then
             Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, fullfilename, film_bem.Text, film_name.Text, reelcount, "2D", "J2KS", Nothing, Nothing)
             Main.windowmsgbox(Me, Main.getmsg(12, "") & vbNewLine & vbNewLine & Main.getmsg(14, "") & dcp_dst.Text & Main.getmsg(15, ""))
