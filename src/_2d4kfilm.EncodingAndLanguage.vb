@@ -67,11 +67,11 @@ Partial Public Class _2d4kfilm
 
             ' FileMode.Create truncates the file, so it only ever holds the last index reached.
             ' That is an index into frames, not a count of converted frames.
-            Dim j2c_file As IO.FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_thr_" & data(2) & ".txt", FileMode.Create)
-            Dim w_j2c As New StreamWriter(j2c_file)
-            w_j2c.Write("frame=" & i & vbNewLine)
+            Dim file As IO.FileStream = New FileStream(dcp_dst.Text & "\DCP\proc_thr_" & data(2) & ".txt", FileMode.Create)
+            Dim sw As New StreamWriter(file)
+            sw.Write("frame=" & i & vbNewLine)
 
-            w_j2c.Close()
+            sw.Close()
             i = i + 1
 
             GC.Collect()
@@ -101,10 +101,10 @@ Partial Public Class _2d4kfilm
         ' shifts which language a value of lang selects. An out-of-range lang leaves
         ' ChildNodes(lang) as Nothing, and this line then throws. A language element with no
         ' children gives -1 here, so the loop does not run.
-        Dim j2ckomp_chk As Integer = doc.DocumentElement.ChildNodes(lang).ChildNodes.Count - 1
+        Dim lastnode As Integer = doc.DocumentElement.ChildNodes(lang).ChildNodes.Count - 1
 
         '-----------------------------------------------------------------------------------------------------------------
-        For i = counter To j2ckomp_chk Step 1
+        For i = counter To lastnode Step 1
             ' Only direct children of the form and of the listed group boxes and tab pages are
             ' searched. A control nested one level deeper keeps its text, and an element with no
             ' matching control is ignored.

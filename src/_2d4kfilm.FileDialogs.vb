@@ -15,7 +15,7 @@ Partial Public Class _2d4kfilm
     ''' </summary>
     Sub ordnerauswahl(ByVal dst As Object, Optional ByVal newdir As Integer = 0, Optional ByVal src As Integer = 0, Optional ByVal chk As Object = "")
         'newdir=0 existing source dir, =1 dest dir
-        Dim aktdir As String
+        Dim inforesult As String
         Dim a As Array
         Dim fb As New FolderBrowserDialog
         With fb
@@ -41,10 +41,10 @@ Partial Public Class _2d4kfilm
                 End Select
 
                 If src = 1 Then ' bei quellenpfad Mediencheck starten
-                    aktdir = mediacheck.videocheck(.SelectedPath, "4K")
+                    inforesult = mediacheck.videocheck(.SelectedPath, "4K")
                     ' videocheck answers "flag|resolution|message"; flag 1 means the folder
                     ' passed.
-                    a = Split(aktdir, "|")
+                    a = Split(inforesult, "|")
                     If a(0) = 1 Then
                         ' The first valid folder fixes the resolution; a folder that passes on its
                         ' own but differs from it is still marked nok.

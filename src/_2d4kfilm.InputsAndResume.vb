@@ -126,8 +126,8 @@ Partial Public Class _2d4kfilm
             reel_nr = 9
         End If
 
-        ' Slots 1 to 16 hold one saved speed per worker, and slot 0 stays unused.
-        Dim meth_speed(16) As Integer
+        ' Slots 1 to 16 hold one saved start position per worker, and slot 0 stays unused.
+        Dim startpoint(16) As Integer
 
         Dim rd_reel As System.IO.StreamReader
         rd_reel = System.IO.File.OpenText(rdcp_dst & "\DCP\proc_reel_" & reel_nr & ".txt")
@@ -139,37 +139,37 @@ Partial Public Class _2d4kfilm
             arr_reel = Split(rd_reel.ReadLine, "=")
             Select Case arr_reel(0)
                 Case "thr1"
-                    meth_speed(1) = CInt(arr_reel(1))
+                    startpoint(1) = CInt(arr_reel(1))
                 Case "thr2"
-                    meth_speed(2) = CInt(arr_reel(1))
+                    startpoint(2) = CInt(arr_reel(1))
                 Case "thr3"
-                    meth_speed(3) = CInt(arr_reel(1))
+                    startpoint(3) = CInt(arr_reel(1))
                 Case "thr4"
-                    meth_speed(4) = CInt(arr_reel(1))
+                    startpoint(4) = CInt(arr_reel(1))
                 Case "thr5"
-                    meth_speed(5) = CInt(arr_reel(1))
+                    startpoint(5) = CInt(arr_reel(1))
                 Case "thr6"
-                    meth_speed(6) = CInt(arr_reel(1))
+                    startpoint(6) = CInt(arr_reel(1))
                 Case "thr7"
-                    meth_speed(7) = CInt(arr_reel(1))
+                    startpoint(7) = CInt(arr_reel(1))
                 Case "thr8"
-                    meth_speed(8) = CInt(arr_reel(1))
+                    startpoint(8) = CInt(arr_reel(1))
                 Case "thr9"
-                    meth_speed(9) = CInt(arr_reel(1))
+                    startpoint(9) = CInt(arr_reel(1))
                 Case "thr10"
-                    meth_speed(10) = CInt(arr_reel(1))
+                    startpoint(10) = CInt(arr_reel(1))
                 Case "thr11"
-                    meth_speed(11) = CInt(arr_reel(1))
+                    startpoint(11) = CInt(arr_reel(1))
                 Case "thr12"
-                    meth_speed(12) = CInt(arr_reel(1))
+                    startpoint(12) = CInt(arr_reel(1))
                 Case "thr13"
-                    meth_speed(13) = CInt(arr_reel(1))
+                    startpoint(13) = CInt(arr_reel(1))
                 Case "thr14"
-                    meth_speed(14) = CInt(arr_reel(1))
+                    startpoint(14) = CInt(arr_reel(1))
                 Case "thr15"
-                    meth_speed(15) = CInt(arr_reel(1))
+                    startpoint(15) = CInt(arr_reel(1))
                 Case "thr16"
-                    meth_speed(16) = CInt(arr_reel(1))
+                    startpoint(16) = CInt(arr_reel(1))
 
             End Select
 
@@ -183,7 +183,7 @@ Partial Public Class _2d4kfilm
         End Try
 
         ' Second saved value per worker, read from its own proc_thr_N.txt file.
-        Dim audiospeed(16) As Integer
+        Dim restzaehler(16) As Integer
 
 
         Dim aind As Integer = 1
@@ -197,7 +197,7 @@ Partial Public Class _2d4kfilm
                 Dim arr_reel() As String
                 arr_reel = Split(rd_reel.ReadLine, "=")
 
-                audiospeed(aind) = CInt(arr_reel(1))
+                restzaehler(aind) = CInt(arr_reel(1))
 
             Finally
                 rd_reel.Close()
@@ -431,7 +431,7 @@ Partial Public Class _2d4kfilm
         aind = 1
 
         While aind <= Main.threads
-            param(aind + 2) = audiospeed(aind) & "|" & meth_speed(aind)
+            param(aind + 2) = restzaehler(aind) & "|" & startpoint(aind)
 
             aind = aind + 1
         End While

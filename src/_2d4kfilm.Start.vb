@@ -23,11 +23,11 @@ Partial Public Class _2d4kfilm
         On Error Resume Next
         ' Receives the text of the first failed check, built from Main.getmsg with the message
         ' number and an optional suffix such as the reel name.
-        Dim checkit As String
+        Dim fm As String
 
         ' Holds "ok" or "err". checkit is assigned only on the error paths, so it is read only
         ' when this is "err".
-        Dim freestatus As String = "ok"
+        Dim fehler As String = "ok"
         ' An empty destination gets its own message, and no folder is created in that case.
         If dcp_dst.Text <> "" Then
             Dim test As String = "testrw"
@@ -42,14 +42,14 @@ Partial Public Class _2d4kfilm
                 ' validation goes on.
                 RmDir(dcp_dst.Text & "\" & test)
             Else
-                checkit = Main.getmsg(10, "")
-                freestatus = "err"
-                GoTo dogotcall
+                fm = Main.getmsg(10, "")
+                fehler = "err"
+                GoTo ende
             End If
         Else
-            checkit = Main.getmsg(11, "")
-            freestatus = "err"
-            GoTo dogotcall
+            fm = Main.getmsg(11, "")
+            fehler = "err"
+            GoTo ende
         End If
 
         ' The key is tested only after the destination has passed. A bad destination is therefore
@@ -59,14 +59,14 @@ Partial Public Class _2d4kfilm
             ' and encryption is ticked. Otherwise its content is not checked at all. The string
             ' "32" is converted to a number for this comparison.
             If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
-                checkit = Main.getmsg(27, "")
-                freestatus = "err"
-                GoTo dogotcall
+                fm = Main.getmsg(27, "")
+                fehler = "err"
+                GoTo ende
             End If
         End If
 
         'reel checkup dcia
-        Dim rallok As Integer = Main.Bin_To_Dec(Convert.ToInt32(reel9aktiv.Checked) & Convert.ToInt32(reel8aktiv.Checked) & Convert.ToInt32(reel7aktiv.Checked) & Convert.ToInt32(reel6aktiv.Checked) & Convert.ToInt32(reel5aktiv.Checked) & Convert.ToInt32(reel4aktiv.Checked) & Convert.ToInt32(reel3aktiv.Checked) & Convert.ToInt32(reel2aktiv.Checked) & "1")
+        Dim aktrls As Integer = Main.Bin_To_Dec(Convert.ToInt32(reel9aktiv.Checked) & Convert.ToInt32(reel8aktiv.Checked) & Convert.ToInt32(reel7aktiv.Checked) & Convert.ToInt32(reel6aktiv.Checked) & Convert.ToInt32(reel5aktiv.Checked) & Convert.ToInt32(reel4aktiv.Checked) & Convert.ToInt32(reel3aktiv.Checked) & Convert.ToInt32(reel2aktiv.Checked) & "1")
 
         ' The string lists reel 9 down to reel 2 as 0 or 1, using Convert.ToInt32 of each
         ' checkbox. A fixed "1" for reel 1 follows, because reel 1 is always part of the package.
@@ -74,49 +74,49 @@ Partial Public Class _2d4kfilm
         ' the active reels must be 1 to n with no gap. Example: reels 1 to 3 give "000000111" = 7
         ' and pass. Reels 1, 2 and 4 give "000001011" = 11 and are rejected. Reel 1 alone gives
         ' "000000001" = 1.
-        If rallok <> 1 And rallok <> 3 And rallok <> 7 And rallok <> 15 And rallok <> 31 And rallok <> 63 And rallok <> 127 And rallok <> 255 And rallok <> 511 Then
-            checkit = Main.getmsg(38, "")
-            freestatus = "err"
+        If aktrls <> 1 And aktrls <> 3 And aktrls <> 7 And aktrls <> 15 And aktrls <> 31 And aktrls <> 63 And aktrls <> 127 And aktrls <> 255 And aktrls <> 511 Then
+            fm = Main.getmsg(38, "")
+            fehler = "err"
         Else
             'source check
             If pic_src_chk.Tag <> "ok" Then
                 ' The picture source for reel 1 is required unconditionally. Reels 2 to 9 are
                 ' checked only when their box is ticked. An unset Tag compares as an empty string,
                 ' so a reel that was never marked "ok" fails here.
-                checkit = Main.getmsg(25, " Picture Reel 1")
-                freestatus = "err"
+                fm = Main.getmsg(25, " Picture Reel 1")
+                fehler = "err"
             Else
                 If reel2aktiv.Checked = True And pic_src2_chk.Tag <> "ok" Then
-                    checkit = Main.getmsg(25, " Picture Reel 2")
-                    freestatus = "err"
+                    fm = Main.getmsg(25, " Picture Reel 2")
+                    fehler = "err"
                 Else
                     If reel3aktiv.Checked = True And pic_src3_chk.Tag <> "ok" Then
-                        checkit = Main.getmsg(25, " Picture Reel 3")
-                        freestatus = "err"
+                        fm = Main.getmsg(25, " Picture Reel 3")
+                        fehler = "err"
                     Else
                         If reel4aktiv.Checked = True And pic_src4_chk.Tag <> "ok" Then
-                            checkit = Main.getmsg(25, " Picture Reel 4")
-                            freestatus = "err"
+                            fm = Main.getmsg(25, " Picture Reel 4")
+                            fehler = "err"
                         Else
                             If reel5aktiv.Checked = True And pic_src5_chk.Tag <> "ok" Then
-                                checkit = Main.getmsg(25, " Picture Reel 5")
-                                freestatus = "err"
+                                fm = Main.getmsg(25, " Picture Reel 5")
+                                fehler = "err"
                             Else
                                 If reel6aktiv.Checked = True And pic_src6_chk.Tag <> "ok" Then
-                                    checkit = Main.getmsg(25, " Picture Reel 6")
-                                    freestatus = "err"
+                                    fm = Main.getmsg(25, " Picture Reel 6")
+                                    fehler = "err"
                                 Else
                                     If reel7aktiv.Checked = True And pic_src7_chk.Tag <> "ok" Then
-                                        checkit = Main.getmsg(25, " Picture Reel 7")
-                                        freestatus = "err"
+                                        fm = Main.getmsg(25, " Picture Reel 7")
+                                        fehler = "err"
                                     Else
                                         If reel8aktiv.Checked = True And pic_src8_chk.Tag <> "ok" Then
-                                            checkit = Main.getmsg(25, " Picture Reel 8")
-                                            freestatus = "err"
+                                            fm = Main.getmsg(25, " Picture Reel 8")
+                                            fehler = "err"
                                         Else
                                             If reel9aktiv.Checked = True And pic_src9_chk.Tag <> "ok" Then
-                                                checkit = Main.getmsg(25, " Picture Reel 9")
-                                                freestatus = "err"
+                                                fm = Main.getmsg(25, " Picture Reel 9")
+                                                fehler = "err"
                                             Else
                                                 ' A subtitle fails only on an explicit "nok" tag. An
                                                 ' unset or any other tag passes, so subtitles are
@@ -124,8 +124,8 @@ Partial Public Class _2d4kfilm
                                                 ' not their reel is ticked, so a "nok" on an
                                                 ' inactive reel still blocks the build.
                                                 If sub_src_chk.Tag = "nok" Or sub_src2_chk.Tag = "nok" Or sub_src3_chk.Tag = "nok" Or sub_src4_chk.Tag = "nok" Or sub_src5_chk.Tag = "nok" Or sub_src6_chk.Tag = "nok" Or sub_src7_chk.Tag = "nok" Or sub_src8_chk.Tag = "nok" Or sub_src9_chk.Tag = "nok" Then
-                                                    checkit = Main.getmsg(39, "")
-                                                    freestatus = "err"
+                                                    fm = Main.getmsg(39, "")
+                                                    fehler = "err"
                                                 Else
                                                     ' As with picture, the sound source for reel 1 is
                                                     ' always required and later reels only when active.
@@ -133,44 +133,44 @@ Partial Public Class _2d4kfilm
                                                     ' each check sits in the Else branch of the one
                                                     ' before it.
                                                     If l_src_chk.Tag <> "ok" Then
-                                                        checkit = Main.getmsg(26, " Sound Reel 1")
-                                                        freestatus = "err"
+                                                        fm = Main.getmsg(26, " Sound Reel 1")
+                                                        fehler = "err"
                                                     Else
                                                         If reel2aktiv.Checked = True And l_src2_chk.Tag <> "ok" Then
-                                                            checkit = Main.getmsg(26, " Sound Reel 2")
-                                                            freestatus = "err"
+                                                            fm = Main.getmsg(26, " Sound Reel 2")
+                                                            fehler = "err"
                                                         Else
                                                             If reel3aktiv.Checked = True And l_src3_chk.Tag <> "ok" Then
-                                                                checkit = Main.getmsg(26, " Sound Reel 3")
-                                                                freestatus = "err"
+                                                                fm = Main.getmsg(26, " Sound Reel 3")
+                                                                fehler = "err"
                                                             Else
                                                                 If reel4aktiv.Checked = True And l_src4_chk.Tag <> "ok" Then
-                                                                    checkit = Main.getmsg(26, " Sound Reel 4")
-                                                                    freestatus = "err"
+                                                                    fm = Main.getmsg(26, " Sound Reel 4")
+                                                                    fehler = "err"
                                                                 Else
                                                                     If reel5aktiv.Checked = True And l_src5_chk.Tag <> "ok" Then
-                                                                        checkit = Main.getmsg(26, " Sound Reel 5")
-                                                                        freestatus = "err"
+                                                                        fm = Main.getmsg(26, " Sound Reel 5")
+                                                                        fehler = "err"
                                                                     Else
                                                                         If reel6aktiv.Checked = True And l_src6_chk.Tag <> "ok" Then
-                                                                            checkit = Main.getmsg(26, " Sound Reel 6")
-                                                                            freestatus = "err"
+                                                                            fm = Main.getmsg(26, " Sound Reel 6")
+                                                                            fehler = "err"
                                                                         Else
                                                                             If reel7aktiv.Checked = True And l_src7_chk.Tag <> "ok" Then
-                                                                                checkit = Main.getmsg(26, " Sound Reel 7")
-                                                                                freestatus = "err"
+                                                                                fm = Main.getmsg(26, " Sound Reel 7")
+                                                                                fehler = "err"
                                                                             Else
                                                                                 If reel8aktiv.Checked = True And l_src8_chk.Tag <> "ok" Then
-                                                                                    checkit = Main.getmsg(26, " Sound Reel 8")
-                                                                                    freestatus = "err"
+                                                                                    fm = Main.getmsg(26, " Sound Reel 8")
+                                                                                    fehler = "err"
                                                                                 Else
                                                                                     If reel9aktiv.Checked = True And l_src9_chk.Tag <> "ok" Then
-                                                                                        checkit = Main.getmsg(26, " Sound Reel 9")
-                                                                                        freestatus = "err"
+                                                                                        fm = Main.getmsg(26, " Sound Reel 9")
+                                                                                        fehler = "err"
                                                                                     Else
                                                                                         'checks reel rollstart/dauer
-                                                                                        Dim what1 As Boolean
-                                                                                        Dim what2 As Boolean
+                                                                                        Dim picstartb As Boolean
+                                                                                        Dim picdurationb As Boolean
                                                                                         ' Offset rule per reel: picture start and picture
                                                                                         ' duration must be both filled or both empty. When
                                                                                         ' both are filled, sound start and sound duration
@@ -179,40 +179,40 @@ Partial Public Class _2d4kfilm
                                                                                         ' are not looked at. Only emptiness is tested, not
                                                                                         ' whether the text is a valid number.
                                                                                         If pic_start.Text = "" Then
-                                                                                            what1 = False
+                                                                                            picstartb = False
                                                                                         Else
-                                                                                            what1 = True
+                                                                                            picstartb = True
                                                                                         End If
                                                                                         If pic_duration.Text = "" Then
-                                                                                            what2 = False
+                                                                                            picdurationb = False
                                                                                         Else
-                                                                                            what2 = True
+                                                                                            picdurationb = True
                                                                                         End If
                                                                                         ' Xor is True exactly when one picture field is
                                                                                         ' filled and the other is empty. That half-filled
                                                                                         ' state is rejected with the same message as missing
                                                                                         ' sound fields.
-                                                                                        If what1 Xor what2 Then
-                                                                                            checkit = Main.getmsg(40, "")
-                                                                                            freestatus = "err"
-                                                                                            ' GoTo leaves the nested blocks directly. freestatus
-                                                                                            ' and checkit are already set, and they are all that
-                                                                                            ' dogotcall reads.
-                                                                                            GoTo dogotcall
+                                                                                        If picstartb Xor picdurationb Then
+                                                                                            fm = Main.getmsg(40, "")
+                                                                                            fehler = "err"
+                                                                                            ' GoTo leaves the nested blocks directly. fehler
+                                                                                            ' and fm are already set, and they are all that
+                                                                                            ' ende reads.
+                                                                                            GoTo ende
                                                                                         Else
                                                                                             ' Only a reel with both picture fields set counts as
                                                                                             ' having an offset. An empty pair leaves roffset for
                                                                                             ' that reel as it was.
-                                                                                            If what1 = True Then
+                                                                                            If picstartb = True Then
                                                                                                 If snd_duration.Text <> "" And snd_start.Text <> "" Then
                                                                                                     ' roffset is indexed by reel number, 1 to 9,
                                                                                                     ' matching the control suffixes. Reel 1's controls
                                                                                                     ' carry no suffix.
                                                                                                     roffset(1) = True
                                                                                                 Else
-                                                                                                    checkit = Main.getmsg(40, "")
-                                                                                                    freestatus = "err"
-                                                                                                    GoTo dogotcall
+                                                                                                    fm = Main.getmsg(40, "")
+                                                                                                    fehler = "err"
+                                                                                                    GoTo ende
                                                                                                 End If
                                                                                             End If
                                                                                         End If
@@ -223,220 +223,220 @@ Partial Public Class _2d4kfilm
                                                                                         ' filled.
                                                                                         If reel2aktiv.Checked = True Then
                                                                                             If pic_start2.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration2.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
                                                                                                 ' From here on, each reel block repeats the reel 1
                                                                                                 ' steps with its own controls and its own roffset
                                                                                                 ' index.
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration2.Text <> "" And snd_start2.Text <> "" Then
                                                                                                         roffset(2) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel3aktiv.Checked = True Then
                                                                                             If pic_start3.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration3.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration3.Text <> "" And snd_start3.Text <> "" Then
                                                                                                         roffset(3) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel4aktiv.Checked = True Then
                                                                                             If pic_start4.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration4.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration4.Text <> "" And snd_start4.Text <> "" Then
                                                                                                         roffset(4) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel5aktiv.Checked = True Then
                                                                                             If pic_start5.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration5.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration5.Text <> "" And snd_start5.Text <> "" Then
                                                                                                         roffset(5) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel6aktiv.Checked = True Then
                                                                                             If pic_start6.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration6.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration6.Text <> "" And snd_start6.Text <> "" Then
                                                                                                         roffset(6) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel7aktiv.Checked = True Then
                                                                                             If pic_start7.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration7.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration7.Text <> "" And snd_start7.Text <> "" Then
                                                                                                         roffset(7) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel8aktiv.Checked = True Then
                                                                                             If pic_start8.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration8.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
-                                                                                                GoTo dogotcall
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
+                                                                                                GoTo ende
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration8.Text <> "" And snd_start8.Text <> "" Then
                                                                                                         roffset(8) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
-                                                                                                        GoTo dogotcall
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
+                                                                                                        GoTo ende
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
                                                                                         End If
                                                                                         If reel9aktiv.Checked = True Then
                                                                                             If pic_start9.Text = "" Then
-                                                                                                what1 = False
+                                                                                                picstartb = False
                                                                                             Else
-                                                                                                what1 = True
+                                                                                                picstartb = True
                                                                                             End If
                                                                                             If pic_duration9.Text = "" Then
-                                                                                                what2 = False
+                                                                                                picdurationb = False
                                                                                             Else
-                                                                                                what2 = True
+                                                                                                picdurationb = True
                                                                                             End If
-                                                                                            ' Reel 9 needs no GoTo, because dogotcall is the
+                                                                                            ' Reel 9 needs no GoTo, because ende is the
                                                                                             ' next statement reached after the nested blocks
                                                                                             ' close.
-                                                                                            If what1 Xor what2 Then
-                                                                                                checkit = Main.getmsg(40, "")
-                                                                                                freestatus = "err"
+                                                                                            If picstartb Xor picdurationb Then
+                                                                                                fm = Main.getmsg(40, "")
+                                                                                                fehler = "err"
                                                                                             Else
-                                                                                                If what1 = True Then
+                                                                                                If picstartb = True Then
                                                                                                     If snd_duration9.Text <> "" And snd_start9.Text <> "" Then
                                                                                                         roffset(9) = True
                                                                                                     Else
-                                                                                                        checkit = Main.getmsg(40, "")
-                                                                                                        freestatus = "err"
+                                                                                                        fm = Main.getmsg(40, "")
+                                                                                                        fehler = "err"
                                                                                                     End If
                                                                                                 End If
                                                                                             End If
@@ -462,14 +462,14 @@ Partial Public Class _2d4kfilm
             End If
         End If
 
-' Every validation path ends here. checkit holds a message only when freestatus is "err". The
+' Every validation path ends here. fm holds a message only when fehler is "err". The
 ' first failing check decides the message, in this order: destination, key, reel sequence,
 ' picture, subtitles, sound, offsets.
-dogotcall:
+ende:
         ' The message names the first problem found. All entries stay as typed, so the user can
         ' correct them and press start again.
-        If freestatus = "err" Then
-            MsgBox(checkit)
+        If fehler = "err" Then
+            MsgBox(fm)
         Else
             Dim s As DialogResult
             ' The confirmation repeats the destination path so the user sees where output will go.
