@@ -12,9 +12,9 @@ Partial Public Class mpeg2
         ' MkDir, wrap or delete never stops the run and the finished message still appears. The
         ' label at the end is reached only through the explicit GoTo.
         On Error Resume Next
-        ' beideaudio is a String, so the 1 and 0 assigned below reach make_mxf_file as "1" and
+        ' encrypt is a String, so the 1 and 0 assigned below reach make_mxf_file as "1" and
         ' "0".
-        Dim beideaudio, localsourcename, textduration As String
+        Dim encrypt, localsourcename, textduration As String
         Dim counter As Integer
         ' These arrays run from 0 to 9. Index 0 is unused so that the index equals the reel
         ' number.
@@ -28,9 +28,9 @@ Partial Public Class mpeg2
         ' and the key file at the end. Change all three together so that the key file matches what
         ' was wrapped.
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
-            beideaudio = 1
+            encrypt = 1
         Else
-            beideaudio = 0
+            encrypt = 0
         End If
         If Main.professional = 1 And Main.feature(1) = "1" And enc_aktiv.Checked = True Then
             ' The key is rewritten in its text box before any wrap, so make_mxf_file and mkkeyfile
@@ -196,15 +196,15 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
@@ -216,12 +216,12 @@ Partial Public Class mpeg2
                                     ' fields in places eleven and twelve. The place in the pipe
                                     ' list is the channel place in the MXF, so any reordering has
                                     ' to be made in all nine reels alike.
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src.Text & "|" & rbsr_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & lfe_src.Text & "|" & lsr_src.Text & "|" & rsr_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src.Text & "|" & rbsr_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     ' Without an lsr file the list has eight entries: L, R, C,
                                     ' four copies of the blank track, then the lfe field in eighth
                                     ' place.
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src.Text & "|" & r_src.Text & "|" & c_src.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -229,24 +229,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src2.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src2.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src2.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src2.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src2.Text & "|" & rbsr_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & lfe_src2.Text & "|" & lsr_src2.Text & "|" & rsr_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src2.Text & "|" & rbsr_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src2.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src2.Text & "|" & r_src2.Text & "|" & c_src2.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src2.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -254,25 +254,25 @@ Partial Public Class mpeg2
                     Case 3
                         If summe(counter) <= 6 Then
                             If rsr_src3.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
 
                             Else
                                 If lfe_src3.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src3.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src3.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src3.Text & "|" & rbsr_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & lfe_src3.Text & "|" & lsr_src3.Text & "|" & rsr_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src3.Text & "|" & rbsr_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src3.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src3.Text & "|" & r_src3.Text & "|" & c_src3.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src3.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -280,24 +280,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src4.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src4.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src4.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src4.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src4.Text & "|" & rbsr_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & lfe_src4.Text & "|" & lsr_src4.Text & "|" & rsr_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src4.Text & "|" & rbsr_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src4.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src4.Text & "|" & r_src4.Text & "|" & c_src4.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src4.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -305,24 +305,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src5.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src5.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src5.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src5.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src5.Text & "|" & rbsr_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & lfe_src5.Text & "|" & lsr_src5.Text & "|" & rsr_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src5.Text & "|" & rbsr_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src5.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src5.Text & "|" & r_src5.Text & "|" & c_src5.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src5.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -330,24 +330,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src6.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src6.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src6.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src6.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src6.Text & "|" & rbsr_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & lfe_src6.Text & "|" & lsr_src6.Text & "|" & rsr_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src6.Text & "|" & rbsr_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src6.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src6.Text & "|" & r_src6.Text & "|" & c_src6.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src6.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -355,24 +355,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src7.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src7.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src7.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src7.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src7.Text & "|" & rbsr_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & lfe_src7.Text & "|" & lsr_src7.Text & "|" & rsr_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src7.Text & "|" & rbsr_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src7.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src7.Text & "|" & r_src7.Text & "|" & c_src7.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src7.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -380,24 +380,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src8.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src8.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src8.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src8.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src8.Text & "|" & rbsr_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & lfe_src8.Text & "|" & lsr_src8.Text & "|" & rsr_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src8.Text & "|" & rbsr_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src8.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src8.Text & "|" & r_src8.Text & "|" & c_src8.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src8.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -405,24 +405,24 @@ Partial Public Class mpeg2
                         If summe(counter) <= 6 Then
 
                             If rsr_src9.Text <> "" Then
-                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                             Else
                                 If lfe_src9.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
                                     If r_src9.Text <> "" Then
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     Else
-                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                     End If
                                 End If
                             End If
                         Else
                             If (summe(counter) = 7 Or summe(counter) = 8) Then
                                 If lsr_src9.Text <> "" Then
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src9.Text & "|" & rbsr_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & lfe_src9.Text & "|" & lsr_src9.Text & "|" & rsr_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lbsr_src9.Text & "|" & rbsr_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 Else
-                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src9.Text, 0, 0, beideaudio, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
+                                    Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & localsourcename & "_Reel" & counter & ".PCM.mxf", l_src9.Text & "|" & r_src9.Text & "|" & c_src9.Text & "|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav|" & dcp_dst.Text & "\DCP\temp\blankaudio.wav" & "|" & lfe_src9.Text, 0, 0, encrypt, enc_key.Text, Main.mxfmodus, framerate.Text, durationwrap(counter), 0, atmos)
                                 End If
                             End If
                         End If
@@ -436,10 +436,10 @@ Partial Public Class mpeg2
         Next counter
 
 
-        Dim bildname(9) As String
-        Dim tonname(9) As String
+        Dim reeltimecode_video(9) As String
+        Dim reeltimecode_audio(9) As String
         Dim anzahlreels As Integer
-        Dim frameduration(9) As Integer
+        Dim subs_av(9) As Integer
 
 
         ' Convert.ToInt32 turns True into 1, and the trailing 1 counts reel 1, which is always
@@ -451,67 +451,67 @@ Partial Public Class mpeg2
         ' "1000000|1000000"; otherwise the sound fields are used as entered, even when they are
         ' empty. Entries are built for all nine reels, active or not.
         If pic_start.Text = "" Then
-            bildname(1) = "1000000|1000000"
-            tonname(1) = "1000000|1000000"
+            reeltimecode_video(1) = "1000000|1000000"
+            reeltimecode_audio(1) = "1000000|1000000"
         Else
-            bildname(1) = pic_start.Text & "|" & pic_duration.Text
-            tonname(1) = snd_start.Text & "|" & snd_duration.Text
+            reeltimecode_video(1) = pic_start.Text & "|" & pic_duration.Text
+            reeltimecode_audio(1) = snd_start.Text & "|" & snd_duration.Text
         End If
         If pic_start2.Text = "" Then
-            bildname(2) = "1000000|1000000"
-            tonname(2) = "1000000|1000000"
+            reeltimecode_video(2) = "1000000|1000000"
+            reeltimecode_audio(2) = "1000000|1000000"
         Else
-            bildname(2) = pic_start2.Text & "|" & pic_duration2.Text
-            tonname(2) = snd_start2.Text & "|" & snd_duration2.Text
+            reeltimecode_video(2) = pic_start2.Text & "|" & pic_duration2.Text
+            reeltimecode_audio(2) = snd_start2.Text & "|" & snd_duration2.Text
         End If
         If pic_start3.Text = "" Then
-            bildname(3) = "1000000|1000000"
-            tonname(3) = "1000000|1000000"
+            reeltimecode_video(3) = "1000000|1000000"
+            reeltimecode_audio(3) = "1000000|1000000"
         Else
-            bildname(3) = pic_start3.Text & "|" & pic_duration3.Text
-            tonname(3) = snd_start3.Text & "|" & snd_duration3.Text
+            reeltimecode_video(3) = pic_start3.Text & "|" & pic_duration3.Text
+            reeltimecode_audio(3) = snd_start3.Text & "|" & snd_duration3.Text
         End If
         If pic_start4.Text = "" Then
-            bildname(4) = "1000000|1000000"
-            tonname(4) = "1000000|1000000"
+            reeltimecode_video(4) = "1000000|1000000"
+            reeltimecode_audio(4) = "1000000|1000000"
         Else
-            bildname(4) = pic_start4.Text & "|" & pic_duration4.Text
-            tonname(4) = snd_start4.Text & "|" & snd_duration4.Text
+            reeltimecode_video(4) = pic_start4.Text & "|" & pic_duration4.Text
+            reeltimecode_audio(4) = snd_start4.Text & "|" & snd_duration4.Text
         End If
         If pic_start5.Text = "" Then
-            bildname(5) = "1000000|1000000"
-            tonname(5) = "1000000|1000000"
+            reeltimecode_video(5) = "1000000|1000000"
+            reeltimecode_audio(5) = "1000000|1000000"
         Else
-            bildname(5) = pic_start5.Text & "|" & pic_duration5.Text
-            tonname(5) = snd_start5.Text & "|" & snd_duration5.Text
+            reeltimecode_video(5) = pic_start5.Text & "|" & pic_duration5.Text
+            reeltimecode_audio(5) = snd_start5.Text & "|" & snd_duration5.Text
         End If
         If pic_start6.Text = "" Then
-            bildname(6) = "1000000|1000000"
-            tonname(6) = "1000000|1000000"
+            reeltimecode_video(6) = "1000000|1000000"
+            reeltimecode_audio(6) = "1000000|1000000"
         Else
-            bildname(6) = pic_start6.Text & "|" & pic_duration6.Text
-            tonname(6) = snd_start6.Text & "|" & snd_duration6.Text
+            reeltimecode_video(6) = pic_start6.Text & "|" & pic_duration6.Text
+            reeltimecode_audio(6) = snd_start6.Text & "|" & snd_duration6.Text
         End If
         If pic_start7.Text = "" Then
-            bildname(7) = "1000000|1000000"
-            tonname(7) = "1000000|1000000"
+            reeltimecode_video(7) = "1000000|1000000"
+            reeltimecode_audio(7) = "1000000|1000000"
         Else
-            bildname(7) = pic_start7.Text & "|" & pic_duration7.Text
-            tonname(7) = snd_start7.Text & "|" & snd_duration7.Text
+            reeltimecode_video(7) = pic_start7.Text & "|" & pic_duration7.Text
+            reeltimecode_audio(7) = snd_start7.Text & "|" & snd_duration7.Text
         End If
         If pic_start8.Text = "" Then
-            bildname(8) = "1000000|1000000"
-            tonname(8) = "1000000|1000000"
+            reeltimecode_video(8) = "1000000|1000000"
+            reeltimecode_audio(8) = "1000000|1000000"
         Else
-            bildname(8) = pic_start8.Text & "|" & pic_duration8.Text
-            tonname(8) = snd_start8.Text & "|" & snd_duration8.Text
+            reeltimecode_video(8) = pic_start8.Text & "|" & pic_duration8.Text
+            reeltimecode_audio(8) = snd_start8.Text & "|" & snd_duration8.Text
         End If
         If pic_start9.Text = "" Then
-            bildname(9) = "1000000|1000000"
-            tonname(9) = "1000000|1000000"
+            reeltimecode_video(9) = "1000000|1000000"
+            reeltimecode_audio(9) = "1000000|1000000"
         Else
-            bildname(9) = pic_start9.Text & "|" & pic_duration9.Text
-            tonname(9) = snd_start9.Text & "|" & snd_duration9.Text
+            reeltimecode_video(9) = pic_start9.Text & "|" & pic_duration9.Text
+            reeltimecode_audio(9) = snd_start9.Text & "|" & snd_duration9.Text
         End If
 
 
@@ -520,7 +520,7 @@ Partial Public Class mpeg2
                 Main.windowupdate(step_dis, "Text", CallType.Let, "Reel " & counter & " Video wrapping...")
                 ' Each reel wraps its own picture source (pic_src, pic_src2 ... pic_src9). This call
                 ' passes 0 where the audio calls pass Main.mxfmodus and atmos.
-                Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & localsourcename & "_Reel" & counter & ".M2V.mxf", Choose(counter, pic_src, pic_src2, pic_src3, pic_src4, pic_src5, pic_src6, pic_src7, pic_src8, pic_src9).Text, 0, 0, beideaudio, enc_key.Text, 0, framerate.Text, durationwrap(counter), 0, 0)
+                Main.make_mxf_file(dcp_dst.Text & "\DCP\v_" & localsourcename & "_Reel" & counter & ".M2V.mxf", Choose(counter, pic_src, pic_src2, pic_src3, pic_src4, pic_src5, pic_src6, pic_src7, pic_src8, pic_src9).Text, 0, 0, encrypt, enc_key.Text, 0, framerate.Text, durationwrap(counter), 0, 0)
             End If
         Next counter
 
@@ -529,20 +529,20 @@ Partial Public Class mpeg2
         My.Computer.FileSystem.DeleteDirectory(dcp_dst.Text & "\DCP" & "\temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
         Main.windowupdate(step_dis, "Text", CallType.Let, "DCP Metadata creating...")
 
-        ' All nine frame durations go to mkasset as 0.
-        frameduration(1) = 0
-        frameduration(2) = 0
-        frameduration(3) = 0
-        frameduration(4) = 0
-        frameduration(5) = 0
-        frameduration(6) = 0
-        frameduration(7) = 0
-        frameduration(8) = 0
-        frameduration(9) = 0
+        ' No reel has subtitles: all nine subtitle flags go to mkasset as 0.
+        subs_av(1) = 0
+        subs_av(2) = 0
+        subs_av(3) = 0
+        subs_av(4) = 0
+        subs_av(5) = 0
+        subs_av(6) = 0
+        subs_av(7) = 0
+        subs_av(8) = 0
+        subs_av(9) = 0
 
-        ' mkasset gets the enc_aktiv checkbox state itself. The wrap calls got beideaudio instead,
+        ' mkasset gets the enc_aktiv checkbox state itself. The wrap calls got encrypt instead,
         ' which also needs the professional licence and feature(1).
-        Main.mkasset("2D", dcp_dst.Text, localsourcename, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, anzahlreels, bildname, tonname, frameduration, enc_aktiv.Checked, "M2V", Nothing, Nothing)
+        Main.mkasset("2D", dcp_dst.Text, localsourcename, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, anzahlreels, reeltimecode_video, reeltimecode_audio, subs_av, enc_aktiv.Checked, "M2V", Nothing, Nothing)
 
 
         Main.windowupdate(step_dis, "Text", CallType.Let, "DCP finished")

@@ -14,10 +14,10 @@ Partial Public Class mpeg2
                 .Multiselect = False
                 .InitialDirectory = Main.lastinputpath
                 .Filter = "PCM Wave (*.wav)|*.wav"
-                Dim newFile As DialogResult = selectfile.ShowDialog()
+                Dim result As DialogResult = selectfile.ShowDialog()
                 ' CheckFileExists and CheckPathExists make the dialog itself refuse missing files
                 ' before it returns OK. On Cancel, nothing on the form changes.
-                If newFile = Windows.Forms.DialogResult.OK And .CheckFileExists And .CheckPathExists Then
+                If result = Windows.Forms.DialogResult.OK And .CheckFileExists And .CheckPathExists Then
                     ' Later dialogs open in the folder of the last chosen file.
                     Main.lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
                     ' The path is shown before the check runs, so a rejected file stays visible
@@ -75,8 +75,8 @@ Partial Public Class mpeg2
                 .InitialDirectory = Main.lastinputpath
 
                 .Filter = "MPEG2 (*.m2v)|*.m2v"
-                Dim newFile As DialogResult = selectfile.ShowDialog()
-                If newFile = Windows.Forms.DialogResult.OK And .CheckFileExists And .CheckPathExists Then
+                Dim result As DialogResult = selectfile.ShowDialog()
+                If result = Windows.Forms.DialogResult.OK And .CheckFileExists And .CheckPathExists Then
                     Main.lastinputpath = System.IO.Path.GetDirectoryName(.FileName)
                     dst.Text = .FileName
                     Dim testergebnis As String = m2vcheck(.FileName)
@@ -119,101 +119,101 @@ Partial Public Class mpeg2
     ''' a failure. This routine never sets Start to False.
     ''' </summary>
     Private Sub errorcheck()
-        Dim i As Integer = 0
+        Dim fehler As Integer = 0
         For Each ctl In Ton_box.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box2.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box3.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box4.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box5.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box6.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box7.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box8.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Ton_box9.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
 
         For Each ctl In Bild_box.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
 
         For Each ctl In Bild_box2.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box3.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box4.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box5.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box6.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box7.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box8.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
         For Each ctl In Bild_box9.Controls
             If ctl.tag = "nok" Then
-                i = 1
+                fehler = 1
             End If
         Next
 
-        If i = 0 Then
+        If fehler = 0 Then
             cmd_start.Enabled = True
         End If
     End Sub

@@ -59,10 +59,10 @@ Partial Public Class mpeg2
         ' all-ones patterns 1, 11, 111 and so on pass the test below. For example, reels 2 and 3
         ' on gives 111 = 7 and passes, while reel 3 on without reel 2 gives 101 = 5 and is
         ' rejected with message 38.
-        Dim mt As Integer = Main.Bin_To_Dec(System.Convert.ToInt32(reel9aktiv.Checked) & System.Convert.ToInt32(reel8aktiv.Checked) & System.Convert.ToInt32(reel7aktiv.Checked) & System.Convert.ToInt32(reel6aktiv.Checked) & System.Convert.ToInt32(reel5aktiv.Checked) & System.Convert.ToInt32(reel4aktiv.Checked) & System.Convert.ToInt32(reel3aktiv.Checked) & System.Convert.ToInt32(reel2aktiv.Checked) & "1")
+        Dim aktrls As Integer = Main.Bin_To_Dec(System.Convert.ToInt32(reel9aktiv.Checked) & System.Convert.ToInt32(reel8aktiv.Checked) & System.Convert.ToInt32(reel7aktiv.Checked) & System.Convert.ToInt32(reel6aktiv.Checked) & System.Convert.ToInt32(reel5aktiv.Checked) & System.Convert.ToInt32(reel4aktiv.Checked) & System.Convert.ToInt32(reel3aktiv.Checked) & System.Convert.ToInt32(reel2aktiv.Checked) & "1")
         ' Reels must be enabled without gaps, starting from reel 1. Because this is an ElseIf
         ' chain, the source checks below run only if this test passes.
-        If mt <> 1 And mt <> 3 And mt <> 7 And mt <> 15 And mt <> 31 And mt <> 63 And mt <> 127 And mt <> 255 And mt <> 511 Then
+        If aktrls <> 1 And aktrls <> 3 And aktrls <> 7 And aktrls <> 15 And aktrls <> 31 And aktrls <> 63 And aktrls <> 127 And aktrls <> 255 And aktrls <> 511 Then
             err_msg = Main.getmsg(38, "")
             chk_ok = "err"
         ElseIf pic_src_chk.Tag <> "ok" Then
@@ -425,8 +425,8 @@ ende:
         Else
             ' The confirmation text shows the destination folder, so the user can check the path
             ' before the build starts.
-            Dim mgk As DialogResult = MessageBox.Show(Main.getmsg(36, "") & vbNewLine & Main.getmsg(17, "") & dcp_dst.Text & vbNewLine & vbNewLine, Main.getmsg(19, ""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            If mgk = System.Windows.Forms.DialogResult.Yes Then
+            Dim startdcp As DialogResult = MessageBox.Show(Main.getmsg(36, "") & vbNewLine & Main.getmsg(17, "") & dcp_dst.Text & vbNewLine & vbNewLine, Main.getmsg(19, ""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If startdcp = System.Windows.Forms.DialogResult.Yes Then
                 ' The form stays disabled while the worker runs, so the inputs cannot be changed
                 ' mid-build. Because IsBackground is set, the thread does not keep the process
                 ' alive once the foreground threads exit.
