@@ -174,33 +174,33 @@ Partial Public Class _2dfilm
         For i = 1 To 9
             If reel_is_active(i) = True Then
 
-                Dim cc As Integer
+                Dim fileanz As Integer
 
                 Select Case i
                     Case 1
-                        ' cc counts every file in the folder, whatever its extension.
-                        cc = System.IO.Directory.GetFiles(pic_src.Text).Length
+                        ' fileanz counts every file in the folder, whatever its extension.
+                        fileanz = System.IO.Directory.GetFiles(pic_src.Text).Length
                     Case 2
-                        cc = System.IO.Directory.GetFiles(pic_src2.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src2.Text).Length
                     Case 3
-                        cc = System.IO.Directory.GetFiles(pic_src3.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src3.Text).Length
                     Case 4
-                        cc = System.IO.Directory.GetFiles(pic_src4.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src4.Text).Length
                     Case 5
-                        cc = System.IO.Directory.GetFiles(pic_src5.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src5.Text).Length
                     Case 6
-                        cc = System.IO.Directory.GetFiles(pic_src6.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src6.Text).Length
                     Case 7
-                        cc = System.IO.Directory.GetFiles(pic_src7.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src7.Text).Length
                     Case 8
-                        cc = System.IO.Directory.GetFiles(pic_src8.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src8.Text).Length
                     Case 9
-                        cc = System.IO.Directory.GetFiles(pic_src9.Text).Length
+                        fileanz = System.IO.Directory.GetFiles(pic_src9.Text).Length
                 End Select
                 ' Picks the index of the file that supplies the reel's extension: half the file
                 ' count plus one. The result is rounded half to even on assignment to Integer.
                 ' Example: 100 files -> 51; 101 files -> 51.5 -> 52.
-                cc = (cc / 2) + 1
+                fileanz = (fileanz / 2) + 1
 
                 ' Holds at most 400001 paths (indices 0 to 400000), the same size frames is given
                 ' further down.
@@ -258,7 +258,7 @@ Partial Public Class _2dfilm
                 End Select
                 ' Only file_type(1) is tested later. Reel 1's extension decides for every reel
                 ' whether frames are compressed first or wrapped as they are.
-                file_type(i) = System.IO.Path.GetExtension(files(cc))
+                file_type(i) = System.IO.Path.GetExtension(files(fileanz))
 
                 ' Frame alignment is skipped for any reel whose roffset entry is True, even when
                 ' Main.framealign is on.
@@ -675,7 +675,7 @@ Partial Public Class _2dfilm
                         Dim font_section As Integer = 0
                         ' Room for 100 font entries (indices 0-99).
                         Dim fonts(99) As String
-                        Dim ayz As Integer = 0
+                        Dim font_pos As Integer = 0
                         Dim xmlDoc As XmlDocument
                         xmlDoc = New XmlDocument
                         ' With no resolver, external DTDs and entities named in the subtitle file
@@ -688,12 +688,12 @@ Partial Public Class _2dfilm
                         xrootnodes = xmlDoc.SelectNodes("/DCSubtitle")
                         For Each xrootnode As XmlNode In xrootnodes
                             font_section = xrootnode.ChildNodes.Count
-                            While ayz < font_section
-                                If xrootnode.ChildNodes.Item(ayz).Name = "LoadFont" Then
-                                    fonts(font_counter) = xrootnode.ChildNodes.Item(ayz).Attributes.GetNamedItem("URI").Value
+                            While font_pos < font_section
+                                If xrootnode.ChildNodes.Item(font_pos).Name = "LoadFont" Then
+                                    fonts(font_counter) = xrootnode.ChildNodes.Item(font_pos).Attributes.GetNamedItem("URI").Value
                                     font_counter = font_counter + 1
                                 End If
-                                ayz = ayz + 1
+                                font_pos = font_pos + 1
                             End While
                         Next
 
@@ -931,10 +931,10 @@ skipdcp:
         Dim reel_frames(9) As Integer
         Dim frames_for_thread(9) As Integer
 
-        Dim xz1 As Integer
+        Dim thr As Integer
         ' Per-reel fill counters for frames; they differ only by name.
-        Dim md5, md6, md7, md8, md9, md10, md11, md12 As Integer
-        Dim digicount As Integer
+        Dim frame_idx1, frame_idx2, frame_idx3, frame_idx4, frame_idx5, frame_idx6, frame_idx7, frame_idx8 As Integer
+        Dim frame_idx9 As Integer
 
         i = 1
 
@@ -973,58 +973,58 @@ skipdcp:
                     ReDim Preserve frames(9, 400000)
                     Select Case i
                         Case 1
-                            md5 = 0
+                            frame_idx1 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src.Text, "*" + file_type(i))
-                                frames(i, md5) = xy
-                                md5 = md5 + 1
+                                frames(i, frame_idx1) = xy
+                                frame_idx1 = frame_idx1 + 1
                             Next
                         Case 2
-                            md6 = 0
+                            frame_idx2 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src2.Text, "*" + file_type(i))
-                                frames(i, md6) = xy
-                                md6 = md6 + 1
+                                frames(i, frame_idx2) = xy
+                                frame_idx2 = frame_idx2 + 1
                             Next
                         Case 3
-                            md7 = 0
+                            frame_idx3 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src3.Text, "*" + file_type(i))
-                                frames(i, md7) = xy
-                                md7 = md7 + 1
+                                frames(i, frame_idx3) = xy
+                                frame_idx3 = frame_idx3 + 1
                             Next
                         Case 4
-                            md8 = 0
+                            frame_idx4 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src4.Text, "*" + file_type(i))
-                                frames(i, md8) = xy
-                                md8 = md8 + 1
+                                frames(i, frame_idx4) = xy
+                                frame_idx4 = frame_idx4 + 1
                             Next
                         Case 5
-                            md9 = 0
+                            frame_idx5 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src5.Text, "*" + file_type(i))
-                                frames(i, md9) = xy
-                                md9 = md9 + 1
+                                frames(i, frame_idx5) = xy
+                                frame_idx5 = frame_idx5 + 1
                             Next
                         Case 6
-                            md10 = 0
+                            frame_idx6 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src6.Text, "*" + file_type(i))
-                                frames(i, md10) = xy
-                                md10 = md10 + 1
+                                frames(i, frame_idx6) = xy
+                                frame_idx6 = frame_idx6 + 1
                             Next
                         Case 7
-                            md11 = 0
+                            frame_idx7 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src7.Text, "*" + file_type(i))
-                                frames(i, md11) = xy
-                                md11 = md11 + 1
+                                frames(i, frame_idx7) = xy
+                                frame_idx7 = frame_idx7 + 1
                             Next
                         Case 8
-                            md12 = 0
+                            frame_idx8 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src8.Text, "*" + file_type(i))
-                                frames(i, md12) = xy
-                                md12 = md12 + 1
+                                frames(i, frame_idx8) = xy
+                                frame_idx8 = frame_idx8 + 1
                             Next
                         Case 9
-                            digicount = 0
+                            frame_idx9 = 0
                             For Each xy As String In System.IO.Directory.GetFiles(pic_src9.Text, "*" + file_type(i))
-                                frames(i, digicount) = xy
-                                digicount = digicount + 1
+                                frames(i, frame_idx9) = xy
+                                frame_idx9 = frame_idx9 + 1
                             Next
                     End Select
                 End If
@@ -1049,20 +1049,20 @@ skipdcp:
                         Dim conpart As String() = Split(recovery(3), "|")
                         status_cur_frame = conpart(0)
 
-                        xz1 = 2
-                        ' Walks threads 2 to Main.threads. recovery(xz1 + 1) is the previous
+                        thr = 2
+                        ' Walks threads 2 to Main.threads. recovery(thr + 1) is the previous
                         ' thread's "start|end" pair and recovery(xz1 + 2) is the current thread's
                         ' pair, so recovery must hold one pair per thread from index 3 on.
-                        Do While xz1 <= Main.threads
-                            Dim conpart2 As String() = Split(recovery(xz1 + 1), "|")
-                            Dim conpart4 As String() = Split(recovery(xz1 + 2), "|")
+                        Do While thr <= Main.threads
+                            Dim conpart2 As String() = Split(recovery(thr + 1), "|")
+                            Dim conpart4 As String() = Split(recovery(thr + 2), "|")
                             ' Rebuilds the progress counter from the saved per-thread pairs. It
                             ' takes the first thread's saved start, then adds each later thread's
                             ' saved start minus the previous thread's saved end. Example with 2
                             ' threads, recovery(3) = "120|499" and recovery(4) = "640|999": 120 +
                             ' (640 - 499) = 261 before the rewind below.
                             status_cur_frame = status_cur_frame + conpart4(0) - conpart2(1)
-                            xz1 = xz1 + 1
+                            thr = thr + 1
                         Loop
                         ' Every resumed thread starts 5 frames before its saved position, as the
                         ' "- 5" on each resumed start shows. The counter is lowered by 5 per

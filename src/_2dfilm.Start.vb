@@ -284,16 +284,16 @@ ende:
                 Me.Enabled = False
                 ' Four zero entries are passed as the thread argument. Each Integer 0 is stored as
                 ' the string "0".
-                Dim otim(3) As String
-                otim(0) = 0
-                otim(1) = 0
-                otim(2) = 0
-                otim(3) = 0
+                Dim parameters(3) As String
+                parameters(0) = 0
+                parameters(1) = 0
+                parameters(2) = 0
+                parameters(3) = 0
                 maincontrol = New Thread(AddressOf maincontrolproc)
                 ' As a background thread it does not keep the process alive once the application
                 ' exits.
                 maincontrol.IsBackground = True
-                maincontrol.Start(otim)
+                maincontrol.Start(parameters)
             End If
         End If
 
