@@ -553,7 +553,7 @@ Public Class _2dstillp
 
             MsgBox(message)
         Else
-            Dim doit As Integer = 0
+            Dim framenr As Integer = 0
 
             If piclist.Count > 0 Then
                 If enc_box.Enabled = True Then
@@ -627,7 +627,7 @@ Public Class _2dstillp
                             'now do the right count and copy
                             While c <> oneframe(0)
                                 Dim a As String
-                                a = doit
+                                a = framenr
                                 ' Pads the counter to seven digits: the loop runs 7 - Len(a)
                                 ' times, so frame 5 becomes "0000005" and frame 123 becomes
                                 ' "0000123". This keeps file names sorting in playback order up to
@@ -637,10 +637,10 @@ Public Class _2dstillp
                                 Next
                                 FileCopy(dcp_dst.Text & "\DCP\temp\" & Replace(Path.GetFileName(oneframe(1)), Path.GetExtension(oneframe(1)), ".j2c"), dcp_dst.Text & "\DCP\temp_j2c\frame" & a & ".j2c")
                                 c = c + 1
-                                ' doit is never reset between entries, so frame numbers run on
+                                ' framenr is never reset between entries, so frame numbers run on
                                 ' across the whole playlist. After the loop it holds the total
                                 ' picture length in frames.
-                                doit = doit + 1
+                                framenr = framenr + 1
                             End While
                             c = 0
                             ' The temporary TIF and J2C are named after the source file name only.
@@ -651,7 +651,7 @@ Public Class _2dstillp
                             'input black frames
                             While c <> oneframe(0)
                                 Dim a As String
-                                a = doit
+                                a = framenr
                                 For ii = 6 To Len(a) Step -1
                                     a = "0" & a
                                 Next
@@ -660,7 +660,7 @@ Public Class _2dstillp
                                 ' that cmd_insert accepts.
                                 File.WriteAllBytes(dcp_dst.Text & "\DCP\temp_j2c\frame" & a & ".j2c", My.Resources.ResourceManager.GetObject(xyz_handler))
                                 c = c + 1
-                                doit = doit + 1
+                                framenr = framenr + 1
                             End While
                             c = 0
                         End If
@@ -668,16 +668,16 @@ Public Class _2dstillp
 
                     Next
                     If sound.Checked = False Then
-                        ' Without a soundtrack, a silent WAV exactly doit frames long is written,
+                        ' Without a soundtrack, a silent WAV exactly framenr frames long is written,
                         ' so the audio track matches the picture length.
-                        Main.make_black_wav_file(dcp_dst.Text & "\DCP\temp\audio.wav", doit, 48)
+                        Main.make_black_wav_file(dcp_dst.Text & "\DCP\temp\audio.wav", framenr, 48)
                     End If
                     '///////////
                     '// make the mxf files
                     '///////////
                     If sound.Checked = True Then
                         'make sound_mxf file
-                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & dirfilm_name & "_Reel1.PCM.mxf", sound_file_full.Text, 0, 0, enc, enc_key.Text, Main.mxfmodus, 24, doit, 0, 0)
+                        Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & dirfilm_name & "_Reel1.PCM.mxf", sound_file_full.Text, 0, 0, enc, enc_key.Text, Main.mxfmodus, 24, framenr, 0, 0)
                     Else
                         'make black sound_mxf file
                         Main.make_mxf_file(dcp_dst.Text & "\DCP\a_" & dirfilm_name & "_Reel1.PCM.mxf", dcp_dst.Text & "\DCP\temp\audio.wav|" & dcp_dst.Text & "\DCP\temp\audio.wav", 0, 0, enc, enc_key.Text, Main.mxfmodus, 24, 429496729, 0, 0)
@@ -699,22 +699,22 @@ Public Class _2dstillp
                     '// args 7 = Issuer (Your name or Company)
                     '// args 8 = edit Rate (speed) of your movie 24
                     '// args 9 = number of reels that you want make 1-9
-                    '// args 10 = Length of the reels for the 1. reel length[0] => reel 2 = length[1] => ...
-                    '// args 11 = entry Point of the reels for the 1. reel entry[0] => reel 2 = entry[1] => ...
-                    '// args 12 = Length of the reels for the 1. reel offset[0] => reel 2 = offset[1] => ...
+                    '// args 10 = picture offset|duration of each reel, reel 1 at index 1 ("1000000|1000000" = whole MXF)
+                    '// args 11 = sound offset|duration of each reel, indexed the same way
+                    '// args 12 = subtitle flag of each reel (1 = has a subtitle file)
                     '// args 13 = encrypted? (1 = yes / 0 = no)
                     '// args 14 = made for J2KS or J2KL
                     '/////////////////////////////////
                     'make directory structure
                     Dim rl As Integer
                     rl = 1
-                    Dim leng(9), ent(9) As String
+                    Dim pic_times(9), snd_times(9) As String
                     ' Only index 1 is filled, because a single reel (rl = 1) is built.
-                    leng(1) = "1000000|1000000"
-                    ent(1) = "1000000|1000000"
-                    Dim ofset(9) As Integer
-                    ofset(1) = 0
-                    Main.mkasset("2D", dcp_dst.Text, dirfilm_name, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, 24, rl, leng, ent, ofset, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
+                    pic_times(1) = "1000000|1000000"
+                    snd_times(1) = "1000000|1000000"
+                    Dim subs(9) As Integer
+                    subs(1) = 0
+                    Main.mkasset("2D", dcp_dst.Text, dirfilm_name, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, 24, rl, pic_times, snd_times, subs, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
 
                     If enc_box.Enabled = True And enc_aktiv.Checked = True Then
                         Main.mkkeyfile(dcp_dst.Text, enc_key.Text, Main.mxfmodus, dirfilm_name, film_bem.Text, film_name.Text, rl, "2D", "J2KS", Nothing, Nothing)

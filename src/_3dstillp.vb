@@ -288,7 +288,7 @@ Public Class _3dstillp
         Dim dst As String = dcp_dst.Text
         ' Whitespace in the film name becomes underscores, because the name is used in the MXF,
         ' CPL and key file names that mkasset and mkkeyfile look for.
-        Dim ef As String = Main.whitetounderline(film_name.Text)
+        Dim filmname As String = Main.whitetounderline(film_name.Text)
         Dim enc As Integer = 0
         If encrypt = True Then enc = 1
 
@@ -311,11 +311,11 @@ Public Class _3dstillp
 
             ' A silent WAV exactly as long as the picture (frames at 24 fps) becomes the sound MXF.
             Main.make_black_wav_file(dst & "\DCP\temp\audio.wav", frames, 48)
-            Main.make_mxf_file(dst & "\DCP\a_" & ef & "_Reel1.PCM.mxf", dst & "\DCP\temp\audio.wav|" & dst & "\DCP\temp\audio.wav", 0, 0, enc, enc_key.Text, Main.mxfmodus, 24, 429496729, 0, 0)
+            Main.make_mxf_file(dst & "\DCP\a_" & filmname & "_Reel1.PCM.mxf", dst & "\DCP\temp\audio.wav|" & dst & "\DCP\temp\audio.wav", 0, 0, enc, enc_key.Text, Main.mxfmodus, 24, 429496729, 0, 0)
             My.Computer.FileSystem.DeleteDirectory(dst & "\DCP\temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
 
             ' Stereoscopic picture MXF: left folder, right folder, stereo flag 1, edit rate 24.
-            Main.make_mxf_file(dst & "\DCP\v_" & ef & "_Reel1.J2KS.mxf", dst & "\DCP\temp_j2c_left", dst & "\DCP\temp_j2c_right", 1, enc, enc_key.Text, Main.mxfmodus, 24, 429496729, 0, 0)
+            Main.make_mxf_file(dst & "\DCP\v_" & filmname & "_Reel1.J2KS.mxf", dst & "\DCP\temp_j2c_left", dst & "\DCP\temp_j2c_right", 1, enc, enc_key.Text, Main.mxfmodus, 24, 429496729, 0, 0)
             ' The J2C folders are kept when temp_hold is nonzero.
             If Main.temp_hold = 0 Then
                 My.Computer.FileSystem.DeleteDirectory(dst & "\DCP\temp_j2c_left", FileIO.DeleteDirectoryOption.DeleteAllContents)
@@ -323,17 +323,17 @@ Public Class _3dstillp
             End If
 
             ' One reel, not cut ("1000000|1000000"), no subtitles. mkasset finds the MXFs as
-            ' <dst>\DCP\v_<ef>_Reel1.J2KS.mxf and <dst>\DCP\a_<ef>_Reel1.PCM.mxf; with "3D" the CPL
+            ' <dst>\DCP\v_<filmname>_Reel1.J2KS.mxf and <dst>\DCP\a_<filmname>_Reel1.PCM.mxf; with "3D" the CPL
             ' gets EditRate 24 and FrameRate 48.
             Dim rl As Integer = 1
-            Dim leng(9), ent(9) As String
-            leng(1) = "1000000|1000000"
-            ent(1) = "1000000|1000000"
+            Dim pic_times(9), snd_times(9) As String
+            pic_times(1) = "1000000|1000000"
+            snd_times(1) = "1000000|1000000"
             Dim subs(9) As Integer
-            Main.mkasset("3D", dst, ef, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, 24, rl, leng, ent, subs, encrypt, "J2KS", Nothing, Nothing)
+            Main.mkasset("3D", dst, filmname, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, 24, rl, pic_times, snd_times, subs, encrypt, "J2KS", Nothing, Nothing)
 
             If encrypt = True Then
-                Main.mkkeyfile(dst, enc_key.Text, Main.mxfmodus, ef, film_bem.Text, film_name.Text, rl, "3D", "J2KS", Nothing, Nothing)
+                Main.mkkeyfile(dst, enc_key.Text, Main.mxfmodus, filmname, film_bem.Text, film_name.Text, rl, "3D", "J2KS", Nothing, Nothing)
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default

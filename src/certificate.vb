@@ -295,8 +295,8 @@ Public Class certificate
         ' parsed keeps the placeholders from clear_fields for any label not yet set, and the later
         ' sections still load.
         On Error Resume Next
-        Dim issuer As String
-        Dim subject As String
+        Dim rootcert As String
+        Dim cacert As String
         Dim signer As String
         Dim privkey As String
 
@@ -311,11 +311,11 @@ Public Class certificate
         clear_fields()
 
         'root cert laden
-        issuer = dbhandler.readfromdb("global_certs", "name", "root_cert", "certificate")
-        If issuer <> "" And issuer <> "fehler" Then
+        rootcert = dbhandler.readfromdb("global_certs", "name", "root_cert", "certificate")
+        If rootcert <> "" And rootcert <> "fehler" Then
             Dim cert As New X509Certificate2
             Dim bytes() As Byte
-            bytes = TextStringToByteArray(issuer)
+            bytes = TextStringToByteArray(rootcert)
             cert = New X509Certificate2(bytes)
 
             ' Entry 0 of the split name is skipped. CN, OU and O are expected as entries 1 to 3,
@@ -340,11 +340,11 @@ Public Class certificate
         End If
 
         'ca cert laden
-        subject = dbhandler.readfromdb("global_certs", "name", "ca_cert", "certificate")
-        If subject <> "" And subject <> "fehler" Then
+        cacert = dbhandler.readfromdb("global_certs", "name", "ca_cert", "certificate")
+        If cacert <> "" And cacert <> "fehler" Then
             Dim cert_ca As New X509Certificate2
             Dim bytes() As Byte
-            bytes = TextStringToByteArray(subject)
+            bytes = TextStringToByteArray(cacert)
             cert_ca = New X509Certificate2(bytes)
 
             parts = Split(cert_ca.Issuer, ",")
@@ -412,13 +412,13 @@ Public Class certificate
         'Zertifikatskette prüfen
         ReDim ca(10)
         ret = 1
-        ca(0) = issuer
+        ca(0) = rootcert
         'CA und signer cert prüfen
-        ca(1) = subject
+        ca(1) = cacert
         ' The CA certificate is checked at position 1 against ca(0), the stored root, and the
         ' signer at position 2 against root and CA. Both results are added, so the icon shows OK
         ' only when both calls return 0.
-        ret = Main.verify_certchain(ca, subject, 1)
+        ret = Main.verify_certchain(ca, cacert, 1)
 
         'signer cert prüfen
         ret = ret + Main.verify_certchain(ca, signer, 2)

@@ -10,7 +10,7 @@ Partial Public Class datacheck
         src_l.Text = frame(framenum)
         type_l.Text = format(framenum)
         res_l.Text = ress(framenum)
-        dep_l.Text = _departures(framenum)
+        dep_l.Text = depth(framenum)
         ' Exact, case-sensitive text match, so "bmp" or "Tiff" shows the fail icon.
         If type_l.Text <> "BMP" And type_l.Text <> "TIFF" And type_l.Text <> "DPX" Then
             l_format_nok.Visible = True
@@ -51,7 +51,7 @@ Partial Public Class datacheck
         src_l.Text = frame(framenum)
         type_l.Text = format(framenum)
         res_l.Text = ress(framenum)
-        dep_l.Text = _departures(framenum)
+        dep_l.Text = depth(framenum)
         If type_l.Text <> "BMP" And type_l.Text <> "TIFF" And type_l.Text <> "DPX" Then
             l_format_nok.Visible = True
             l_format_ok.Visible = False

@@ -103,17 +103,17 @@ Partial Public Class datacheck
             vor.Enabled = True
             For Each Datei As String In System.IO.Directory.GetFiles(src_l_full.Text)
                 ' Each file grows all four arrays by one element, which keeps them index-aligned:
-                ' entry n of frame, format, ress and _departures all describe the same file. Each
+                ' entry n of frame, format, ress and depth all describe the same file. Each
                 ' pass copies the arrays, so the cost grows with the square of the file count.
                 ReDim Preserve frame(counter)
                 ReDim Preserve format(counter)
                 ReDim Preserve ress(counter)
-                ReDim Preserve _departures(counter)
+                ReDim Preserve depth(counter)
                 frame(counter) = System.IO.Path.GetFileName(Datei)
                 ' Each file gets three Identify calls: format, size and depth.
                 format(counter) = img.Identify("-format", "%m", Datei)
                 ress(counter) = img.Identify("-format", "%wx%h", Datei)
-                _departures(counter) = img.Identify("-format", "%z", Datei)
+                depth(counter) = img.Identify("-format", "%z", Datei)
                 counter += 1
             Next
             ' Each ReDim Preserve sizes the arrays to exactly the files seen so far. After the
@@ -135,7 +135,7 @@ Partial Public Class datacheck
                     format_ok2 = 0
                 End If
                 'Tiefe checken
-                If Not _departures(counter2) = "24" And Not _departures(counter2) = "16" And Not _departures(counter2) = "8" And Not _departures(counter2) = "12" And Not _departures(counter2) = "10" Then
+                If Not depth(counter2) = "24" And Not depth(counter2) = "16" And Not depth(counter2) = "8" And Not depth(counter2) = "12" And Not depth(counter2) = "10" Then
                     format_ok2 = 0
                 End If
                 counter2 += 1
@@ -151,7 +151,7 @@ Partial Public Class datacheck
             ' The depth is copied here without the " bit" suffix that the single-still branches
             ' add. The check a few lines down compares dep_l.Text against bare numbers, so adding
             ' the suffix would mark every sequence as a depth failure.
-            dep_l.Text = _departures(0)
+            dep_l.Text = depth(0)
             If Not type_l.Text = "BMP" And Not type_l.Text = "TIFF" And Not type_l.Text = "DPX" Then
                 l_format_nok.Visible = True
                 l_format_ok.Visible = False
@@ -213,11 +213,11 @@ Partial Public Class datacheck
                 ReDim Preserve frame(counter)
                 ReDim Preserve format(counter)
                 ReDim Preserve ress(counter)
-                ReDim Preserve _departures(counter)
+                ReDim Preserve depth(counter)
                 frame(counter) = System.IO.Path.GetFileName(Datei)
                 format(counter) = img.Identify("-format", "%m", Datei)
                 ress(counter) = img.Identify("-format", "%wx%h", Datei)
-                _departures(counter) = img.Identify("-format", "%z", Datei)
+                depth(counter) = img.Identify("-format", "%z", Datei)
                 counter += 1
             Next
             counter = frame.Length
@@ -235,7 +235,7 @@ Partial Public Class datacheck
                     format_ok2 = 0
                 End If
                 'Tiefe checken
-                If Not _departures(counter2) = "24" And Not _departures(counter2) = "16" And Not _departures(counter2) = "8" And Not _departures(counter2) = "12" And Not _departures(counter2) = "10" Then
+                If Not depth(counter2) = "24" And Not depth(counter2) = "16" And Not depth(counter2) = "8" And Not depth(counter2) = "12" And Not depth(counter2) = "10" Then
                     format_ok2 = 0
                 End If
                 counter2 += 1
@@ -251,7 +251,7 @@ Partial Public Class datacheck
             ' As in the 2K sequence branch, the depth stays a bare number because the check below
             ' compares dep_l.Text against "24", "16" and so on. A " bit" suffix here would always
             ' fail.
-            dep_l.Text = _departures(0)
+            dep_l.Text = depth(0)
             If Not type_l.Text = "BMP" And Not type_l.Text = "TIFF" And Not type_l.Text = "DPX" Then
                 l_format_nok.Visible = True
                 l_format_ok.Visible = False

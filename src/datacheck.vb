@@ -66,7 +66,7 @@ Partial Public Class datacheck
     Dim frame(0) As String
     Dim format(0) As String
     Dim ress(0) As String
-    Dim _departures(0) As String
+    Dim depth(0) As String
     ''' <summary>
     ''' These strings are Nothing until something assigns them.
     ''' </summary>

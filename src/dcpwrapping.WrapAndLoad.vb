@@ -153,7 +153,7 @@ Partial Public Class dcpwrapping
         ' copies, XmlDocument.Load and CInt(framerate.Text). Later steps must not assume an
         ' earlier one succeeded.
         On Error Resume Next
-        Dim text As String = "ok"
+        Dim check As String = "ok"
         Dim msgtext As String
         ' Arrays are sized 0 to 9. Only indices 1 to 9 are used, one per reel, and index 0 stays
         ' empty.
@@ -163,7 +163,7 @@ Partial Public Class dcpwrapping
         ' Reel 1 is always active. Only reels 2 to 9 have checkboxes.
         reel_aktiv(1) = True
         Dim count As Integer = 1
-        Dim audio(9) As Integer
+        Dim subs(9) As Integer
         Dim video(9) As String
         Dim audio_mxf(9) As String
 
@@ -176,12 +176,12 @@ Partial Public Class dcpwrapping
                 RmDir(dcp_dst.Text & "\testrw")
             Else
                 msgtext = "Es kann nicht in das ausgewählte Verzeichnis geschrieben werden!"
-                text = "err"
+                check = "err"
                 GoTo err
             End If
         Else
             msgtext = "Bitte ausgabe Verzeichniss angeben!"
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
@@ -193,7 +193,7 @@ Partial Public Class dcpwrapping
             j = .Bin_To_Dec(CStr(Convert.ToInt32(reel9aktiv.Checked)) & CStr(Convert.ToInt32(reel8aktiv.Checked)) & CStr(Convert.ToInt32(reel7aktiv.Checked)) & CStr(Convert.ToInt32(reel6aktiv.Checked)) & CStr(Convert.ToInt32(reel5aktiv.Checked)) & CStr(Convert.ToInt32(reel4aktiv.Checked)) & CStr(Convert.ToInt32(reel3aktiv.Checked)) & CStr(Convert.ToInt32(reel2aktiv.Checked)) & "1")
             If j <> 1 And j <> 3 And j <> 7 And j <> 15 And j <> 31 And j <> 63 And j <> 127 And j <> 255 And j <> 511 Then
                 msgtext = Main.getmsg(38, "")
-                text = "err"
+                check = "err"
                 GoTo err
 
             End If
@@ -203,7 +203,7 @@ Partial Public Class dcpwrapping
         ' picture, even when only the sound file is missing.
         If (IO.File.Exists(pic_src.Text) = False Or IO.File.Exists(ton_src.Text) = False) Then
             msgtext = Main.getmsg(47, " Picture Reel 1")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
@@ -212,53 +212,53 @@ Partial Public Class dcpwrapping
         ' Checked reels need both files too. Unchecked reels are not checked at all.
         If (reel2aktiv.Checked = True And (IO.File.Exists(pic_src2.Text) = False Or IO.File.Exists(ton_src2.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 2")
-            text = "err"
+            check = "err"
             GoTo err
         End If
         If (reel3aktiv.Checked = True And (IO.File.Exists(pic_src3.Text) = False Or IO.File.Exists(ton_src3.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 3")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
         If (reel4aktiv.Checked = True And (IO.File.Exists(pic_src4.Text) = False Or IO.File.Exists(ton_src4.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 4")
-            text = "err"
+            check = "err"
             GoTo err
         End If
         If (reel5aktiv.Checked = True And (IO.File.Exists(pic_src5.Text) = False Or IO.File.Exists(ton_src5.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 5")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
         If (reel6aktiv.Checked = True And (IO.File.Exists(pic_src6.Text) = False Or IO.File.Exists(ton_src6.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 6")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
         If (reel7aktiv.Checked = True And (IO.File.Exists(pic_src7.Text) = False Or IO.File.Exists(ton_src7.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 7")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
         If (reel8aktiv.Checked = True And (IO.File.Exists(pic_src8.Text) = False Or IO.File.Exists(ton_src8.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 8")
-            text = "err"
+            check = "err"
             GoTo err
         End If
 
 
         If (reel9aktiv.Checked = True And (IO.File.Exists(pic_src9.Text) = False Or IO.File.Exists(ton_src9.Text) = False)) Then
             msgtext = Main.getmsg(47, " Picture Reel 9")
-            text = "err"
+            check = "err"
             GoTo err
         End If
-' Reached by GoTo with text "err", or by falling through with text "ok" when every check passed.
+' Reached by GoTo with check "err", or by falling through with check "ok" when every check passed.
 err:
-        If text = "err" Then
+        If check = "err" Then
             MsgBox(msgtext)
             Exit Sub
 
@@ -268,7 +268,7 @@ err:
         dialog = MessageBox.Show("Bereit zum DCP wrapping?", "DCP erstellen?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         Select Case dialog
             Case DialogResult.Yes
-                If text = "ok" Then
+                If check = "ok" Then
                     ' Empty metadata gets fixed defaults before title_save is derived, so the file
                     ' names below never get an empty title part.
                     If film_name.Text = "" Then
@@ -496,11 +496,11 @@ err:
                                     End If
                                 Next
 
-                                ' audio(i) marks whether reel i has a subtitle file: 1 if it has
-                                ' one, 0 if not. It does not describe sound.
-                                audio(i) = 1
+                                ' subs(i) marks whether reel i has a subtitle file: 1 if it has
+                                ' one, 0 if not.
+                                subs(i) = 1
                             Else
-                                audio(i) = 0
+                                subs(i) = 0
 
                             End If
                         End If
@@ -509,11 +509,11 @@ err:
                     ' The two checks are independent. If both boxes are checked, mkasset runs
                     ' twice on the same folder.
                     If film2d.Checked = True Then
-                        Main.mkasset("2D", dcp_dst.Text, title_save, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, CInt(framerate.Text), reels_total, pic_times, snd_times, audio, False, "J2KS", video, audio_mxf)
+                        Main.mkasset("2D", dcp_dst.Text, title_save, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, CInt(framerate.Text), reels_total, pic_times, snd_times, subs, False, "J2KS", video, audio_mxf)
                     End If
 
                     If film3d.Checked = True Then
-                        Main.mkasset("3D", dcp_dst.Text, title_save, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, CInt(framerate.Text), reels_total, pic_times, snd_times, audio, False, "J2KS", video, audio_mxf)
+                        Main.mkasset("3D", dcp_dst.Text, title_save, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, CInt(framerate.Text), reels_total, pic_times, snd_times, subs, False, "J2KS", video, audio_mxf)
                     End If
 
 

@@ -82,8 +82,8 @@ Public Class recovery
             Exit Sub
         End If
         ' Per-reel arrays are indexed 1 to 9 by the number in the key, such as reeltimecode_video3
-        ' to reel(3). Index 0 is never set.
-        Dim reel(9) As String
+        ' to reeltimecode_video(3). Index 0 is never set.
+        Dim reeltimecode_video(9) As String
         Dim reeltimecode_audio(9) As String
         Dim filetype(9) As String
         Dim audiolen(9) As String
@@ -101,7 +101,7 @@ Public Class recovery
                 ' is cut there.
                 myline = Split(array(i), "=")
                 ' Unknown keys are ignored. If a key appears more than once, the last occurrence
-                ' wins. A "reelcount" line reached here overwrites the value read from index 65.
+                ' wins. A "reelcount" line reached here overwrites the value read from index 63 or 72.
                 Select Case myline(0)
                     Case "threads"
                         threads = myline(1)
@@ -154,23 +154,23 @@ Public Class recovery
                     Case "filmdateiname"
                         filmdateiname = myline(1)
                     Case "reeltimecode_video1"
-                        reel(1) = myline(1)
+                        reeltimecode_video(1) = myline(1)
                     Case "reeltimecode_video2"
-                        reel(2) = myline(1)
+                        reeltimecode_video(2) = myline(1)
                     Case "reeltimecode_video3"
-                        reel(3) = myline(1)
+                        reeltimecode_video(3) = myline(1)
                     Case "reeltimecode_video4"
-                        reel(4) = myline(1)
+                        reeltimecode_video(4) = myline(1)
                     Case "reeltimecode_video5"
-                        reel(5) = myline(1)
+                        reeltimecode_video(5) = myline(1)
                     Case "reeltimecode_video6"
-                        reel(6) = myline(1)
+                        reeltimecode_video(6) = myline(1)
                     Case "reeltimecode_video7"
-                        reel(7) = myline(1)
+                        reeltimecode_video(7) = myline(1)
                     Case "reeltimecode_video8"
-                        reel(8) = myline(1)
+                        reeltimecode_video(8) = myline(1)
                     Case "reeltimecode_video9"
-                        reel(9) = myline(1)
+                        reeltimecode_video(9) = myline(1)
                     Case "reeltimecode_audio1"
                         reeltimecode_audio(1) = myline(1)
                     Case "reeltimecode_audio2"
@@ -260,7 +260,7 @@ Public Class recovery
                     Exit Sub
                 Else
                     _2dfilm.remotestart(dcp_dst, picl_src, picl_src2, picl_src3, picl_src4, picl_src5, picl_src6, picl_src7, picl_src8, picl_src9, film_name, film_bem, kind, film_erst, filmdateiname, _
-                                            reel, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
+                                            reeltimecode_video, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
                     Me.Close()
                 End If
             End If
@@ -270,7 +270,7 @@ Public Class recovery
                     Exit Sub
                 Else
                     _2d4kfilm.remotestart(dcp_dst, picl_src, picl_src2, picl_src3, picl_src4, picl_src5, picl_src6, picl_src7, picl_src8, picl_src9, film_name, film_bem, kind, film_erst, filmdateiname, _
-                                         reel, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
+                                         reeltimecode_video, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
                     Me.Close()
                 End If
             End If
@@ -283,7 +283,7 @@ Public Class recovery
                     ' Only the 3D job receives the right-eye sources picr_src to picr_src9. The 2D
                     ' calls pass left sources only.
                     _3dfilm.remotestart(dcp_dst, picl_src, picl_src2, picl_src3, picl_src4, picl_src5, picl_src6, picl_src7, picl_src8, picl_src9, picr_src, picr_src2, picr_src3, picr_src4, picr_src5, picr_src6, picr_src7, picr_src8, picr_src9, film_name, film_bem, kind, film_erst, filmdateiname, _
-                                         reel, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
+                                         reeltimecode_video, reeltimecode_audio, sub_, framerate, enckey, filetype, audiolen, reelcount)
                     Me.Close()
                 End If
             End If

@@ -16,7 +16,7 @@ Public Class subcreator
     ''' Returns the chosen path, or "1" when the dialog is cancelled or fails. Callers test for "1".
     ''' </summary>
     Function dateiauswahlfont()
-        Dim carryon As Boolean
+        Dim showerror As Boolean
         Dim xfiledlg As New OpenFileDialog
         Try
             xfiledlg.AddExtension = True
@@ -37,22 +37,22 @@ Public Class subcreator
             End If
         Catch excpt As System.AccessViolationException
             MsgBox(excpt.StackTrace.ToString)
-            carryon = True
+            showerror = True
             Return "1"
         Catch excpt As Exception
             MsgBox(excpt.StackTrace.ToString)
-            carryon = True
+            showerror = True
             Return "1"
         Finally
             ' This runs after either catch, so the user sees the stack trace and then this notice.
-            If carryon = True Then : MsgBox("Program executed with some errors!!!") : End If
+            If showerror = True Then : MsgBox("Program executed with some errors!!!") : End If
         End Try
     End Function
     ''' <summary>
     ''' Returns the chosen path, or "1" when the dialog is cancelled or fails. Callers test for "1".
     ''' </summary>
     Function dateiauswahlsub()
-        Dim carryon As Boolean
+        Dim showerror As Boolean
         Dim xfiledlg As New OpenFileDialog
         Try
             xfiledlg.AddExtension = True
@@ -73,14 +73,14 @@ Public Class subcreator
             End If
         Catch excpt As System.AccessViolationException
             MsgBox(excpt.StackTrace.ToString)
-            carryon = True
+            showerror = True
             Return "1"
         Catch excpt As Exception
             MsgBox(excpt.StackTrace.ToString)
-            carryon = True
+            showerror = True
             Return "1"
         Finally
-            If carryon = True Then : MsgBox("Program executed with some errors!!!") : End If
+            If showerror = True Then : MsgBox("Program executed with some errors!!!") : End If
         End Try
     End Function
     Private Sub fontadd_Click(sender As Object, e As EventArgs) Handles fontadd.Click
@@ -206,8 +206,8 @@ Public Class subcreator
             Dim subtime As String
             Dim subtextline As String
             Dim subnum As String
-            Dim tbuf1 As String
-            Dim tbuf2 As String
+            Dim subtimeout As String
+            Dim subtitletext As String
             Dim fontparam As String
             subtext.Rows.Clear()
             'lade den Pfad der Untertitel in das Editbox
@@ -239,7 +239,7 @@ Public Class subcreator
                     If readstate = 3 Then
                         ' New rows get a fade of 20 up and down, horizontal direction, centred
                         ' alignment and position 0.
-                        subtext.Rows.Add(i, subtime, tbuf1, "20", "20", "horizontal", "center", "0", "center", "0", tbuf2)
+                        subtext.Rows.Add(i, subtime, subtimeout, "20", "20", "horizontal", "center", "0", "center", "0", subtitletext)
                         i += 1
                     End If
                     readstate = 0
@@ -251,8 +251,8 @@ Public Class subcreator
                         Case 0 : subnum = subtextline : readstate += 1
                         ' Only the first " --> " split is used. SRT milliseconds become DCSubtitle's
                         ' ticks of 4 ms, so "00:01:02,500" is stored as "00:01:02:125".
-                        Case 1 : Dim splitline() = Split(subtextline, " --> ") : subtime = Mid(splitline(0), 1, 8) & ":" & Format(Mid(splitline(0), 10, 3) \ 4, "000") : tbuf1 = Mid(splitline(1), 1, 8) & ":" & Format(Mid(splitline(1), 10, 3) \ 4, "000") : readstate += 1
-                        Case 2 : tbuf2 = subtextline : readstate += 1
+                        Case 1 : Dim splitline() = Split(subtextline, " --> ") : subtime = Mid(splitline(0), 1, 8) & ":" & Format(Mid(splitline(0), 10, 3) \ 4, "000") : subtimeout = Mid(splitline(1), 1, 8) & ":" & Format(Mid(splitline(1), 10, 3) \ 4, "000") : readstate += 1
+                        Case 2 : subtitletext = subtextline : readstate += 1
                     End Select
                 End If
             Loop While Not IsNothing(subtextline)
