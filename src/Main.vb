@@ -653,22 +653,22 @@ DemoKey:
         Dim pict_dur(9) As String
         Dim pict_framedur(9) As Long
         Dim pict_offset(9) As Long
-        Dim pict_OPER(9) As String
+        Dim pict_keyid(9) As String
         Dim sound_uuid(9) As String
         Dim sound_hash(9) As String
         Dim sound_size(9) As Long
         Dim sound_dur(9) As String
         Dim sound_framedur(9) As Long
         Dim sound_offset(9) As Long
-        Dim sound_OPER(9) As String
+        Dim sound_keyid(9) As String
         Dim sub_hash(9) As String
         Dim sub_size(9) As Long
         Dim sub_lang(9) As String
         Dim sub_uuid(9) As String
         Dim reel_count As Integer
         Dim fontfile(99) As String
-        Dim fondsname(9, 99) As String
-        Dim sub_voriger(9) As String
+        Dim font_uuid(9, 99) As String
+        Dim sub_fontfile(9) As String
         Dim obuid(9) As String
         Dim volindex As String
 
@@ -696,12 +696,12 @@ DemoKey:
         cpl_uuid = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
         date_cpl = Date.Now.ToString("yyyy'-'MM'-'dd'T'HH':'mm':'ssK")       ' aktuelle Zeit zustempeln
 
-        Dim framea As String
+        Dim aspectratio_smpte As String
 
         dcp_uuid_get = kmuuidgen(dcp_uuid)                       'hole neue UUID
         contentversion_uuid = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
         aspectratio = mxffile_info(videomxffilename(filmname, outputdir, 1, videomxf, codec), mode, "AspectRatio")   ' ermittelt das Bildseitenverhältnis
-        framea = aspectratio.Replace("/", " ")
+        aspectratio_smpte = aspectratio.Replace("/", " ")
         If aspectratio = "1998/1080" Or aspectratio = "3996/2160" Then aspectratio = "1.85"    ' ResolutionID 123 oder 127 in CPL verwendet den aspect von 1.85
         If aspectratio = "2048/858" Or aspectratio = "4096/1716" Then aspectratio = "2.39"      'ResolutionID 124 oder 128 in CPL verwendet den aspect von 2.39
         If aspectratio = "1920/1080" Or aspectratio = "16/9" Then aspectratio = "1.78"             '=16:9
@@ -749,8 +749,8 @@ DemoKey:
                 sound_offset(reel_count) = reel_spl(0)
             End If
             If encryption Then
-                pict_OPER(reel_count) = mxffile_info(videomxffilename(filmname, outputdir, reel_count, videomxf, codec), mode, "CryptographicKeyID")
-                sound_OPER(reel_count) = mxffile_info(audiomxffilename(filmname, outputdir, reel_count, audiomxf), mode, "CryptographicKeyID")
+                pict_keyid(reel_count) = mxffile_info(videomxffilename(filmname, outputdir, reel_count, videomxf, codec), mode, "CryptographicKeyID")
+                sound_keyid(reel_count) = mxffile_info(audiomxffilename(filmname, outputdir, reel_count, audiomxf), mode, "CryptographicKeyID")
             End If
             If subs(reel_count) = "1" Then
                 dcp_uuid = "1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111"
@@ -758,23 +758,23 @@ DemoKey:
                 sub_hash(reel_count) = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
                 Dim subxmlfile As New FileInfo(outputdir & "\DCP\SUB_" & filmname & "_Reel" & reel_count & ".xml")
                 sub_size(reel_count) = subxmlfile.Length
-                Dim loader As Integer = 0, fontload As Integer = 0, fonts As Integer
+                Dim nodeidx As Integer = 0, fontcount As Integer = 0, nodecount As Integer
                 Dim xmlsubdoc As New XmlDocument
                 xmlsubdoc.Load(outputdir & "\DCP\SUB_" & filmname & "_Reel" & reel_count & ".xml")
                 Dim nodes As XmlNodeList = xmlsubdoc.SelectNodes("/DCSubtitle")
                 For Each node As XmlNode In nodes
-                    fonts = node.ChildNodes.Count
-                    While loader < fonts
-                        If node.ChildNodes.Item(loader).Name = "SubtitleID" Then sub_uuid(reel_count) = node.ChildNodes.Item(loader).InnerText
-                        If node.ChildNodes.Item(loader).Name = "Language" Then sub_lang(reel_count) = node.ChildNodes.Item(loader).InnerText
-                        If node.ChildNodes.Item(loader).Name = "LoadFont" Then
-                            fontfile(fontload) = node.ChildNodes.Item(loader).Attributes.GetNamedItem("URI").Value
-                            fontload = fontload + 1
+                    nodecount = node.ChildNodes.Count
+                    While nodeidx < nodecount
+                        If node.ChildNodes.Item(nodeidx).Name = "SubtitleID" Then sub_uuid(reel_count) = node.ChildNodes.Item(nodeidx).InnerText
+                        If node.ChildNodes.Item(nodeidx).Name = "Language" Then sub_lang(reel_count) = node.ChildNodes.Item(nodeidx).InnerText
+                        If node.ChildNodes.Item(nodeidx).Name = "LoadFont" Then
+                            fontfile(fontcount) = node.ChildNodes.Item(nodeidx).Attributes.GetNamedItem("URI").Value
+                            fontcount = fontcount + 1
                         End If
-                        loader = loader + 1
+                        nodeidx = nodeidx + 1
                     End While
                 Next
-                ReDim Preserve fontfile(fontload - 1)
+                ReDim Preserve fontfile(fontcount - 1)
                 checkdcppath(outputdir & "\DCP", sub_uuid(reel_count).ToLower)
                 My.Computer.FileSystem.CreateDirectory(outputdir & "\DCP\" & sub_uuid(reel_count).ToLower)
 
@@ -786,7 +786,7 @@ DemoKey:
                     checkdcppath(outputdir & "\DCP", font)
                     checkdcppath(outputdir & "\DCP", sub_uuid(reel_count).ToLower & "\" & font)
                     My.Computer.FileSystem.CopyFile(outputdir & "\DCP\" & font, outputdir & "\DCP\" & sub_uuid(reel_count).ToLower & "\" & font)
-                    sub_voriger(reel_count) = font
+                    sub_fontfile(reel_count) = font
                     font_cnt += 1
                 Next
             End If
@@ -798,7 +798,7 @@ DemoKey:
         reel_count = 1
 
         While reel_count <= 9                              ' Damit mehrere DCPs nacheinander erstellt werden können
-            If File.Exists(outputdir & "\DCP\" & sub_voriger(reel_count)) Then My.Computer.FileSystem.DeleteFile(outputdir & "\DCP\" & sub_voriger(reel_count))
+            If File.Exists(outputdir & "\DCP\" & sub_fontfile(reel_count)) Then My.Computer.FileSystem.DeleteFile(outputdir & "\DCP\" & sub_fontfile(reel_count))
             reel_count += 1
         End While
 
@@ -842,11 +842,11 @@ DemoKey:
                 cplwriter.Write("          <Hash>" & pict_hash(reel_count) & "</Hash>" & Chr(10))
                 cplwriter.Write("          <FrameRate>" & framerate & " 1</FrameRate>" & Chr(10))
                 If mxfmodus = 1 Then
-                    cplwriter.Write("          <ScreenAspectRatio>" & framea & "</ScreenAspectRatio>" & Chr(10))
+                    cplwriter.Write("          <ScreenAspectRatio>" & aspectratio_smpte & "</ScreenAspectRatio>" & Chr(10))
                 Else
                     cplwriter.Write("          <ScreenAspectRatio>" & aspectratio & "</ScreenAspectRatio>" & Chr(10))
                 End If
-                If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & pict_OPER(reel_count) & "</KeyId>" & Chr(10))
+                If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & pict_keyid(reel_count) & "</KeyId>" & Chr(10))
                 cplwriter.Write("        </MainPicture>" + Chr(10))
             End If
 
@@ -857,7 +857,7 @@ DemoKey:
             cplwriter.Write("          <EntryPoint>" & sound_offset(reel_count) & "</EntryPoint>" & Chr(10))
             cplwriter.Write("          <Duration>" & sound_framedur(reel_count) & "</Duration>" & Chr(10))
             cplwriter.Write("          <Hash>" & sound_hash(reel_count) & "</Hash>" & Chr(10))
-            If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & sound_OPER(reel_count) & "</KeyId>" & Chr(10))
+            If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & sound_keyid(reel_count) & "</KeyId>" & Chr(10))
             cplwriter.Write("        </MainSound>" + Chr(10))
 
             If subs(reel_count) = "1" Then
@@ -882,11 +882,11 @@ DemoKey:
                 cplwriter.Write("          <Hash>" + pict_hash(reel_count) & "</Hash>" & Chr(10))
                 cplwriter.Write("          <FrameRate>" & framerate * 2 & " 1</FrameRate>" & Chr(10))
                 If mxfmodus = 1 Then
-                    cplwriter.Write("          <ScreenAspectRatio>" & framea & "</ScreenAspectRatio>" & Chr(10))
+                    cplwriter.Write("          <ScreenAspectRatio>" & aspectratio_smpte & "</ScreenAspectRatio>" & Chr(10))
                 Else
                     cplwriter.Write("          <ScreenAspectRatio>" & aspectratio & "</ScreenAspectRatio>" & Chr(10))
                 End If
-                If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & pict_OPER(reel_count) & "</KeyId>" & Chr(10))
+                If encryption = True Then cplwriter.Write("          <KeyId>urn:uuid:" & pict_keyid(reel_count) & "</KeyId>" & Chr(10))
                 cplwriter.Write("        </msp-cpl:MainStereoscopicPicture>" & Chr(10))
             End If
 
@@ -965,11 +965,11 @@ DemoKey:
 
                         dcp_uuid = "1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111"
                         dcp_uuid_get = kmuuidgen(dcp_uuid)                       'hole neue UUID
-                        Dim fondsuuid As String = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
-                        fondsname(reel_count, font_count) = fondsuuid
+                        Dim fontuuid As String = Microsoft.VisualBasic.Left(dcp_uuid, dcp_uuid_get)
+                        font_uuid(reel_count, font_count) = fontuuid
 
                         pklwriter.Write("    <Asset>" & Chr(10))
-                        pklwriter.Write("      <Id>urn:uuid:" & fondsuuid & "</Id>" & Chr(10))
+                        pklwriter.Write("      <Id>urn:uuid:" & fontuuid & "</Id>" & Chr(10))
                         pklwriter.Write("      <Hash>" & fonthash & "</Hash>" & Chr(10))
                         pklwriter.Write("      <Size>" & fontinfo.Length & "</Size>" & Chr(10))
                         pklwriter.Write("      <Type>application/ttf</Type>" & Chr(10))
@@ -1079,7 +1079,7 @@ DemoKey:
                         Dim fontinfo As New FileInfo(outputdir & "\DCP\" & sub_uuid(reel_count).ToLower & "\" & font)
 
                         amwriter.Write("    <Asset>" & Chr(10))
-                        amwriter.Write("      <Id>urn:uuid:" & fondsname(reel_count, font_count) & "</Id>" & Chr(10))
+                        amwriter.Write("      <Id>urn:uuid:" & font_uuid(reel_count, font_count) & "</Id>" & Chr(10))
                         amwriter.Write("      <ChunkList>" & Chr(10))
                         amwriter.Write("        <Chunk>" & Chr(10))
                         amwriter.Write("          <Path>" & sub_uuid(reel_count).ToLower & "/" & font & "</Path>" & Chr(10))
@@ -1437,16 +1437,16 @@ DemoKey:
 
         Dim info_str As String   'String um die DAten aufzufangen
         info_str = "999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999"
-        Dim modenr As Integer
-        Dim modeinfo As Integer
+        Dim infolen As Integer
+        Dim modeflag As Integer
         Dim output As String
 
-        If mode = "2D" Then modeinfo = 0
-        If mode = "3D" Then modeinfo = 1
+        If mode = "2D" Then modeflag = 0
+        If mode = "3D" Then modeflag = 1
 
-        modenr = show_mxffile_info(info_str, filename, modeinfo, element)
+        infolen = show_mxffile_info(info_str, filename, modeflag, element)
 
-        output = Microsoft.VisualBasic.Left(info_str, modenr)
+        output = Microsoft.VisualBasic.Left(info_str, infolen)
 
         Return output
 
@@ -1687,7 +1687,7 @@ DemoKey:
         Dim ca_cert As String               'intermediate ca cert
         Dim signer_cert As String           'signer cert
         Dim priv_key As String              'privater key
-        Dim anzahl_certs() As String
+        Dim cert_chain() As String
         Dim retval As Integer
         retval = 1                          ' set return to 1 (broken or missing certs or key) 
 
@@ -1695,16 +1695,16 @@ DemoKey:
         ca_cert = dbhandler.readfromdb("global_certs", "name", "ca_cert", "certificate")
         signer_cert = dbhandler.readfromdb("global_certs", "name", "signer_cert", "certificate")
         priv_key = dbhandler.readfromdb("global_certs", "name", "priv_key", "certificate")
-        ReDim anzahl_certs(10)
+        ReDim cert_chain(10)
 
 
         retval = 0
 
         'check if chain ist ok
-        anzahl_certs(0) = root_cert
-        anzahl_certs(1) = ca_cert
-        retval = verify_certchain(anzahl_certs, ca_cert, 1)
-        retval = retval + verify_certchain(anzahl_certs, signer_cert, 2)
+        cert_chain(0) = root_cert
+        cert_chain(1) = ca_cert
+        retval = verify_certchain(cert_chain, ca_cert, 1)
+        retval = retval + verify_certchain(cert_chain, signer_cert, 2)
 
         ' test ob prvater key passt
         retval = retval + verify_privkey(signer_cert, priv_key)
