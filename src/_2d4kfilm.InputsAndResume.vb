@@ -1,5 +1,5 @@
 Imports System.Threading
-Imports Magick
+Imports ImageMagick
 
 Partial Public Class _2d4kfilm
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,5 @@
 Imports System.Security.Cryptography
-Imports Magick
+Imports ImageMagick
 Imports Microsoft.VisualBasic.CompilerServices
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Data.SQLite

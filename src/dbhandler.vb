@@ -94,7 +94,7 @@ Module dbhandler
             Dim dbversion As String
             dbversion = readfromdb("settings", "name", "dbver", "value")
             If dbversion <> "fehler" Then
-                If dbversion = "1.0" Then
+                If dbversion = Main.dbver_req Then
                     erg = 0
                 Else
                     erg = 4 ' datenbank version ungültig

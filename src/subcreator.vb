@@ -1,4 +1,4 @@
-Imports Magick
+Imports ImageMagick
 Imports System.Xml
 Imports Microsoft.Win32
 Imports System.IO

@@ -41,7 +41,7 @@ Public Class uscSymbols
             ' Values above Quadrat (2) count as lines, so the enum order must stay as declared.
             _FormArt = value
             '=== IMMER Rand Sichtbar bei Linien
-            If CInt(value) > 2 Then _RandSichtbar = True
+            If value > FormArtEnum.Quadrat Then _RandSichtbar = True
             Refresh()
         End Set
     End Property
