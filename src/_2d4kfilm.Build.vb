@@ -1298,10 +1298,7 @@ Partial Public Class _2d4kfilm
                         thr2(3) = reel
                         thr2(4) = Main.xyzmode
 
-                        ' Each thread slot has its own converter method. The 2-thread mode uses
-                        ' thread1 and thread2_converter, 4 uses thread3 to thread6, 6 uses thread7
-                        ' to thread12, 8 uses thread13 to thread20, and 16 uses thread21 to
-                        ' thread36.
+                        ' Every thread count runs the same worker, JP2K, once per thread.
                         thread1 = New Threading.Thread(AddressOf Me.JP2K)
                         ' Background threads do not keep the process alive if the application
                         ' exits during encoding.

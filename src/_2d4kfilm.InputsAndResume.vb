@@ -365,7 +365,7 @@ Partial Public Class _2d4kfilm
             End Select
             aind = aind + 1
         End While
-        ' Kept for bearbeitung, which receives only param directly.
+        ' Kept for maincontrolproc, which receives only param directly.
         rcv_subs = rsub
         rcv_filetype = rfiletype
         rcv_audiolen = raudiolen
@@ -438,7 +438,7 @@ Partial Public Class _2d4kfilm
         maincontrol = New Thread(AddressOf maincontrolproc)
         ' A background thread does not keep the process alive once the foreground threads end.
         maincontrol.IsBackground = True
-        ' Start passes the array as an Object, and bearbeitung receives it as its single argument.
+        ' Start passes the array as an Object, and maincontrolproc receives it as its single argument.
         maincontrol.Start(param)
     End Sub
 

@@ -1123,9 +1123,7 @@ skipdcp:
                         thread_frame2(3) = i
                         thread_frame2(4) = Main.xyzmode
 
-                        ' Each thread count uses its own set of worker methods: 2 threads use
-                        ' compressj2c12-13, 4 use 14-17, 6 use 18 to 113, 8 use 114-121, and 16
-                        ' use 122-137.
+                        ' Every thread count runs the same worker, JP2K, once per thread.
                         thread1 = New Thread(AddressOf JP2K)
                         ' Background threads do not keep the process alive if the application
                         ' exits during compression.

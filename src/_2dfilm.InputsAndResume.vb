@@ -64,7 +64,7 @@ Partial Public Class _2dfilm
 
     ''' <summary>
     ''' Resumes a build from the progress files under &lt;rdcp_dst&gt;\DCP. It restores the form
-    ''' fields from the arguments and hands the resume state to MainLoop on a background thread. The
+    ''' fields from the arguments and hands the resume state to maincontrolproc on a background thread. The
     ''' timecode arrays are indexed 1 to 9, so they need at least 10 elements.
     ''' </summary>
     Public Sub remotestart(ByVal rdcp_dst As String, ByVal rpicl_src As String, ByVal rpicl_src2 As String, ByVal rpicl_src3 As String, ByVal rpicl_src4 As String, ByVal rpicl_src5 As String, ByVal rpicl_src6 As String, ByVal rpicl_src7 As String, ByVal rpicl_src8 As String, ByVal rpicl_src9 As String, ByVal rfilm_name As String, ByVal rfilm_bem As String, ByVal rkind As String, ByVal rfilm_erst As String, ByVal rfilmdateiname As String, ByVal rreeltimecode_video() As String, ByVal rreeltimecode_audio() As String, ByVal rsub() As Integer, ByVal rframerate As Integer, ByVal renc_key As String, ByVal rfiletype() As String, ByVal raudiolen() As String, ByVal rreelcount As Integer)
@@ -381,7 +381,7 @@ Partial Public Class _2dfilm
         Loop
 
         ' A background thread does not keep the process alive once the foreground threads end.
-        ' Start passes the array as MainLoop's single Object argument.
+        ' Start passes the array as maincontrolproc's single Object argument.
         maincontrol = New Threading.Thread(AddressOf Me.maincontrolproc)
         maincontrol.IsBackground = True
         maincontrol.Start(parameters)

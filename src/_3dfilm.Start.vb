@@ -512,7 +512,7 @@ weiter:
                 Me.Enabled = False
                 Dim param(3) As String
                 ' The integer zeros become the string "0" when stored in this String array, which
-                ' is passed to cg as its single argument.
+                ' is passed to maincontrolproc as its single argument.
                 param(0) = 0
                 param(1) = 0
                 param(2) = 0
