@@ -170,7 +170,7 @@ Public Class StillPictureForm
                 Else
                     If enc_box.Enabled = True Then
                         ' 32 hex digits at 4 bits each give the 128-bit key named on the form.
-                        If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
+                        If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                             errtext = "Der Key muss 32 Zeichen lang sein!"
                             state = "err"
                             GoTo weiter
@@ -402,7 +402,7 @@ weiter:
                 state = "err"
             Else
                 If enc_box.Enabled = True Then
-                    If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
+                    If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                         errtext = "Der Key muss 32 Zeichen lang sein!"
                         state = "err"
                         GoTo weiter2

@@ -162,7 +162,7 @@ Public Class TwoD4kStillForm
                 If (enc_box.Enabled = True) Then
                     ' The 32-character length is enforced only when encryption is ticked. Length
                     ' is compared with the string "32" after conversion.
-                    If (enc_key.Text.Length <> "32") And (enc_aktiv.Checked = True) Then
+                    If (enc_key.Text.Length <> 32) And (enc_aktiv.Checked = True) Then
                         errstr = "Der Key muss 32 Zeichen lang sein!"
                         posername = "err"
                         GoTo nextstat
@@ -336,7 +336,7 @@ onedir1:
                 posername = "err"
             Else
                 If (enc_box.Enabled = True) Then
-                    If (enc_key.Text.Length <> "32") And (enc_aktiv.Checked = True) Then
+                    If (enc_key.Text.Length <> 32) And (enc_aktiv.Checked = True) Then
                         errstr = "Der Key muss 32 Zeichen lang sein!"
                         posername = "err"
                         GoTo nextdircheck

@@ -1212,23 +1212,23 @@ Partial Public Class _2d4kfilm
 
                     'J2KVideopreprocessing ------------------------------------------------------------------------
                     If rec_inprogress = True And reel = recovery(2) Then
-                        Dim jumpout() As String
-                        jumpout = Split(recovery(3), "|")
-                        status_cur_frame = jumpout(0)
-                        Dim passalong As Integer
-                        passalong = 2
-                        Do While passalong <= Main.threads
-                            jumpout = Split(recovery((passalong + 1)), "|")
-                            Dim jumpout2() As String
-                            jumpout2 = Split(recovery((passalong + 2)), "|")
+                        Dim conpart() As String
+                        conpart = Split(recovery(3), "|")
+                        status_cur_frame = conpart(0)
+                        Dim thr As Integer
+                        thr = 2
+                        Do While thr <= Main.threads
+                            conpart = Split(recovery((thr + 1)), "|")
+                            Dim conpart2() As String
+                            conpart2 = Split(recovery((thr + 2)), "|")
                             ' Resume progress is rebuilt from the saved per-thread strings. Each
                             ' string is "position|segment end", and thread n's string sits in
                             ' recovery(n + 2). The count starts with thread 1's position. For each
                             ' later thread it adds that thread's position minus the previous
                             ' thread's segment end. Example with 2 threads: "300|499" and
                             ' "800|999" give 300 + (800 - 499) = 601.
-                            status_cur_frame = (status_cur_frame + jumpout2(0)) - jumpout(1)
-                            passalong = passalong + 1
+                            status_cur_frame = (status_cur_frame + conpart2(0)) - conpart(1)
+                            thr = thr + 1
                         Loop
                         ' Every thread restarts five frames before its saved position, so five
                         ' frames per thread come off the count. In the example above, 601 - 10 =
@@ -1262,14 +1262,14 @@ Partial Public Class _2d4kfilm
                         Dim thr2(4) As String
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(3), "|")
+                            Dim conpart() As String
+                            conpart = Split(recovery(3), "|")
                             ' The saved position is a string, and VB converts it for the
                             ' subtraction. For example, "300" - 5 gives 295. The last five frames
                             ' before the stop are encoded again. The segment end is taken
                             ' unchanged from the saved string.
-                            thr1(0) = jumpout(0) - 5
-                            thr1(1) = jumpout(1)
+                            thr1(0) = conpart(0) - 5
+                            thr1(1) = conpart(1)
                         Else
                             thr1(0) = 0
                             thr1(1) = frames_for_thread(reel) - 1
@@ -1283,10 +1283,10 @@ Partial Public Class _2d4kfilm
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
 
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(4), "|")
-                            thr2(0) = jumpout(0) - 5
-                            thr2(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(4), "|")
+                            thr2(0) = conpart(0) - 5
+                            thr2(1) = conpart(1)
                         Else
 
                             thr2(0) = frames_for_thread(reel)
@@ -1348,10 +1348,10 @@ Partial Public Class _2d4kfilm
                         Dim thr3(4) As String
                         Dim thr4(4) As String
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(3), "|")
-                            thr1(0) = jumpout(0) - 5
-                            thr1(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(3), "|")
+                            thr1(0) = conpart(0) - 5
+                            thr1(1) = conpart(1)
                         Else
                             thr1(0) = 0
                             thr1(1) = frames_for_thread(reel) - 1
@@ -1361,10 +1361,10 @@ Partial Public Class _2d4kfilm
                         thr1(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(4), "|")
-                            thr2(0) = jumpout(0) - 5
-                            thr2(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(4), "|")
+                            thr2(0) = conpart(0) - 5
+                            thr2(1) = conpart(1)
                         Else
                             thr2(0) = frames_for_thread(reel)
                             thr2(1) = (frames_for_thread(reel) * 2) - 1
@@ -1374,10 +1374,10 @@ Partial Public Class _2d4kfilm
                         thr2(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(5), "|")
-                            thr3(0) = jumpout(0) - 5
-                            thr3(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(5), "|")
+                            thr3(0) = conpart(0) - 5
+                            thr3(1) = conpart(1)
                         Else
                             thr3(0) = (frames_for_thread(reel) * 2)
                             thr3(1) = (frames_for_thread(reel) * 3) - 1
@@ -1388,10 +1388,10 @@ Partial Public Class _2d4kfilm
 
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(6), "|")
-                            thr4(0) = jumpout(0) - 5
-                            thr4(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(6), "|")
+                            thr4(0) = conpart(0) - 5
+                            thr4(1) = conpart(1)
                         Else
                             thr4(0) = (frames_for_thread(reel) * 3)
                             thr4(1) = anzahlbilderves(reel) - 1
@@ -1452,10 +1452,10 @@ Partial Public Class _2d4kfilm
 
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(3), "|")
-                            thr1(0) = jumpout(0) - 5
-                            thr1(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(3), "|")
+                            thr1(0) = conpart(0) - 5
+                            thr1(1) = conpart(1)
                         Else
                             thr1(0) = 0
                             thr1(1) = frames_for_thread(reel) - 1
@@ -1465,10 +1465,10 @@ Partial Public Class _2d4kfilm
                         thr1(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(4), "|")
-                            thr2(0) = jumpout(0) - 5
-                            thr2(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(4), "|")
+                            thr2(0) = conpart(0) - 5
+                            thr2(1) = conpart(1)
                         Else
                             thr2(0) = frames_for_thread(reel)
                             thr2(1) = (frames_for_thread(reel) * 2) - 1
@@ -1478,10 +1478,10 @@ Partial Public Class _2d4kfilm
                         thr2(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(5), "|")
-                            thr3(0) = jumpout(0) - 5
-                            thr3(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(5), "|")
+                            thr3(0) = conpart(0) - 5
+                            thr3(1) = conpart(1)
                         Else
                             thr3(0) = (frames_for_thread(reel) * 2)
                             thr3(1) = (frames_for_thread(reel) * 3) - 1
@@ -1491,10 +1491,10 @@ Partial Public Class _2d4kfilm
                         thr3(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(6), "|")
-                            thr4(0) = jumpout(0) - 5
-                            thr4(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(6), "|")
+                            thr4(0) = conpart(0) - 5
+                            thr4(1) = conpart(1)
                         Else
                             thr4(0) = (frames_for_thread(reel) * 3)
                             thr4(1) = (frames_for_thread(reel) * 4) - 1
@@ -1504,10 +1504,10 @@ Partial Public Class _2d4kfilm
                         thr4(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(7), "|")
-                            thr5(0) = jumpout(0) - 5
-                            thr5(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(7), "|")
+                            thr5(0) = conpart(0) - 5
+                            thr5(1) = conpart(1)
                         Else
                             thr5(0) = (frames_for_thread(reel) * 4)
                             thr5(1) = (frames_for_thread(reel) * 5) - 1
@@ -1517,10 +1517,10 @@ Partial Public Class _2d4kfilm
                         thr5(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(8), "|")
-                            thr6(0) = jumpout(0) - 5
-                            thr6(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(8), "|")
+                            thr6(0) = conpart(0) - 5
+                            thr6(1) = conpart(1)
                         Else
                             thr6(0) = (frames_for_thread(reel) * 5)
                             thr6(1) = anzahlbilderves(reel) - 1
@@ -1597,10 +1597,10 @@ Partial Public Class _2d4kfilm
 
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(3), "|")
-                            thr1(0) = jumpout(0) - 5
-                            thr1(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(3), "|")
+                            thr1(0) = conpart(0) - 5
+                            thr1(1) = conpart(1)
                         Else
                             thr1(0) = 0
                             thr1(1) = frames_for_thread(reel) - 1
@@ -1610,10 +1610,10 @@ Partial Public Class _2d4kfilm
                         thr1(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(4), "|")
-                            thr2(0) = jumpout(0) - 5
-                            thr2(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(4), "|")
+                            thr2(0) = conpart(0) - 5
+                            thr2(1) = conpart(1)
                         Else
                             thr2(0) = frames_for_thread(reel)
                             thr2(1) = (frames_for_thread(reel) * 2) - 1
@@ -1623,10 +1623,10 @@ Partial Public Class _2d4kfilm
                         thr2(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(5), "|")
-                            thr3(0) = jumpout(0) - 5
-                            thr3(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(5), "|")
+                            thr3(0) = conpart(0) - 5
+                            thr3(1) = conpart(1)
                         Else
                             thr3(0) = (frames_for_thread(reel) * 2)
                             thr3(1) = (frames_for_thread(reel) * 3) - 1
@@ -1636,10 +1636,10 @@ Partial Public Class _2d4kfilm
                         thr3(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(6), "|")
-                            thr4(0) = jumpout(0) - 5
-                            thr4(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(6), "|")
+                            thr4(0) = conpart(0) - 5
+                            thr4(1) = conpart(1)
                         Else
                             thr4(0) = (frames_for_thread(reel) * 3)
                             thr4(1) = (frames_for_thread(reel) * 4) - 1
@@ -1649,10 +1649,10 @@ Partial Public Class _2d4kfilm
                         thr4(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(7), "|")
-                            thr5(0) = jumpout(0) - 5
-                            thr5(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(7), "|")
+                            thr5(0) = conpart(0) - 5
+                            thr5(1) = conpart(1)
                         Else
                             thr5(0) = (frames_for_thread(reel) * 4)
                             thr5(1) = (frames_for_thread(reel) * 5) - 1
@@ -1662,10 +1662,10 @@ Partial Public Class _2d4kfilm
                         thr5(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(8), "|")
-                            thr6(0) = jumpout(0) - 5
-                            thr6(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(8), "|")
+                            thr6(0) = conpart(0) - 5
+                            thr6(1) = conpart(1)
                         Else
                             thr6(0) = (frames_for_thread(reel) * 5)
                             thr6(1) = (frames_for_thread(reel) * 6) - 1
@@ -1675,10 +1675,10 @@ Partial Public Class _2d4kfilm
                         thr6(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(9), "|")
-                            thr7(0) = jumpout(0) - 5
-                            thr7(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(9), "|")
+                            thr7(0) = conpart(0) - 5
+                            thr7(1) = conpart(1)
                         Else
                             thr7(0) = (frames_for_thread(reel) * 6)
                             thr7(1) = (frames_for_thread(reel) * 7) - 1
@@ -1688,10 +1688,10 @@ Partial Public Class _2d4kfilm
                         thr7(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(10), "|")
-                            thr8(0) = jumpout(0) - 5
-                            thr8(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(10), "|")
+                            thr8(0) = conpart(0) - 5
+                            thr8(1) = conpart(1)
                         Else
                             thr8(0) = (frames_for_thread(reel) * 7)
                             thr8(1) = anzahlbilderves(reel) - 1
@@ -1792,10 +1792,10 @@ Partial Public Class _2d4kfilm
 
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(3), "|")
-                            thr1(0) = jumpout(0) - 5
-                            thr1(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(3), "|")
+                            thr1(0) = conpart(0) - 5
+                            thr1(1) = conpart(1)
                         Else
                             thr1(0) = 0
                             thr1(1) = frames_for_thread(reel) - 1
@@ -1805,10 +1805,10 @@ Partial Public Class _2d4kfilm
                         thr1(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(4), "|")
-                            thr2(0) = jumpout(0) - 5
-                            thr2(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(4), "|")
+                            thr2(0) = conpart(0) - 5
+                            thr2(1) = conpart(1)
                         Else
                             thr2(0) = frames_for_thread(reel)
                             thr2(1) = (frames_for_thread(reel) * 2) - 1
@@ -1818,10 +1818,10 @@ Partial Public Class _2d4kfilm
                         thr2(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(5), "|")
-                            thr3(0) = jumpout(0) - 5
-                            thr3(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(5), "|")
+                            thr3(0) = conpart(0) - 5
+                            thr3(1) = conpart(1)
                         Else
                             thr3(0) = (frames_for_thread(reel) * 2)
                             thr3(1) = (frames_for_thread(reel) * 3) - 1
@@ -1831,10 +1831,10 @@ Partial Public Class _2d4kfilm
                         thr3(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(6), "|")
-                            thr4(0) = jumpout(0) - 5
-                            thr4(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(6), "|")
+                            thr4(0) = conpart(0) - 5
+                            thr4(1) = conpart(1)
                         Else
                             thr4(0) = (frames_for_thread(reel) * 3)
                             thr4(1) = (frames_for_thread(reel) * 4) - 1
@@ -1844,10 +1844,10 @@ Partial Public Class _2d4kfilm
                         thr4(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(7), "|")
-                            thr5(0) = jumpout(0) - 5
-                            thr5(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(7), "|")
+                            thr5(0) = conpart(0) - 5
+                            thr5(1) = conpart(1)
                         Else
                             thr5(0) = (frames_for_thread(reel) * 4)
                             thr5(1) = (frames_for_thread(reel) * 5) - 1
@@ -1857,10 +1857,10 @@ Partial Public Class _2d4kfilm
                         thr5(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(8), "|")
-                            thr6(0) = jumpout(0) - 5
-                            thr6(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(8), "|")
+                            thr6(0) = conpart(0) - 5
+                            thr6(1) = conpart(1)
                         Else
                             thr6(0) = (frames_for_thread(reel) * 5)
                             thr6(1) = (frames_for_thread(reel) * 6) - 1
@@ -1870,10 +1870,10 @@ Partial Public Class _2d4kfilm
                         thr6(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(9), "|")
-                            thr7(0) = jumpout(0) - 5
-                            thr7(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(9), "|")
+                            thr7(0) = conpart(0) - 5
+                            thr7(1) = conpart(1)
                         Else
                             thr7(0) = (frames_for_thread(reel) * 6)
                             thr7(1) = (frames_for_thread(reel) * 7) - 1
@@ -1883,10 +1883,10 @@ Partial Public Class _2d4kfilm
                         thr7(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(10), "|")
-                            thr8(0) = jumpout(0) - 5
-                            thr8(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(10), "|")
+                            thr8(0) = conpart(0) - 5
+                            thr8(1) = conpart(1)
                         Else
                             thr8(0) = (frames_for_thread(reel) * 7)
                             thr8(1) = (frames_for_thread(reel) * 8) - 1
@@ -1896,10 +1896,10 @@ Partial Public Class _2d4kfilm
                         thr8(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(11), "|")
-                            thr9(0) = jumpout(0) - 5
-                            thr9(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(11), "|")
+                            thr9(0) = conpart(0) - 5
+                            thr9(1) = conpart(1)
                         Else
                             thr9(0) = (frames_for_thread(reel) * 8)
                             thr9(1) = (frames_for_thread(reel) * 9) - 1
@@ -1909,10 +1909,10 @@ Partial Public Class _2d4kfilm
                         thr9(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(12), "|")
-                            thr10(0) = jumpout(0) - 5
-                            thr10(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(12), "|")
+                            thr10(0) = conpart(0) - 5
+                            thr10(1) = conpart(1)
                         Else
                             thr10(0) = (frames_for_thread(reel) * 9)
                             thr10(1) = (frames_for_thread(reel) * 10) - 1
@@ -1922,10 +1922,10 @@ Partial Public Class _2d4kfilm
                         thr10(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(13), "|")
-                            thr11(0) = jumpout(0) - 5
-                            thr11(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(13), "|")
+                            thr11(0) = conpart(0) - 5
+                            thr11(1) = conpart(1)
                         Else
                             thr11(0) = (frames_for_thread(reel) * 10)
                             thr11(1) = (frames_for_thread(reel) * 11) - 1
@@ -1935,10 +1935,10 @@ Partial Public Class _2d4kfilm
                         thr11(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(14), "|")
-                            thr12(0) = jumpout(0) - 5
-                            thr12(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(14), "|")
+                            thr12(0) = conpart(0) - 5
+                            thr12(1) = conpart(1)
                         Else
                             thr12(0) = (frames_for_thread(reel) * 11)
                             thr12(1) = (frames_for_thread(reel) * 12) - 1
@@ -1948,10 +1948,10 @@ Partial Public Class _2d4kfilm
                         thr12(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(15), "|")
-                            thr13(0) = jumpout(0) - 5
-                            thr13(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(15), "|")
+                            thr13(0) = conpart(0) - 5
+                            thr13(1) = conpart(1)
                         Else
                             thr13(0) = (frames_for_thread(reel) * 12)
                             thr13(1) = (frames_for_thread(reel) * 13) - 1
@@ -1961,10 +1961,10 @@ Partial Public Class _2d4kfilm
                         thr13(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(16), "|")
-                            thr14(0) = jumpout(0) - 5
-                            thr14(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(16), "|")
+                            thr14(0) = conpart(0) - 5
+                            thr14(1) = conpart(1)
                         Else
                             thr14(0) = (frames_for_thread(reel) * 13)
                             thr14(1) = (frames_for_thread(reel) * 14) - 1
@@ -1974,10 +1974,10 @@ Partial Public Class _2d4kfilm
                         thr14(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(17), "|")
-                            thr15(0) = jumpout(0) - 5
-                            thr15(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(17), "|")
+                            thr15(0) = conpart(0) - 5
+                            thr15(1) = conpart(1)
                         Else
                             thr15(0) = (frames_for_thread(reel) * 14)
                             thr15(1) = (frames_for_thread(reel) * 15) - 1
@@ -1987,10 +1987,10 @@ Partial Public Class _2d4kfilm
                         thr15(4) = Main.xyzmode
 
                         If rec_inprogress = True And reel = recovery(2) Then ' if recovery, than...
-                            Dim jumpout() As String
-                            jumpout = Split(recovery(18), "|")
-                            thr16(0) = jumpout(0) - 5
-                            thr16(1) = jumpout(1)
+                            Dim conpart() As String
+                            conpart = Split(recovery(18), "|")
+                            thr16(0) = conpart(0) - 5
+                            thr16(1) = conpart(1)
                         Else
                             thr16(0) = (frames_for_thread(reel) * 15)
                             thr16(1) = anzahlbilderves(reel) - 1

@@ -58,7 +58,7 @@ Partial Public Class _2d4kfilm
             ' The key must be exactly 32 characters, but only when the encryption box is enabled
             ' and encryption is ticked. Otherwise its content is not checked at all. The string
             ' "32" is converted to a number for this comparison.
-            If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
+            If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                 fm = Main.getmsg(27, "")
                 fehler = "err"
                 GoTo ende

@@ -42,7 +42,7 @@ Partial Public Class _2dfilm
             ' The key must be exactly 32 characters, but only while encryption is enabled and
             ' switched on. The length is checked after the upper-casing done at the top of this
             ' method.
-            If enc_key.Text.Length <> 32R And enc_aktiv.Checked = True Then
+            If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                 fm = Main.getmsg(27, "")
                 fehler = "err"
                 GoTo ende

@@ -39,7 +39,7 @@ Partial Public Class _3dfilm
         If enc_box.Enabled = True Then
             ' The key length matters only while encryption is ticked. With the box disabled or
             ' unticked, any key text passes.
-            If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
+            If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                 msg2 = Main.getmsg(27, "")
                 chk = "err"
                 GoTo weiter

@@ -95,34 +95,34 @@ Partial Public Class datacheck
 
             ' Only direct children of each container are searched; controls nested one level
             ' deeper keep their text.
-            For Each forg As Control In Me.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Me.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
-            For Each forg As Control In Bild_box.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Bild_box.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
-            For Each forg As Control In Ton_box.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Ton_box.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
-            For Each forg As Control In Links_Box.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Links_Box.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
-            For Each forg As Control In Rechts_box.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Rechts_box.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
-            For Each forg As Control In Me.TableLayoutPanel1.Controls
-                If forg.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
-                    forg.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
+            For Each ctl As Control In Me.TableLayoutPanel1.Controls
+                If ctl.Name = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).Name Then
+                    ctl.Text = xdc.DocumentElement.ChildNodes(lang).ChildNodes(sub_cnt).InnerText
                 End If
             Next
             ' An element named after the form sets the window title.

@@ -48,7 +48,7 @@ Partial Public Class mpeg2
         If enc_box.Enabled = True Then
             ' A 32-character key is required only when the encryption box is enabled and
             ' encryption is active. In every other case the key length is not checked.
-            If enc_key.Text.Length <> "32" And enc_aktiv.Checked = True Then
+            If enc_key.Text.Length <> 32 And enc_aktiv.Checked = True Then
                 err_msg = Main.getmsg(27, "")
                 chk_ok = "err"
                 GoTo ende

@@ -178,7 +178,7 @@ Public Class networksettings
     Private Function checkserver(ByVal server As String) As String
         Dim result As String
         ' Connect client
-        _Client.Connect(server, Convert.ToInt32("11500"))
+        _Client.Connect(server, 11500)
         ' Get msg
         result = getsrvmsg()
         ' Check for timeout and not connected
@@ -256,7 +256,7 @@ Public Class networksettings
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        _Client.Connect("192.168.0.2", Convert.ToInt32("11500"))
+        _Client.Connect("192.168.0.2", 11500)
         readthread = New Thread(AddressOf getsrvmsg)
         readthread.IsBackground = True
         readthread.Start()
