@@ -328,7 +328,7 @@ nextstat1:
             End If
         End If
 onedir1:
-        ' Reached by the GoTo at 884 in folder mode, and by fall-through after the single-image
+        ' Reached by the GoTo onedir1 in folder mode, and by fall-through after the single-image
         ' path.
         If (dir.Checked = True) Then
             If (System.IO.Directory.Exists(pic_dir.Text) = False) Then
