@@ -94,7 +94,6 @@ Partial Public Class _2d4kfilm
         ' well-formed XML.
         doc.Load(Application.StartupPath & "\dcpclanguage.xml")
 
-        Dim counter As Integer = 0
         Dim i As Integer
 
         ' The index counts every child node of the root, comments included, so a comment there
@@ -104,7 +103,7 @@ Partial Public Class _2d4kfilm
         Dim lastnode As Integer = doc.DocumentElement.ChildNodes(lang).ChildNodes.Count - 1
 
         '-----------------------------------------------------------------------------------------------------------------
-        For i = counter To lastnode Step 1
+        For i = 0 To lastnode Step 1
             ' Only direct children of the form and of the listed group boxes and tab pages are
             ' searched. A control nested one level deeper keeps its text, and an element with no
             ' matching control is ignored.

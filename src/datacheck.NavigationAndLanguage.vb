@@ -90,8 +90,7 @@ Partial Public Class datacheck
         xdc.XmlResolver = Nothing
 
         xdc.Load(Application.StartupPath & "\dcpclanguage.xml")
-        Dim temp_cnt As Integer = 0
-        For sub_cnt = temp_cnt To xdc.DocumentElement.ChildNodes(lang).ChildNodes.Count - 1
+        For sub_cnt = 0 To xdc.DocumentElement.ChildNodes(lang).ChildNodes.Count - 1
 
             ' Only direct children of each container are searched; controls nested one level
             ' deeper keep their text.

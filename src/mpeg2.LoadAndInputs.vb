@@ -49,12 +49,10 @@ Partial Public Class mpeg2
             End With
 
         Catch ex As AccessViolationException
-            Dim msg As String = ex.StackTrace.ToString
-            MsgBox(msg)
+            MsgBox(ex.StackTrace.ToString)
             errorstop = True
         Catch ex As Exception
-            Dim msg As String = ex.StackTrace.ToString
-            MsgBox(msg)
+            MsgBox(ex.StackTrace.ToString)
             errorstop = True
         Finally
             ' Shown after any caught exception, once its stack trace has already been displayed.
@@ -100,12 +98,10 @@ Partial Public Class mpeg2
             End With
 
         Catch ex As AccessViolationException
-            Dim msg As String = ex.StackTrace.ToString
-            MsgBox(msg)
+            MsgBox(ex.StackTrace.ToString)
             errorstop = True
         Catch ex As Exception
-            Dim msg As String = ex.StackTrace.ToString
-            MsgBox(msg)
+            MsgBox(ex.StackTrace.ToString)
             errorstop = True
         Finally
             If errorstop = True Then MsgBox("Program executed with some errors!!!")
