@@ -144,8 +144,9 @@ Public Class StillPictureForm
         If enc_box.Enabled Then
             enc_key.Text = Main.toupperchar(enc_key.Text)
         End If
-        ' From here on every runtime error is skipped and execution continues at the next
-        ' statement. This includes MkDir on a folder that already exists.
+        ' Up to the folder creation every runtime error is skipped and execution continues at the
+        ' next statement. This includes MkDir on a folder that already exists. From the build steps
+        ' on, a failure stops the run and shows its error instead of the success message.
         On Error Resume Next
         Dim errtext As String
         Dim state As String = "ok"
@@ -280,6 +281,7 @@ weiter:
                     MkDir(dcp_dst.Text & "\DCP")
                     MkDir(dcp_dst.Text & "\DCP\temp")
                     MkDir(dcp_dst.Text & "\DCP\temp_j2c")
+                    On Error GoTo builderr
 
                     If Check_blkstart.Checked = True Then
                         ' laufp is one counter shared by lead-in, picture and lead-out, so all
@@ -501,6 +503,7 @@ weiter2:
                     MkDir(dcp_dst.Text & "\DCP")
                     MkDir(dcp_dst.Text & "\DCP\temp")
                     MkDir(dcp_dst.Text & "\DCP\temp_j2c")
+                    On Error GoTo builderr
 
                     If Check_blkstart.Checked = True Then
                         While laufp <> swstart_duration.Text
@@ -604,7 +607,9 @@ weiter2:
             End If
 
         End If
-
+        Exit Sub
+builderr:
+        MsgBox(Err.Description)
     End Sub
 
     Private Function bildnummer(ByVal f As String) As Integer

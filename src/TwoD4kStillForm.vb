@@ -135,9 +135,9 @@ Public Class TwoD4kStillForm
         If (enc_box.Enabled = True) Then
             enc_key.Text = Main.toupperchar(enc_key.Text)
         End If
-        ' From here on every failing statement is skipped and the next one runs. A missing file, a
-        ' failed convert or a bad Integer.Parse does not stop the build, and the success message
-        ' still appears.
+        ' Up to the folder creation every failing statement is skipped and the next one runs. From
+        ' the build steps on, a missing file, a failed convert or a bad Integer.Parse stops the
+        ' build and shows its error instead of the success message.
         On Error Resume Next
         Dim errstr, encflag, fileext, posername, duration As String
         posername = "ok"
@@ -235,6 +235,7 @@ nextstat1:
                     Call MkDir(dcp_dst.Text & "\DCP")
                     Call MkDir(dcp_dst.Text & "\DCP\temp")
                     Call MkDir(dcp_dst.Text & "\DCP\temp_j2c")
+                    On Error GoTo builderr
                     If (Check_blkstart.Checked = True) Then
                         ' The lead-in is numbered from frame 0 and uses the black j2c picked by
                         ' image size.
@@ -395,6 +396,7 @@ nextdircheck:
                         Call MkDir(dcp_dst.Text & "\DCP")
                         Call MkDir(dcp_dst.Text & "\DCP\temp")
                         Call MkDir(dcp_dst.Text & "\DCP\temp_j2c")
+                        On Error GoTo builderr
                         Dim rsl As Integer
                         If (Check_blkstart.Checked = True) Then
                             While (count <> swstart_duration.Text)
@@ -484,6 +486,9 @@ nextdircheck:
                 End If
             End If
         End If
+        Exit Sub
+builderr:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub film_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles film_name.TextChanged

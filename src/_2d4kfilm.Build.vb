@@ -19,8 +19,8 @@ Partial Public Class _2d4kfilm
     ''' </summary>
     Private Sub maincontrolproc(ByVal recovery() As String)
 
-        ' Every failing statement is skipped and execution continues with the next one. MkDir on
-        ' an existing folder, DeleteFile on a missing file, or a failed wrap do not stop the run.
+        ' Up to the folder creation, every failing statement is skipped and execution continues
+        ' with the next one. From the build steps on, a failure stops the run at builderr.
         On Error Resume Next
         Dim fullfilename As String
         Dim reel As Integer
@@ -212,6 +212,7 @@ Partial Public Class _2d4kfilm
             ' into the same destination continues.
             MkDir(dcp_dst.Text & "\DCP")
             MkDir(dcp_dst.Text & "\DCP\temp")
+            On Error GoTo builderr
 
 
             'Determine the file extension e.g. for jpeg ".jpeg"----------------------------------------------------------
@@ -1050,6 +1051,7 @@ Partial Public Class _2d4kfilm
             End If
 
         End If
+        On Error GoTo builderr
 
         ' Video ---------------------------------------------------------------------------------------------
 
@@ -1237,7 +1239,7 @@ Partial Public Class _2d4kfilm
                     Else
                         ' Encoded frames for this reel go to temp_j2c_<reel>. The wrap below reads
                         ' that folder.
-                        MkDir(dcp_dst.Text & "\DCP\temp_j2c_" & reel)
+                        My.Computer.FileSystem.CreateDirectory(dcp_dst.Text & "\DCP\temp_j2c_" & reel)
                         status_cur_frame = 0
                     End If
 
@@ -2180,7 +2182,9 @@ Partial Public Class _2d4kfilm
         ' On resume, reelcount, the timecodes and the subtitle flags come from the rcv_ data.
         Main.mkasset("2D", dcp_dst.Text, fullfilename, film_name.Text, film_bem.Text, kind.Text, film_erst.Text, framerate.Text, reelcount, reeltimecodeneed_video, reeltimecodeneed_audio, subneeded, enc_aktiv.Checked, "J2KS", Nothing, Nothing)
         Main.windowupdate(ProgressBar1, "Value", CallType.Let, 100)
-        ' J2C runs never write recovery or progress files, so cleanup is skipped for them.
+        ' J2C runs never write recovery or progress files, so cleanup is skipped for them. A file
+        ' that is not there is skipped.
+        On Error Resume Next
         If Main.temp_hold = False And Not filetype(1) = ".J2C" And Not filetype(1) = ".j2c" Then
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text & "\DCP\proc_recovery.txt")
             ' Thread progress files proc_thr_1 to proc_thr_N are removed here, where N is the
@@ -2248,8 +2252,13 @@ Partial Public Class _2d4kfilm
         Main.windowupdate(Me, "Close", CallType.Method)
 
         Exit Sub
-' Reached only from the channel check. It resets the display fields as on success but leaves the
-' form open.
+' Reached when a build step fails: its error is shown instead of the success message, and the
+' form is enabled again as after ausgang.
+builderr:
+        Main.windowmsgbox(Me, Err.Description)
+        Resume ausgang
+' Reached from the channel check and from builderr. It resets the display fields as on success
+' but leaves the form open.
 ausgang:
         Main.windowupdate(Me, "Enabled", CallType.Let, True)
         Main.windowupdate(Me.step_dis, "Text", CallType.Let, "n/a")

@@ -12,8 +12,8 @@ Partial Public Class _2dfilm
     End Sub
 
     Private Sub maincontrolproc(ByVal recovery() As String)
-        ' Any statement that fails is skipped and execution goes on with the next one. Errors from
-        ' file, folder, XML or thread calls do not stop the run and show no message.
+        ' Up to the folder creation, any statement that fails is skipped and execution goes on with
+        ' the next one. From the build steps on, a failure stops the run at builderr.
         On Error Resume Next
 
         Dim reel_count As Integer
@@ -170,6 +170,7 @@ Partial Public Class _2dfilm
         ' continues and reuses the folder.
         MkDir(dcp_dst.Text + "\DCP")
         MkDir(dcp_dst.Text + "\DCP\temp")
+        On Error GoTo builderr
 
         For i = 1 To 9
             If reel_is_active(i) = True Then
@@ -925,6 +926,7 @@ Partial Public Class _2dfilm
 ' Resume enters here with reel flags, file types, audio lengths, timecodes, subtitle flags, reel
 ' count and framepath already restored.
 skipdcp:
+        On Error GoTo builderr
         'Video re-reading and calculating
         Main.windowupdate(step_dis, "Text", CallType.Let, "Video calculating...")
 
@@ -1072,7 +1074,7 @@ skipdcp:
                     Else
                         ' Fresh reels compress into DCP\temp_j2c_<reel>, which picture wrapping
                         ' reads afterwards.
-                        MkDir(dcp_dst.Text + "\DCP\temp_j2c_" + System.Convert.ToString(i))
+                        My.Computer.FileSystem.CreateDirectory(dcp_dst.Text + "\DCP\temp_j2c_" + System.Convert.ToString(i))
                         status_cur_frame = 0
                     End If
                     ' The progress total is the reel's frame count, reset for every reel.
@@ -1975,7 +1977,8 @@ skipdcp:
         ' Cleanup runs only when temp files are not held and the input was compressed; the
         ' recovery and reel files are only written for compressed input. proc_thr files are
         ' removed by thread count: 2 threads delete 1-2, 4 delete 1-4, 6 delete 1-6, 8 delete 1-8,
-        ' and 16 delete 1-16.
+        ' and 16 delete 1-16. A file that is not there is skipped.
+        On Error Resume Next
         If Main.temp_hold = 0 And file_type(1) <> ".J2C" And file_type(1) <> ".j2c" Then
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text + "\DCP\proc_recovery.txt")
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text + "\DCP\proc_thr_1.txt")
@@ -2026,14 +2029,20 @@ skipdcp:
         Main.windowupdate(Me, "Close", CallType.Method)
         Return
 
-' Reached when a reel has too many channels for the current mode. Nothing has been created on disk
-' at that point.
+' Reached when a reel has too many channels for the current mode (nothing has been created on disk
+' at that point), and from builderr.
 break:
         Main.windowupdate(Me, "Enabled", CallType.Let, True)
         Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
         Main.windowupdate(frame_dis, "Text", CallType.Let, "--")
 
         Return
+
+' Reached when a build step fails: its error is shown instead of the success message, and the
+' form is enabled again as after break.
+builderr:
+        Main.windowmsgbox(Me, Err.Description)
+        Resume break
 
     End Sub
 

@@ -16,9 +16,9 @@ Partial Public Class _3dfilm
     ''' ranges.
     ''' </summary>
     Private Sub maincontrolproc(ByVal recovery() As String)
-        ' With On Error Resume Next, a statement that throws is skipped and the next one runs. A
-        ' MkDir on an existing folder, or a DeleteFile on a missing progress file, therefore does
-        ' not stop the run.
+        ' Up to the folder creation, a statement that throws is skipped and the next one runs, so a
+        ' MkDir on an existing folder does not stop the run. From the build steps on, a failure
+        ' stops the run at builderr.
         On Error Resume Next
 
         Dim audio_channels(9) As Integer
@@ -171,6 +171,7 @@ Partial Public Class _3dfilm
 
             MkDir(dcp_dst.Text & "\DCP")
             MkDir(dcp_dst.Text & "\DCP\temp")
+            On Error GoTo builderr
 
             ' Indexed by reel 1..9; index 0 stays unused.
             ReDim bildanzahl(9)
@@ -798,6 +799,7 @@ Partial Public Class _3dfilm
                 procwriter.Close()
             End If
         End If
+        On Error GoTo builderr
 
         Main.windowupdate(step_dis, "Text", CallType.Let, "Video calculating...")
         ReDim lenmax(9), lenmax2(9), lengthreel(9)
@@ -965,8 +967,8 @@ Partial Public Class _3dfilm
                 ' are created only on a fresh run.
                 reel_video = recovery(2)
             Else
-                MkDir(dcp_dst.Text & "\DCP\temp_left")
-                MkDir(dcp_dst.Text & "\DCP\temp_right")
+                My.Computer.FileSystem.CreateDirectory(dcp_dst.Text & "\DCP\temp_left")
+                My.Computer.FileSystem.CreateDirectory(dcp_dst.Text & "\DCP\temp_right")
                 reel_video = 1
             End If
         Else
@@ -1011,8 +1013,8 @@ Partial Public Class _3dfilm
                     Else
                         ' These per-reel folders are the inputs for the video wrap at the end of
                         ' this reel, and they are removed after it when temp_hold is 0.
-                        MkDir(dcp_dst.Text & "\DCP\temp_j2c_left_" & reel_video)
-                        MkDir(dcp_dst.Text & "\DCP\temp_j2c_right_" & reel_video)
+                        My.Computer.FileSystem.CreateDirectory(dcp_dst.Text & "\DCP\temp_j2c_left_" & reel_video)
+                        My.Computer.FileSystem.CreateDirectory(dcp_dst.Text & "\DCP\temp_j2c_right_" & reel_video)
                         status_cur_framel = 0
                         status_cur_framer = 0
                     End If
@@ -1883,7 +1885,8 @@ Partial Public Class _3dfilm
 
         ' Progress files are removed only when temp_hold is 0 and compression ran. The proc_thr
         ' files cover slices 1..threads/2: 6 threads remove slices 1..3, and 16 threads remove
-        ' 1..8.
+        ' 1..8. A file that is not there is skipped.
+        On Error Resume Next
         If Main.temp_hold = 0 And filetype(1) <> ".J2C" And filetype(1) <> ".j2c" Then
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text & "\DCP\proc_recovery.txt")
             My.Computer.FileSystem.DeleteFile(dcp_dst.Text & "\DCP\proc_thr_left_1.txt")
@@ -1942,6 +1945,11 @@ Partial Public Class _3dfilm
         ' settings can be changed.
         Main.windowupdate(Me, "Close", CallType.Method)
         Exit Sub
+' Reached when a build step fails: its error is shown instead of the success message, and the
+' form is enabled again as after skipeverything.
+builderr:
+        Main.windowmsgbox(Me, Err.Description)
+        Resume skipeverything
 skipeverything:
         Main.windowupdate(Me, "Enabled", CallType.Let, True)
         Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")

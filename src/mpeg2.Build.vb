@@ -8,9 +8,9 @@ Partial Public Class mpeg2
     ''' when encryption is licensed and chosen, writes the key file.
     ''' </summary>
     Private Sub maincontrolproc()
-        ' Any runtime error is skipped and execution goes on with the next statement, so a failed
-        ' MkDir, wrap or delete never stops the run and the finished message still appears. The
-        ' label at the end is reached only through the explicit GoTo.
+        ' Up to the folder creation, any runtime error is skipped and execution goes on with the
+        ' next statement, so a MkDir on an existing folder does not stop the run. From the build
+        ' steps on, a failure stops the run at builderr, which shows the error.
         On Error Resume Next
         ' encrypt is a String, so the 1 and 0 assigned below reach make_mxf_file as "1" and
         ' "0".
@@ -124,6 +124,7 @@ Partial Public Class mpeg2
         MkDir(dcp_dst.Text & "\DCP")
 
         MkDir(dcp_dst.Text & "\DCP\temp")
+        On Error GoTo builderr
         For counter = 1 To 9
             If reelaktiv(counter) = True Then
                 ' With frame alignment on and no roffset for this reel, the measured length goes
@@ -566,8 +567,14 @@ Partial Public Class mpeg2
         Main.windowupdate(Me, "Close", CallType.Method)
         Exit Sub
 
-' Reached only from the channel-sum check. The form stays open there, so the settings can be
-' changed and the step started again.
+' Reached when a build step fails: its error is shown instead of the success message, and the
+' form is enabled again as after ERR_mpeg2_encode.
+builderr:
+        Main.windowmsgbox(Me, Err.Description, 0)
+        Resume ERR_mpeg2_encode
+
+' Reached from the channel-sum check and from builderr. The form stays open there, so the
+' settings can be changed and the step started again.
 ERR_mpeg2_encode:
         Main.windowupdate(Me, "Enabled", CallType.Let, True)
         Main.windowupdate(step_dis, "Text", CallType.Let, "n/a")
