@@ -282,12 +282,12 @@ Public Class subcreator
             ftw.Write("<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "UTF-8" & Chr(34) & "?>" & vbLf)
             ftw.Write("<DCSubtitle Version=" & Chr(34) & "1.0" & Chr(34) & ">" & vbLf)
             ftw.Write("     <SubtitleID>" & muuidstring & "</SubtitleID>" & vbLf)
-            ftw.Write("     <MovieTitle>" & moviename.Text & "</MovieTitle>" & vbLf)
+            ftw.Write("     <MovieTitle>" & System.Security.SecurityElement.Escape(moviename.Text) & "</MovieTitle>" & vbLf)
             ftw.Write("     <ReelNumber>1</ReelNumber>" & vbLf)
-            ftw.Write("     <Language>" & language.Text & "</Language>" & vbLf)
+            ftw.Write("     <Language>" & System.Security.SecurityElement.Escape(language.Text) & "</Language>" & vbLf)
             'write all font into File
             While i < fonts.Rows.Count
-                ftw.Write("     <LoadFont Id=" & Chr(34) & fonts.Rows(i).Cells(0).Value & Chr(34) & " URI=" & Chr(34) & fonts.Rows(i).Cells(1).Value & Chr(34) & "/>" & vbLf)
+                ftw.Write("     <LoadFont Id=" & Chr(34) & fonts.Rows(i).Cells(0).Value & Chr(34) & " URI=" & Chr(34) & System.Security.SecurityElement.Escape(fonts.Rows(i).Cells(1).Value) & Chr(34) & "/>" & vbLf)
                 i += 1
             End While
             ' Colours are written as "FF" followed by the RRGGBB hex pairs, so the default white
@@ -298,7 +298,7 @@ Public Class subcreator
             i = 0
             While i < subtext.Rows.Count
                 ftw.Write("             <Subtitle SpotNumber=" & Chr(34) & subtext.Rows(i).Cells(0).Value & Chr(34) & " TimeIn=" & Chr(34) & subtext.Rows(i).Cells(1).Value & Chr(34) & " TimeOut=" & Chr(34) & subtext.Rows(i).Cells(2).Value & Chr(34) & " FadeUpTime=" & Chr(34) & subtext.Rows(i).Cells(3).Value & Chr(34) & " FadeDownTime=" & Chr(34) & subtext.Rows(i).Cells(4).Value & Chr(34) & ">" & vbLf)
-                ftw.Write("               <Text Direction=" & Chr(34) & subtext.Rows(i).Cells(5).Value & Chr(34) & " HAlign=" & Chr(34) & subtext.Rows(i).Cells(6).Value & Chr(34) & " HPosition=" & Chr(34) & subtext.Rows(i).Cells(7).Value & Chr(34) & " VAlign=" & Chr(34) & subtext.Rows(i).Cells(8).Value & Chr(34) & " VPosition=" & Chr(34) & subtext.Rows(i).Cells(9).Value & Chr(34) & ">" & subtext.Rows(i).Cells(10).Value & "</Text>" & vbLf)
+                ftw.Write("               <Text Direction=" & Chr(34) & subtext.Rows(i).Cells(5).Value & Chr(34) & " HAlign=" & Chr(34) & subtext.Rows(i).Cells(6).Value & Chr(34) & " HPosition=" & Chr(34) & subtext.Rows(i).Cells(7).Value & Chr(34) & " VAlign=" & Chr(34) & subtext.Rows(i).Cells(8).Value & Chr(34) & " VPosition=" & Chr(34) & subtext.Rows(i).Cells(9).Value & Chr(34) & ">" & System.Security.SecurityElement.Escape(subtext.Rows(i).Cells(10).Value) & "</Text>" & vbLf)
                 ftw.Write("             </Subtitle>" & vbLf)
                 i += 1
             End While
