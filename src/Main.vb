@@ -463,7 +463,8 @@ DemoKey:
                     binR.BaseStream.Seek(12 + datensumme, SeekOrigin.Begin)
                     Dim j As String
                     j = binR.ReadByte
-                    samplerate = binR.ReadByte * 256 + j
+                    ' The rate takes three of its four bytes: 96000 is 00 77 01 00.
+                    samplerate = binR.ReadByte * 256 + j + binR.ReadByte * 65536
 
                     'Cursor auf Anfangs Position der infos stellen
                     binR.BaseStream.Seek(22 + datensumme, SeekOrigin.Begin)
