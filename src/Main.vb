@@ -625,6 +625,8 @@ DemoKey:
     End Function
 
     Public Shared Sub mkasset(ByVal mode As String, ByVal outputdir As String, ByVal filmname As String, ByVal titel As String, ByVal annotation As String, ByVal kind As String, ByVal issuer As String, ByVal framerate As Integer, ByVal reels As Integer, ByVal reeltimecode_video() As String, ByVal reeltimecode_audio() As String, ByVal subs() As Integer, ByVal encryption As Boolean, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
+        ' Title, annotation and issuer are typed text, so they go into the XML files escaped.
+        titel = System.Security.SecurityElement.Escape(titel) : annotation = System.Security.SecurityElement.Escape(annotation) : issuer = System.Security.SecurityElement.Escape(issuer)
 
         Dim dcp_uuid As String = "1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111"
         Dim cpl_uuid As String
@@ -1143,6 +1145,8 @@ DemoKey:
 
     Public Shared Sub mkkeyfile(ByVal outputdir As String, ByVal key As String, ByVal smpte As Integer, ByVal filmname As String, ByVal annotation As String, ByVal titel As String, ByVal reels As Integer, ByVal mode As String, Optional ByVal codec As String = "J2KS", Optional ByVal videomxf() As String = Nothing, Optional ByVal audiomxf() As String = Nothing)
         'Keys liegen im CPL vor also laden und schreiben
+        ' Annotation and title are typed text, so they go into the key file escaped.
+        annotation = System.Security.SecurityElement.Escape(annotation) : titel = System.Security.SecurityElement.Escape(titel)
         Dim sound_uuid(9) As String
         Dim movie_uuid(9) As String
         Dim filmname_ge As String
