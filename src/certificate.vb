@@ -75,9 +75,7 @@ Public Class certificate
                 ' The root file is passed both as chain entry 0 and as the certificate checked at
                 ' position 1, so it is checked against itself. It is stored only on a result of 0.
                 If Main.verify_certchain(ca, inhalt, 1) = 0 Then
-                    ' Single quotes are doubled because the text is placed inside a single-quoted
-                    ' SQL literal.
-                    dbhandler.writetodb("global_certs", "name, certificate", "'root_cert', '" & inhalt.Replace("'", "''") & "'")
+                    dbhandler.writetodb("global_certs", "name, certificate", "root_cert", inhalt)
                     cmd_delete_root.Enabled = True
                     cmd_open_root.Enabled = False
                     ' After an import only delete is enabled, so a new file needs the stored one
@@ -105,7 +103,7 @@ Public Class certificate
             fs.Close()
 
             If inhalt <> "" Then
-                dbhandler.writetodb("global_certs", "name, certificate", "'ca_cert', '" & inhalt.Replace("'", "''") & "'")
+                dbhandler.writetodb("global_certs", "name, certificate", "ca_cert", inhalt)
                 cmd_delete_ca.Enabled = True
                 cmd_open_ca.Enabled = False
                 Call show_certs()
@@ -129,7 +127,7 @@ Public Class certificate
             fs.Close()
 
             If inhalt <> "" Then
-                dbhandler.writetodb("global_certs", "name, certificate", "'signer_cert', '" & inhalt.Replace("'", "''") & "'")
+                dbhandler.writetodb("global_certs", "name, certificate", "signer_cert", inhalt)
                 cmd_delete_sign.Enabled = True
                 cmd_open_sign.Enabled = False
                 Call show_certs()
@@ -160,7 +158,7 @@ Public Class certificate
                 If inhalt <> "" Then
                     Dim ret = Main.verify_privkey(signer, inhalt)
                     If ret = 0 Then
-                        dbhandler.writetodb("global_certs", "name, certificate", "'priv_key', '" & inhalt.Replace("'", "''") & "'")
+                        dbhandler.writetodb("global_certs", "name, certificate", "priv_key", inhalt)
                         cmd_delete_key.Enabled = True
                         cmd_open_key.Enabled = False
                         Call show_certs()

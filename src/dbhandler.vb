@@ -26,12 +26,14 @@ Module dbhandler
         End Try
         Return erg
     End Function
-    Public Function writetodb(table As String, fields As String, vars As String) As String
+    ' vars holds one value per field; the values are passed as parameters.
+    Public Function writetodb(table As String, fields As String, ParamArray vars() As String) As String
         Dim myCommand As New SQLiteCommand
         Dim myConnection As New SQLiteConnection
         myConnection.ConnectionString = "Data Source=" & Application.StartupPath & "\dcpcdb.s3db;Version=3"
         myCommand.Connection = myConnection
-        myCommand.CommandText = "INSERT INTO " & table & " (" & fields & ") VALUES (" & vars & ")"
+        myCommand.CommandText = "INSERT INTO " & table & " (" & fields & ") VALUES (" & String.Join(", ", vars.Select(Function(v, i) "@var" & i)) & ")"
+        For i = 0 To vars.Length - 1 : myCommand.Parameters.AddWithValue("@var" & i, If(vars(i), "")) : Next
         Try
             myConnection.Open()
             myCommand.ExecuteNonQuery()
