@@ -27,6 +27,8 @@ Public Class FilmFormsTests
                          If bar IsNot Nothing Then Act(form, Sub() value = bar.Value)
                          messages.Add(Answer(seconds:=300))
                      End If
+                     ' A build that fails leaves the form open.
+                     If Not messages.Last().StartsWith("DCP wurde erstellt") Then Click(CType(form.Controls.Find("cmd_cancel", True).Single(), Button))
                      WaitClosed(form)
                  End Sub)
         main.Close()
@@ -87,6 +89,53 @@ Public Class FilmFormsTests
         File.WriteAllBytes(path, bytes.ToArray())
         Return path
     End Function
+
+    ''' <summary>
+    ''' Input moved away or deleted after it was picked: the 2D 4K and 3D builds miss their picture
+    ''' folder, the MPEG2 build its left WAV. Each shows the error instead of the success message.
+    ''' </summary>
+    <Fact>
+    Public Sub FilmBuildsShowTheErrorWhenTheirInputIsGoneAtStart()
+        Dim root = NewFolder("hfilm-gone")
+        Dim left = Wav(root & "/l.wav", 2 / 24), right = Wav(root & "/r.wav", 2 / 24)
+        Dim progress As Integer
+        Dim frames4k = Frames(root & "/frames4k", "4096x1716", 2), leftEye = Frames(root & "/left", "1998x1080", 2)
+        Dim messages4k = Build(Function(m) m.Button5_main, "_2d4kfilm",
+                               Sub(f)
+                                   Dim form = CType(f, _2d4kfilm)
+                                   Click(form.Button1) : Choose(frames4k)
+                                   Click(form.Button2) : Choose(left)
+                                   Click(form.Button3) : Choose(right)
+                                   Click(form.Button8) : Choose(NewFolder("hfilm-gone-4k"))
+                                   Directory.Move(frames4k, root & "/moved4k")
+                               End Sub, progress)
+        Dim messages3d = Build(Function(m) m.Button2_main, "_3dfilm",
+                               Sub(f)
+                                   Dim form = CType(f, _3dfilm)
+                                   Click(form.Button1) : Choose(leftEye)
+                                   Click(form.Button92) : Choose(Frames(root & "/right", "1998x1080", 2))
+                                   Click(form.Button2) : Choose(left)
+                                   Click(form.Button3) : Choose(right)
+                                   Click(form.Button8) : Choose(NewFolder("hfilm-gone-3d"))
+                                   Directory.Move(leftEye, root & "/moved3d")
+                               End Sub, progress)
+        Dim sound = Wav(root & "/mpeg.wav", 3 / 24)
+        Dim messagesMpeg = Build(Function(m) m.Button7_main, "mpeg2",
+                                 Sub(f)
+                                     Dim form = CType(f, mpeg2)
+                                     Click(form.Button1) : Choose(M2v(root & "/film.m2v", 3))
+                                     Click(form.Button2) : Choose(sound)
+                                     Click(form.Button3) : Choose(right)
+                                     Click(form.Button8) : Choose(NewFolder("hfilm-gone-mpeg2"))
+                                     File.Delete(sound)
+                                 End Sub, progress)
+        Assert.Contains("frames4k", messages4k(1))
+        Assert.Contains("left", messages3d(1))
+        Assert.Contains("mpeg.wav", messagesMpeg(1))
+        For Each dcp In {"hfilm-gone-4k", "hfilm-gone-3d", "hfilm-gone-mpeg2"}
+            Assert.Empty(Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "dcpc-tests", dcp, "DCP"), "CPL_*"))
+        Next
+    End Sub
 
     <Fact>
     Public Sub TwoDFilm4KBuildsADcp()
@@ -167,10 +216,10 @@ Public Class FilmFormsTests
     End Function
 
     <Fact>
-    Public Sub TwoDFilm2KRefusesA16BitWavAPictureFolderOfAnotherSizeAndNoDestination()
+    Public Sub TwoDFilm2KRefuses16BitAnd96KHzWavsAPictureFolderOfAnotherSizeAndNoDestination()
         Dim root = NewFolder("hfilm-refuse2k")
         Dim wrongSize = Frames(root & "/small", "1280x720", 1), pictures = Frames(root & "/frames", "1998x1080", 1)
-        Dim wav16 = Wav(root & "/l16.wav", 1 / 24, bits:=16), wav24 = Wav(root & "/l24.wav", 1 / 24)
+        Dim wav16 = Wav(root & "/l16.wav", 1 / 24, bits:=16), wav24 = Wav(root & "/l24.wav", 1 / 24), wav96 = Wav(root & "/l96.wav", 1 / 24, rate:=96000)
         SeedSettings()
         Dim main = StartMain()
         Dim verdicts As New List(Of String)
@@ -182,6 +231,8 @@ Public Class FilmFormsTests
                      verdicts.Add(Verdict(form, form.InfoTT, form.pic_src, form.pic_src_chk))
                      Click(form.Button1) : Choose(pictures)
                      Click(form.Button2) : Choose(wav16)
+                     verdicts.Add(Verdict(form, form.InfoTT, form.l_src, form.l_src_chk))
+                     Click(form.Button2) : Choose(wav96)
                      verdicts.Add(Verdict(form, form.InfoTT, form.l_src, form.l_src_chk))
                      Click(form.Button2) : Choose(wav24)
                      verdicts.Add(Verdict(form, form.InfoTT, form.l_src, form.l_src_chk))
@@ -198,7 +249,9 @@ Public Class FilmFormsTests
         Assert.Contains("Resolution: 1280x720", verdicts(0))
         Assert.StartsWith("nok|False|", verdicts(1))
         Assert.Contains("Depth: 16", verdicts(1))
-        Assert.StartsWith("ok|True|", verdicts(2))
+        Assert.StartsWith("nok|False|", verdicts(2))
+        Assert.Contains("Samplerate: 96000", verdicts(2))
+        Assert.StartsWith("ok|True|", verdicts(3))
         Assert.Equal("Bitte ausgabe Verzeichniss angeben!", message)
     End Sub
 

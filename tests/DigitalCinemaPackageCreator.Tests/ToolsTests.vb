@@ -151,7 +151,7 @@ Public Class ToolsTests
     Public Sub SubtitleConverterWritesADcSubtitleFromAnSrt()
         Dim root = NewFolder("tools-sub")
         Dim srt = root & "/film.srt"
-        File.WriteAllText(srt, "1" & vbCrLf & "00:00:01,000 --> 00:00:02,500" & vbCrLf & "First line" & vbCrLf & vbCrLf &
+        File.WriteAllText(srt, "1" & vbCrLf & "00:00:01,000 --> 00:00:02,500" & vbCrLf & "Salt & <pepper>" & vbCrLf & vbCrLf &
                                "2" & vbCrLf & "00:00:03,000 --> 00:00:04,004" & vbCrLf & "Second line" & vbCrLf & vbCrLf &
                                "3" & vbCrLf & "00:01:05,996 --> 00:01:07,000" & vbCrLf & "Third line" & vbCrLf)
         Dim xml = root & "/film.xml"
@@ -161,7 +161,7 @@ Public Class ToolsTests
             RunModal(Sub() main.subconvToolStripMenuItem.PerformClick(),
                      Sub()
                          Dim form = CType(WaitFor("subcreator"), subcreator)
-                         Type(form.moviename, "Test Film")
+                         Type(form.moviename, "Tom & Jerry")
                          Type(form.language, "en")
                          Click(form.fontadd) : Choose(Font)
                          Click(form.Button1) : Choose(srt)
@@ -177,9 +177,9 @@ Public Class ToolsTests
         Dim doc As New XmlDocument
         doc.Load(xml)
         Assert.Equal("DejaVuSansMono.ttf", doc.SelectSingleNode("/DCSubtitle/LoadFont/@URI").Value)
-        Assert.Equal("Test Film", doc.SelectSingleNode("/DCSubtitle/MovieTitle").InnerText)
+        Assert.Equal("Tom & Jerry", doc.SelectSingleNode("/DCSubtitle/MovieTitle").InnerText)
         Dim cues = doc.SelectNodes("/DCSubtitle/Font/Subtitle").Cast(Of XmlElement)
-        Assert.Equal({"00:00:01:000 00:00:02:125 First line", "00:00:03:000 00:00:04:001 Second line", "00:01:05:249 00:01:07:000 Third line"},
+        Assert.Equal({"00:00:01:000 00:00:02:125 Salt & <pepper>", "00:00:03:000 00:00:04:001 Second line", "00:01:05:249 00:01:07:000 Third line"},
                      cues.Select(Function(c) c.GetAttribute("TimeIn") & " " & c.GetAttribute("TimeOut") & " " & c.InnerText.Trim()))
     End Sub
 
